@@ -1,0 +1,6 @@
+Partial Class ExpenseDataSet
+    Partial Public Class ExpensesDataTable
+
+    End Class
+
+End Class

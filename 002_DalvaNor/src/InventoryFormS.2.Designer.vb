@@ -1,0 +1,54 @@
+Partial Class InventoryFormS
+    Inherits System.Windows.Forms.UserControl
+
+    Friend WithEvents TxtPaidAmount As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents TableLayoutPanel2 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents VhTitle2 As System.Windows.Forms.Panel
+    Friend WithEvents TxtPayMethod As UserComboBox.UserComboBox
+    Friend WithEvents TxtLedgerName As UserComboBox.UserComboBox
+    Friend WithEvents TxtDate As System.Windows.Forms.DateTimePicker
+    Friend WithEvents TxtRefID As UserTextBox.UserTextBox
+    Friend WithEvents TxtInvoiceNo As UserTextBox.UserTextBox
+    Friend WithEvents UserLabel3 As UserLabel.UserLabel
+    Friend WithEvents UserLabel6 As UserLabel.UserLabel
+    Friend WithEvents TxtCurrentBalance As UserLabel.UserLabel
+    Friend WithEvents UserLabel2 As UserLabel.UserLabel
+    Friend WithEvents UserLabel4 As UserLabel.UserLabel
+    Friend WithEvents UserLabel1 As UserLabel.UserLabel
+    Friend WithEvents VhTitle1 As UserLabel.UserLabel
+    Friend WithEvents StockList As System.Windows.Forms.DataGridView
+    Friend WithEvents TableLayoutPanel3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnSave As UserButton.UserButton
+    Friend WithEvents BtnOpen As UserButton.UserButton
+    Friend WithEvents BtnNew As UserButton.UserButton
+    Friend WithEvents BtnDelete As UserButton.UserButton
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents BtnPrint As UserButton.UserButton
+    Friend WithEvents BtnClose As UserButton.UserButton
+    Friend WithEvents Panel2 As System.Windows.Forms.Panel
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents BtnAdd As UserButton.UserButton
+    Friend WithEvents VhTittle3 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents UserLabel7 As UserLabel.UserLabel
+    Friend WithEvents TxtStockCode As UserComboBox.UserComboBox
+    Friend WithEvents UserLabel12 As UserLabel.UserLabel
+    Friend WithEvents UserLabel11 As UserLabel.UserLabel
+    Friend WithEvents UserLabel10 As UserLabel.UserLabel
+    Friend WithEvents UserLabel9 As UserLabel.UserLabel
+    Friend WithEvents UserLabel8 As UserLabel.UserLabel
+    Friend WithEvents UserLabel13 As UserLabel.UserLabel
+    Friend WithEvents UserLabel14 As UserLabel.UserLabel
+    Friend WithEvents TxtMRP As UserComboBox.UserComboBox
+    Friend WithEvents TxtTax As UserComboBox.UserComboBox
+    Friend WithEvents TxtQty As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents TxtRate As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents TxtDisc As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents TxtNetRate As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents TxtAmount As UserNumericTextBox.UserNumericTextBox
+    Friend WithEvents Panel1 As System.Windows.Forms.Panel
+    Friend WithEvents TxtNarration As System.Windows.Forms.TextBox
+    Friend WithEvents TxtTotalQty As System.Windows.Forms.TextBox
+    Friend WithEvents GroupBox2 As System.Windows.Forms.GroupBox
+End Class

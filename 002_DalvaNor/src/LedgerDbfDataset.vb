@@ -1,0 +1,6 @@
+Partial Class LedgerDbfDataset
+    Partial Class LedgerDbfDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,6 @@
+Partial Class ProductionDDataSet
+    Partial Class ProductionDDataTable
+
+    End Class
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Softwaresettings
+    Inherits System.Windows.Forms.Form
+
+End Class
