@@ -1,7 +1,6 @@
 Partial Public Class InventoryFormS
     Inherits System.Windows.Forms.UserControl
 
-    Private IsInstartupPosition As Boolean
 
     Private Sub TxtInvoiceNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtInvoiceNo.TextChanged, TxtNarration.TextChanged, TxtDate.ValueChanged, TxtRefID.TextChanged, TxtLedgerName.SelectedIndexChanged, TxtPayMethod.SelectedIndexChanged
         ' Any header edit marks the invoice unsaved, even during startup positioning.
