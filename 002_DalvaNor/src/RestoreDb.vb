@@ -14,7 +14,7 @@ Public Class RestoreDb
             Dim LstDbName As New ListBox
             Dim TestLst As ListBox
             LstDbName.Items.Clear()
-            GetFileList(LstDbName, Me.TxtBackPath.Text, "*.mdb")
+            GetList(LstDbName, Me.TxtBackPath.Text, "*.mdb")
 
             TestLst = New ListBox
             DbList.Rows.Clear()

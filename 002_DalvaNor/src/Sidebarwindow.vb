@@ -29,4 +29,23 @@ Public Class Sidebarwindow
         End If
         LoadSideBarStockValues("")
     End Sub
+    ''' <summary>Fills the price list from stockdbf; FilterStr is a where clause or "".</summary>
+    Sub LoadSideBarStockValues(ByVal FilterStr As String)
+        SideBarList.Rows.Clear()
+        Dim RS As New ADODB.Recordset
+        RS.Open("select * from stockdbf " & FilterStr & " order by stockcode", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+        If RS.RecordCount > 0 Then
+            RS.MoveFirst()
+            SideBarList.RowCount = RS.RecordCount
+            For I = 0 To RS.RecordCount - 1
+                SideBarList.Item("tStockName", I).Value = RS!stockcode.Value.ToString
+                SideBarList.Item("tRate", I).Value = RS!stockrate.Value
+                SideBarList.Item("twrp", I).Value = RS!stockwrp.Value
+                SideBarList.Item("tdrp", I).Value = RS!stockdrp.Value
+                SideBarList.Item("tQty", I).Value = RS!stockqty.Value
+                RS.MoveNext()
+            Next I
+        End If
+        RS.Close()
+    End Sub
 End Class

@@ -105,7 +105,8 @@ Public Class VoucherAlter
             MsgBox("Not Found")
         End If
         OpenedRTransCode = ParaTransCode
-        IsOpenToAlter = True
+        ' Transcode 0 is a new voucher, so Load opens nothing.
+        IsOpenToAlter = ParaTransCode <> 0
 
     End Sub
 
@@ -116,8 +117,29 @@ Public Class VoucherAlter
     Private Sub payments_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         PayList.ClearFrom(vhtype)
         LoadDef()
-        OpenVoucherByID(OpenedRTransCode)
+        If IsOpenToAlter Then
+            OpenVoucherByID(OpenedRTransCode)
+        Else
+            ' A new voucher shows the next number of its series, which the trial check reads.
+            TxtVoucherNo2.Text = GetInvoiceNo(VoucherSeries())
+        End If
     End Sub
+
+    ''' <summary>
+    ''' The number series of this voucher kind, the same one SaveVoucher2 takes the number from.
+    ''' </summary>
+    Private Function VoucherSeries() As InvoiceTypeEnm
+        Select Case vhtype
+            Case VoucherType.PurchaseVoucher : Return InvoiceTypeEnm.PurchaseVoucher
+            Case VoucherType.PurchaseRetVoucher : Return InvoiceTypeEnm.PurchaseRetVoucher
+            Case VoucherType.SalesVoucher : Return InvoiceTypeEnm.salesVoucher
+            Case VoucherType.SalesReturnVoucher : Return InvoiceTypeEnm.salesRetVoucher
+            Case VoucherType.Payment : Return InvoiceTypeEnm.payment
+            Case VoucherType.Receipt : Return InvoiceTypeEnm.receipt
+            Case VoucherType.Contra : Return InvoiceTypeEnm.Counta
+            Case Else : Return InvoiceTypeEnm.Journal
+        End Select
+    End Function
 
     Sub LoadDef()
         IsOpenMode = False
@@ -130,7 +152,7 @@ Public Class VoucherAlter
         BtnClose2.Text = "Close"
 
         BtnSave2.Text = "Save"
-        SetStatus("Ready")
+        MainForm.SetStatusText("Ready")
         TxtDate2.Focus()
     End Sub
 
@@ -268,7 +290,7 @@ Public Class VoucherAlter
             End If
         Next
         rs.Close()
-        SetStatus("Saved Successfully the Voucher No: " & TxtVoucherNo2.Text.ToString)
+        MainForm.SetStatusText("Saved Successfully the Voucher No: " & TxtVoucherNo2.Text.ToString)
 
     End Sub
 
@@ -327,7 +349,7 @@ Public Class VoucherAlter
             BtnClose2.Text = "Cancel"
 
             BtnSave2.Text = "Alter"
-            SetStatus(VoucherName + " is in " + " Alter Mode ")
+            MainForm.SetStatusText(VoucherName + " is in " + " Alter Mode ")
             TxtCreditTotal.Text = FormatNumber(PayList.GetCreditTotal, , , , )
             txtDebitTotal.Text = FormatNumber(PayList.GetDebitTotal, , , , )
         End If

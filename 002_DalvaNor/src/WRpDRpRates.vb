@@ -59,13 +59,13 @@ Public Class WrpDRpRates
             If Not IsNumeric(e.FormattedValue.ToString) Then
                 e.Cancel = True
                 Beep()
-                SetStatus("The value must be a non-negative integer")
+                MainForm.SetStatusText("The value must be a non-negative integer")
                 StockList.Rows(e.RowIndex).ErrorText =
                     "the value must be a non-negative integer"
             ElseIf CDbl(e.FormattedValue.ToString) < 0 Then
                 e.Cancel = True
                 Beep()
-                SetStatus("The value must be a non-negative integer")
+                MainForm.SetStatusText("The value must be a non-negative integer")
                 StockList.Rows(e.RowIndex).ErrorText =
                     "the value must be a non-negative integer"
             End If

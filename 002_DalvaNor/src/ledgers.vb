@@ -56,7 +56,7 @@ Public Class ledgers
                     End If
                     ' The current balance is looked up by ledger name once for each row, so the
                     ' cost grows with the number of ledgers.
-                    .Item("tcurbal", rIndex).Value = GetCurrentBalanceValue(rstLedgers.Fields("sname").Value).ToString()
+                    .Item("tcurbal", rIndex).Value = GetCurrentBalance(rstLedgers.Fields("sname").Value).ToString()
                 End With
                 rstLedgers.MoveNext()
             Next
@@ -120,7 +120,7 @@ Public Class ledgers
 
     Private Sub btnPrint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrint.Click
         If LedgerList.SelectedRows.Count = 0 Then Exit Sub
-        Dim objLedgerBooks As New LedgerReportFrom(LedgerList.Item("tname", LedgerList.CurrentRow.Index).Value.ToString())
+        Dim objLedgerBooks As New AllLedgerReportForm(LedgerList.Item("tname", LedgerList.CurrentRow.Index).Value.ToString())
         My.Application.DoEvents()
         objLedgerBooks.SuspendLayout()
         ' The report opens as an MDI child of MainForm.
@@ -153,13 +153,13 @@ Public Class ledgers
     Private Sub btnReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReport.Click
         Me.Cursor = Cursors.WaitCursor
         My.Application.DoEvents()
-        ShowLedgerAccounts.SuspendLayout()
-        ShowLedgerAccounts.MdiParent = MainForm
-        ShowLedgerAccounts.Dock = DockStyle.Fill
-        ShowLedgerAccounts.Show()
-        ShowLedgerAccounts.WindowState = FormWindowState.Maximized
-        ShowLedgerAccounts.BringToFront()
-        ShowLedgerAccounts.ResumeLayout()
+        ShowLedgerTransactions.SuspendLayout()
+        ShowLedgerTransactions.MdiParent = MainForm
+        ShowLedgerTransactions.Dock = DockStyle.Fill
+        ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.WindowState = FormWindowState.Maximized
+        ShowLedgerTransactions.BringToFront()
+        ShowLedgerTransactions.ResumeLayout()
         Me.Cursor = Cursors.Arrow
     End Sub
 End Class
