@@ -1,4 +1,4 @@
-Imports System.Data.OleDb
+Imports OleDb
 Imports AdoDb
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
@@ -10,6 +10,19 @@ Public Class AllLedgerReportForm
     Private groupIsOpen As Boolean = False
     Dim IsLoading As Boolean = True
     Dim ShowbyGroup As Boolean = False
+    Dim OpenLedgerName As String = ""
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Opens on one ledger's book, as the Print button of the ledger list does.
+    ''' </summary>
+    Public Sub New(ByVal LedgerName As String)
+        InitializeComponent()
+        OpenLedgerName = LedgerName
+    End Sub
 
     Sub LoadLedgerReport(ByVal ledgername As String)
         ' IsLoading is True while Load fills the lists, so the txtView change fired by setting its
@@ -371,6 +384,10 @@ Public Class AllLedgerReportForm
         ' DropDownList.
         txtView.Text = "For Each Month"
         IsLoading = False
+        If OpenLedgerName.Length > 0 Then
+            TxtLedgerName.Text = OpenLedgerName
+            LoadLedgerReport(OpenLedgerName)
+        End If
     End Sub
 
     ''' <summary>

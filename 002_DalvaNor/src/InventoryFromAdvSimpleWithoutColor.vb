@@ -1,6 +1,6 @@
 Imports ADODB
 Imports System.Data.SqlClient
-Imports System.Data.OleDb
+Imports OleDb
 Imports DalvaNor.CommonControls
 Imports System.Drawing.Printing
 

@@ -1,6 +1,6 @@
 #Region "Imports"
 Imports ADODB
-Imports System.Data.OleDb
+Imports OleDb
 Imports System.Data.SqlClient
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.ReportSource

@@ -1,6 +1,6 @@
 Imports System.IO
 Imports System.Windows.Forms.Application
-Imports System.Data.OleDb
+Imports OleDb
 Public Class VatReports
     Dim oDocument As Object
 

@@ -1,10 +1,23 @@
 Imports ADODB
-Imports System.Data.OleDb
+Imports OleDb
 Imports CrystalDecisions.CrystalReports.Engine
 Imports CrystalDecisions.Shared
 Public Class ledgerAccountsbalance
     Dim CustSqlStr As String = ""
     Dim CrepGbal As New LedgerGroupBalanceSheetRep
+    Dim OpenGroupName As String = ""
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Opens on the Group Balance Sheet tab for one group; " Show All" takes every ledger.
+    ''' </summary>
+    Public Sub New(ByVal GroupName As String)
+        InitializeComponent()
+        OpenGroupName = GroupName
+    End Sub
     Public Sub LoadLedgerReport(ByVal ledgername As String)
         ' If the range is reversed, this swaps which picker each field points to, not the dates.
         ' The controls stay where they are on the form, so the later reads treat the earlier date
@@ -112,6 +125,12 @@ Public Class ledgerAccountsbalance
         TxtStartDate.Value = Today.Date.AddDays(-30).Date
         TxtStartDate.Enabled = True
         TxtEndDate.Enabled = True
+        txtGroupName.Items.Add(" Show All")
+        If OpenGroupName.Length > 0 Then
+            TabControl1.SelectedTab = TabPage2
+            txtGroupName.Text = OpenGroupName
+            LoadGroupReport(OpenGroupName)
+        End If
     End Sub
 
     Private Sub IsDateWiseOn_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles IsDateWiseOn.CheckedChanged
@@ -128,6 +147,8 @@ Public Class ledgerAccountsbalance
         Dim tsql As String = ""
         If UCase(groupname) = UCase("Cash Accounts") Then
             tsql = "select * from ledgerbook where ledgername='Cash'"
+        ElseIf groupname = " Show All" Then
+            tsql = "select * from ledgerbook"
         Else
             tsql = "select * from ledgerbook where ledgername in (select distinct sname from ledgerdbf where ledgertype=?) "
         End If
@@ -145,7 +166,7 @@ Public Class ledgerAccountsbalance
 
         Dim ccon As New OleDbConnection(DbfConnString)
         Dim ctadap As New OleDbDataAdapter(tsql, ccon)
-        If UCase(groupname) <> UCase("Cash Accounts") Then
+        If UCase(groupname) <> UCase("Cash Accounts") And groupname <> " Show All" Then
             ctadap.SelectCommand.Parameters.AddWithValue("ledgertype", groupname)
         End If
         ctadap.Fill(dset, "LEDGERBOOK")
