@@ -590,4 +590,8 @@ Public Class Company
         End If
 
     End Sub
+
+    Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton1.Click
+        Me.Dispose()
+    End Sub
 End Class

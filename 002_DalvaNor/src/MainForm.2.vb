@@ -5,7 +5,7 @@ Partial Public Class MainForm
     ''' Opens the debit note voucher. A new form is made only if none is open; an open one keeps its
     ''' entries and is brought forward.
     ''' </summary>
-    Private Sub PurchaseReturnVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseReturnVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseReturnVoucherToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         ' DoEvents lets the wait cursor be drawn before the form is built. It also runs other
         ' pending messages, so a queued menu click can be handled before this method goes on.
@@ -14,7 +14,7 @@ Partial Public Class MainForm
         ' Closing a form shown with Show disposes it, so a closed window fails this test and a
         ' fresh one is created.
         If PurchaseReturnVoucherEntry Is Nothing OrElse PurchaseReturnVoucherEntry.IsDisposed Then
-            PurchaseReturnVoucherEntry = New VoucherEntry("Debit Note")
+            PurchaseReturnVoucherEntry = New VoucherAlter("Debit Note", 0)
             PurchaseReturnVoucherEntry.MdiParent = Me
             PurchaseReturnVoucherEntry.BringToFront()
             PurchaseReturnVoucherEntry.Dock = DockStyle.Fill
@@ -36,12 +36,12 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub SalesReturnVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesReturnVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesReturnVoucherToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
         If SalesReturnVoucherEntry Is Nothing OrElse SalesReturnVoucherEntry.IsDisposed Then
-            SalesReturnVoucherEntry = New VoucherEntry("Credit Note")
+            SalesReturnVoucherEntry = New VoucherAlter("Credit Note", 0)
             SalesReturnVoucherEntry.MdiParent = Me
             SalesReturnVoucherEntry.BringToFront()
             SalesReturnVoucherEntry.Dock = DockStyle.Fill
@@ -60,31 +60,31 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' No form is created here. Whatever ShowLedgerAccounts refers to is shown, so repeated clicks
+    ''' No form is created here. Whatever ShowLedgerTransactions refers to is shown, so repeated clicks
     ''' bring that same window forward instead of opening a copy.
     ''' </summary>
-    Private Sub LedgerAccountsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LedgerAccountsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerAccountsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ' Layout is suspended so the Dock and WindowState changes are laid out once, on
         ' ResumeLayout.
-        ShowLedgerAccounts.SuspendLayout()
+        ShowLedgerTransactions.SuspendLayout()
 
-        ShowLedgerAccounts.MdiParent = Me
-        ShowLedgerAccounts.Dock = DockStyle.Fill
-        ShowLedgerAccounts.Show()
-        ShowLedgerAccounts.WindowState = FormWindowState.Maximized
-        ShowLedgerAccounts.BringToFront()
-        ShowLedgerAccounts.ResumeLayout()
+        ShowLedgerTransactions.MdiParent = Me
+        ShowLedgerTransactions.Dock = DockStyle.Fill
+        ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.WindowState = FormWindowState.Maximized
+        ShowLedgerTransactions.BringToFront()
+        ShowLedgerTransactions.ResumeLayout()
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub BalanceSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BalanceSheetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BalanceSheetToolStripMenuItem.Click, AccountBalanceSheetToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
-        ' A new BalanceSheet is made on every click, so each click opens another window. The
+        ' A new ledgerAccountsbalance is made on every click, so each click opens another window. The
         ' argument, leading space included, is passed exactly as written.
-        Dim bsheet As New BalanceSheet(" Show All")
+        Dim bsheet As New ledgerAccountsbalance(" Show All")
         bsheet.SuspendLayout()
 
         bsheet.MdiParent = Me
@@ -96,11 +96,11 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub DayBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DayBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DayBookToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
-        Dim bsheet As New daybook("Day Book")
+        Dim bsheet As New CustomerReport("Day Book")
         ' The day book is shown before MdiParent is set. SuspendLayout therefore covers only the
         ' later steps, and the second Show comes after the MDI setup.
         bsheet.Show()
@@ -114,13 +114,13 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub CashBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CashBookToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CashBookToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
-        ' This uses the same daybook class as the day book. Only the constructor argument differs:
+        ' This uses the same CustomerReport class as the day book. Only the constructor argument differs:
         ' DefCashAccount instead of a fixed caption.
-        Dim bsheet As New daybook(DefCashAccount)
+        Dim bsheet As New CustomerReport(DefCashAccount)
         bsheet.Show()
         bsheet.SuspendLayout()
         bsheet.MdiParent = Me
@@ -132,7 +132,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub MaintainGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub MaintainGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MaintainGroupsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         groups.SuspendLayout()
@@ -146,7 +146,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub LedgerReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LedgerReportsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LedgerReportsToolStripMenuItem.Click, LedgersReportsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         AllLedgerReportForm.SuspendLayout()
@@ -160,7 +160,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ShowTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowTransactionsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
@@ -174,14 +174,14 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExitToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitToolStripMenuItem1.Click, ExitToolStripMenuItem.Click
         ' Dispose is used rather than Close, so the main form goes away without raising
         ' FormClosing or FormClosed. Handlers on those events, including any that would cancel, do
         ' not run. Disposing the form also disposes the MDI child windows inside it.
         Dispose()
     End Sub
 
-    Private Sub VATClassToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub VATClassToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles VATClassToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         VATAdvanced.SuspendLayout()
@@ -195,20 +195,20 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SoftwareSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SoftwareSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SoftwareSettingsToolStripMenuItem.Click
         ' SoftwareSettings, PrintingSettings and UserSettings show this same locked message,
         ' trailing spaces included; change all three together. Nothing is opened.
         MsgBox("This is Trail Period, It is Locked          ", MsgBoxStyle.Critical)
     End Sub
 
-    Private Sub JournalVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub JournalVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles JournalVoucherToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
         ' The journal voucher follows the same single-window rule as the return vouchers, keyed by
         ' its own Shared field.
         If JournalVoucherEntry Is Nothing OrElse JournalVoucherEntry.IsDisposed Then
-            JournalVoucherEntry = New VoucherEntry("Journal")
+            JournalVoucherEntry = New VoucherAlter("Journal", 0)
             JournalVoucherEntry.MdiParent = Me
             JournalVoucherEntry.BringToFront()
             JournalVoucherEntry.Dock = DockStyle.Fill
@@ -226,7 +226,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub StockEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockEntryToolStripMenuItem.Click
 
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
@@ -258,7 +258,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub StockGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StockGroupsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StockGroupsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         StockGroups.SuspendLayout()
@@ -272,7 +272,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ShowStockListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowStockListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowStockListToolStripMenuItem.Click
         ' This is the same company-type split as the stock entry handler. The cursor is set inside
         ' each branch, so both branches must reset it.
         If mainModule.CompanyType = mainModule.CompanyTypeStruct.Simple Or mainModule.CompanyType = mainModule.CompanyTypeStruct.Simplewithvat Then
@@ -303,7 +303,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub EntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub EntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EntryToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -327,13 +327,13 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub PurchaseReturnsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseReturnsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseReturnsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
         If PurchRetInventoryVoucher Is Nothing OrElse PurchRetInventoryVoucher.IsDisposed Then
             ' Purchase returns use "Debit Note" and sales returns use "Credit Note". These are the
-            ' same strings the accounting return vouchers pass to VoucherEntry.
+            ' same strings the accounting return vouchers pass to VoucherAlter.
             PurchRetInventoryVoucher = New InventoryEntryForm("Debit Note", 0)
             PurchRetInventoryVoucher.MdiParent = Me
             PurchRetInventoryVoucher.BringToFront()
@@ -352,7 +352,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SalesEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesEntryToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -377,7 +377,7 @@ Partial Public Class MainForm
     End Sub
 
    
-    Private Sub SalesReturnEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesReturnEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesReturnEntryToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -399,11 +399,11 @@ Partial Public Class MainForm
 
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub PrintingSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PrintingSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintingSettingsToolStripMenuItem.Click
         MsgBox("This is Trail Period, It is Locked          ", MsgBoxStyle.Critical)
     End Sub
 
-    Private Sub CustomerPriceListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CustomerPriceListToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CustomerPriceListToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         CustomerPriceList.SuspendLayout()
@@ -417,7 +417,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub NewEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewEntryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewEntryToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         NewTrasaction.SuspendLayout()
@@ -431,7 +431,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub AccountsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AccountsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AccountsToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         TransactionAccounts.SuspendLayout()
@@ -444,7 +444,7 @@ Partial Public Class MainForm
         TransactionAccounts.ResumeLayout()
         Me.Cursor = Cursors.Arrow
     End Sub
-    Private Sub ExpensesItemsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExpensesItemsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExpensesItemsToolStripMenuItem.Click
         Application.DoEvents()
 
         ' ShowDialog is modal, so it blocks input to this window until TransportItems closes.
@@ -453,7 +453,7 @@ Partial Public Class MainForm
         TransportItems.ShowDialog()
     End Sub
 
-    Private Sub ReportsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportsToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         TransportReportForm.SuspendLayout()
@@ -467,7 +467,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub DocumnetReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DocumnetReportToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DocumnetReportToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         DocumentReports.SuspendLayout()
@@ -481,7 +481,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SalesRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesRegisterToolStripMenuItem.Click, SalesRegisterToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -508,7 +508,7 @@ Partial Public Class MainForm
     ''' <summary>
     ''' This handler opens the sales returns register ("salesreturns"), not the sales register.
     ''' </summary>
-    Private Sub ShowSalesRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowSalesRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowSalesRegisterToolStripMenuItem.Click, SalesReturnRegisterToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -530,7 +530,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub PurchaseRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseRegisterToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseRegisterToolStripMenuItem.Click, PurchaseRegisterToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -556,7 +556,7 @@ Partial Public Class MainForm
     ''' This handler opens the purchase returns register ("purchasereturns"). The plain purchase
     ''' register is opened by PurchaseRegisterToolStripMenuItem_Click.
     ''' </summary>
-    Private Sub PurchaseRegisterToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseRegisterToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseRegisterToolStripMenuItem2.Click, PurchaseReturnRegisterToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
 
@@ -581,7 +581,7 @@ Partial Public Class MainForm
     Private Sub OptionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
     End Sub
-    Private Sub UserSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserSettingsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserSettingsToolStripMenuItem.Click
         MsgBox("This is Trail Period, It is Locked          ", MsgBoxStyle.Critical)
     End Sub
 End Class

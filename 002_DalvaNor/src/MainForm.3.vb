@@ -1,7 +1,7 @@
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub ShowInvoicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowInvoicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowInvoicesToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         ' Lets the wait cursor paint before the child form is built, which can take a moment.
         Application.DoEvents()
@@ -11,7 +11,7 @@ Partial Public Class MainForm
         ' fresh window. Otherwise the open one is only brought forward and keeps its current
         ' window state.
         If PurchaseInvoiceShows Is Nothing OrElse PurchaseInvoiceShows.IsDisposed Then
-            PurchaseInvoiceShows = New ShowInvoices("Purchase")
+            PurchaseInvoiceShows = New OpenInvoice("Purchase")
             PurchaseInvoiceShows.MdiParent = Me
             PurchaseInvoiceShows.BringToFront()
             PurchaseInvoiceShows.Dock = DockStyle.Fill
@@ -29,11 +29,11 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub ShowReturnInvoicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowReturnInvoicesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowReturnInvoicesToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If PurchaseRetInvoiceShows Is Nothing OrElse PurchaseRetInvoiceShows.IsDisposed Then
-            PurchaseRetInvoiceShows = New ShowInvoices("Debit Note")
+            PurchaseRetInvoiceShows = New OpenInvoice("Debit Note")
             PurchaseRetInvoiceShows.MdiParent = Me
             PurchaseRetInvoiceShows.BringToFront()
             PurchaseRetInvoiceShows.Dock = DockStyle.Fill
@@ -48,11 +48,11 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ShowInvoicesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowInvoicesToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowInvoicesToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If SalesInvoiceShows Is Nothing OrElse SalesInvoiceShows.IsDisposed Then
-            SalesInvoiceShows = New ShowInvoices("Sales")
+            SalesInvoiceShows = New OpenInvoice("Sales")
             SalesInvoiceShows.MdiParent = Me
             SalesInvoiceShows.BringToFront()
             SalesInvoiceShows.Dock = DockStyle.Fill
@@ -67,11 +67,11 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ShowReturnInvoiceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowReturnInvoiceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowReturnInvoiceToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If SalesRetInvoiceShows Is Nothing OrElse SalesRetInvoiceShows.IsDisposed Then
-            SalesRetInvoiceShows = New ShowInvoices("Credit Note")
+            SalesRetInvoiceShows = New OpenInvoice("Credit Note")
             SalesRetInvoiceShows.MdiParent = Me
             SalesRetInvoiceShows.BringToFront()
             SalesRetInvoiceShows.Dock = DockStyle.Fill
@@ -86,7 +86,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ProductionToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ProductionToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ProductionToolStripMenuItem1.Click
         ' Simple and Simplewithvat companies get the plain production screen, and every other
         ' company type gets ProductionAdv. The plain Or evaluates both comparisons, which is
         ' harmless here.
@@ -130,7 +130,7 @@ Partial Public Class MainForm
     ''' All four ledger menu items drive the same ShowLedgerTransactions instance. Opening one
     ''' overwrites the voucher filter left by another.
     ''' </summary>
-    Private Sub SalesTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesTransactionsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
@@ -147,7 +147,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub PurchaseTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseTransactionsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
@@ -163,7 +163,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub PaymentTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PaymentTransactionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PaymentTransactionsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
 
         Application.DoEvents()
@@ -179,7 +179,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ReceipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReceipToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReceipToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
@@ -196,7 +196,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub NewEmployeeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub NewEmployeeToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewEmployeeToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         Employeee.SuspendLayout()
@@ -209,16 +209,11 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ManageStocksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ManageStocksToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ManageStocksToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
-        stockmanage.SuspendLayout()
-        stockmanage.MdiParent = Me
-        stockmanage.Dock = DockStyle.Fill
-        stockmanage.Show()
-        stockmanage.WindowState = FormWindowState.Maximized
-        stockmanage.BringToFront()
-        stockmanage.ResumeLayout()
+        ' Stocks are managed in the stock list of the company's type.
+        ShowStockListToolStripMenuItem_Click(sender, e)
         Me.Cursor = Cursors.Arrow
     End Sub
 
@@ -247,7 +242,7 @@ Partial Public Class MainForm
     ''' Items are matched to windows by caption, ignoring case, because the list holds only text and
     ''' no form reference. Every window sharing that caption is brought forward.
     ''' </summary>
-    Private Sub OpenedFormList_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs)
+    Private Sub OpenedFormList_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles OpenedFormList.DropDownItemClicked
         Try
             ' The main form is skipped because it hosts the children. Errors are swallowed,
             ' including OpenForms changing while it is enumerated, so a failed click does nothing.
@@ -263,7 +258,7 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub OpenedFormList_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OpenedFormList_DropDownOpening(ByVal sender As Object, ByVal e As System.EventArgs) Handles OpenedFormList.DropDownOpening
         ' The list is rebuilt on every opening so it reflects windows opened or closed since the
         ' last time.
         OpenedFormList.DropDownItems.Clear()
@@ -278,16 +273,16 @@ Partial Public Class MainForm
         End Try
     End Sub
 
-    Private Sub ExecuteSQLQueryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ExecuteSQLQueryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExecuteSQLQueryToolStripMenuItem.Click
         ' This item only shows a message; no SQL is run.
         MsgBox("This is Trail Period, It is Locked          ", MsgBoxStyle.Critical)
     End Sub
 
-    Private Sub PurchaseVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseVoucherToolStripMenuItem1.Click, PurchaseVoucherToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If purchaseVoucherEntry Is Nothing OrElse purchaseVoucherEntry.IsDisposed Then
-            purchaseVoucherEntry = New VoucherEntry("Purchase Voucher")
+            purchaseVoucherEntry = New VoucherAlter("Purchase Voucher", 0)
             purchaseVoucherEntry.MdiParent = Me
             purchaseVoucherEntry.BringToFront()
             purchaseVoucherEntry.Dock = DockStyle.Fill
@@ -303,11 +298,11 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub PurchaseReturnVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PurchaseReturnVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PurchaseReturnVoucherToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If PurchaseReturnVoucherEntry Is Nothing OrElse PurchaseReturnVoucherEntry.IsDisposed Then
-            PurchaseReturnVoucherEntry = New VoucherEntry("Debit Note")
+            PurchaseReturnVoucherEntry = New VoucherAlter("Debit Note", 0)
             PurchaseReturnVoucherEntry.MdiParent = Me
             PurchaseReturnVoucherEntry.BringToFront()
             PurchaseReturnVoucherEntry.Dock = DockStyle.Fill
@@ -323,11 +318,11 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub SalesVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesVoucherToolStripMenuItem1.Click, SalesVoucherToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If SalesVoucherEntry Is Nothing OrElse SalesVoucherEntry.IsDisposed Then
-            SalesVoucherEntry = New VoucherEntry("Sales Voucher")
+            SalesVoucherEntry = New VoucherAlter("Sales Voucher", 0)
             SalesVoucherEntry.MdiParent = Me
             SalesVoucherEntry.BringToFront()
             SalesVoucherEntry.Dock = DockStyle.Fill
@@ -342,11 +337,11 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub SalesReturnVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SalesReturnVoucherToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SalesReturnVoucherToolStripMenuItem1.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         If SalesReturnVoucherEntry Is Nothing OrElse SalesReturnVoucherEntry.IsDisposed Then
-            SalesReturnVoucherEntry = New VoucherEntry("Credit Note")
+            SalesReturnVoucherEntry = New VoucherAlter("Credit Note", 0)
             SalesReturnVoucherEntry.MdiParent = Me
             SalesReturnVoucherEntry.BringToFront()
             SalesReturnVoucherEntry.Dock = DockStyle.Fill
@@ -362,7 +357,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ProductionBalanceSheet.SuspendLayout()
@@ -375,7 +370,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub ReportsToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ReportsToolStripMenuItem2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReportsToolStripMenuItem2.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ProductionInvoiceReport.SuspendLayout()
@@ -389,7 +384,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub PaySalaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub PaySalaryToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PaySalaryToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         PaySalary.SuspendLayout()
@@ -403,7 +398,7 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
-    Private Sub AutoBackupToolStripMenuItem_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AutoBackupToolStripMenuItem_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoBackupToolStripMenuItem.CheckStateChanged
         Try
             Dim rsdefault As New ADODB.Recordset
             ' Only the first Company row is written, because the setting is stored once per
@@ -438,12 +433,12 @@ Partial Public Class MainForm
     ''' Backup and repair open as modal dialogs, so the main window and its children are blocked
     ''' until the dialog closes.
     ''' </summary>
-    Private Sub BackupDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BackupDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BackupDatabaseToolStripMenuItem.Click
         Application.DoEvents()
         Backup.ShowDialog()
     End Sub
 
-    Private Sub CompactRepairDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CompactRepairDatabaseToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompactRepairDatabaseToolStripMenuItem.Click
         Application.DoEvents()
         RepairDatabase.ShowDialog()
     End Sub

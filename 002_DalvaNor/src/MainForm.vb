@@ -188,23 +188,23 @@ Partial Public Class MainForm
 
     ' Declare open form instances here
 
-    Public Shared purchaseVoucherEntry As VoucherEntry
+    Public Shared purchaseVoucherEntry As VoucherAlter
     ''' <summary>
     ''' These Shared fields belong to the class, not to a MainForm instance. There is one slot per
     ''' entry window for the whole program, reachable from any form as MainForm followed by the
     ''' field name, and each stays Nothing until something assigns it. All eight, with
-    ''' purchaseVoucherEntry above, hold the same VoucherEntry type, so only the field used tells a
+    ''' purchaseVoucherEntry above, hold the same VoucherAlter type, so only the field used tells a
     ''' purchase entry from a sales, payment, receipt, journal or contra one. A reference kept here
     ''' outlives its window: once a form opened with Show is closed it is disposed, the field still
     ''' points at it, and its IsDisposed property then returns True.
     ''' </summary>
-    Public Shared PurchaseReturnVoucherEntry As VoucherEntry
-    Public Shared SalesVoucherEntry As VoucherEntry
-    Public Shared SalesReturnVoucherEntry As VoucherEntry
-    Public Shared PaymentVoucherEntry As VoucherEntry
-    Public Shared ReceiptVoucherEntry As VoucherEntry
-    Public Shared JournalVoucherEntry As VoucherEntry
-    Public Shared ContraVoucherEntry As VoucherEntry
+    Public Shared PurchaseReturnVoucherEntry As VoucherAlter
+    Public Shared SalesVoucherEntry As VoucherAlter
+    Public Shared SalesReturnVoucherEntry As VoucherAlter
+    Public Shared PaymentVoucherEntry As VoucherAlter
+    Public Shared ReceiptVoucherEntry As VoucherAlter
+    Public Shared JournalVoucherEntry As VoucherAlter
+    Public Shared ContraVoucherEntry As VoucherAlter
 
     ''' <summary>
     ''' Registers, invoice lists and inventory entry forms follow the same pattern, with four slots
@@ -216,10 +216,10 @@ Partial Public Class MainForm
     Public Shared SalesRetRegister As Register
     Public Shared PurchaseRegister As Register
     Public Shared PurchaseRetRegister As Register
-    Public Shared SalesInvoiceShows As ShowInvoices
-    Public Shared SalesRetInvoiceShows As ShowInvoices
-    Public Shared PurchaseInvoiceShows As ShowInvoices
-    Public Shared PurchaseRetInvoiceShows As ShowInvoices
+    Public Shared SalesInvoiceShows As OpenInvoice
+    Public Shared SalesRetInvoiceShows As OpenInvoice
+    Public Shared PurchaseInvoiceShows As OpenInvoice
+    Public Shared PurchaseRetInvoiceShows As OpenInvoice
     Public Shared SalesInventoryVoucher As InventoryEntryForm
     Public Shared SalesRetInventoryVoucher As InventoryEntryForm
     Public Shared PurchInventoryVoucher As InventoryEntryForm

@@ -71,8 +71,9 @@ Public Class stockshow0
         TxtFilterVAT.Items.Add("*All")
         ' Index 0 is "Between", and selecting it makes the second quantity box visible.
         TxtCondition.SelectedIndex = 0
-        TxtFilterGroup.Text = "*All"
+        ' The VAT filter is set first: choosing the group reloads the list, which reads it.
         TxtFilterVAT.Text = "*All"
+        TxtFilterGroup.Text = "*All"
         LoadStocks()
     End Sub
 
