@@ -263,18 +263,18 @@ Public Class Register
         MsVatTotals.Width = WdTotals + (MsVatTotals.ColumnCount * 3)
     End Sub
 
-    Private Sub MS_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs)
+    Private Sub MS_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles MS.ColumnWidthChanged
         Dim WdTotals As Integer = 0
         Dim i As Integer
         On Error Resume Next
         For i = 1 To MsTotals.ColumnCount
-            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MsVat.Columns(Me.MS.ColumnCount - i).Width
+            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MS.Columns(Me.MS.ColumnCount - i).Width
             WdTotals = WdTotals + MsTotals.Columns(MsTotals.ColumnCount - i).Width
         Next
         MsTotals.Width = WdTotals + (MsTotals.ColumnCount)
     End Sub
 
-    Private Sub MsVat_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs)
+    Private Sub MsVat_ColumnWidthChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewColumnEventArgs) Handles MsVat.ColumnWidthChanged
         Dim WdTotals As Integer = 0
         Dim i As Integer
         On Error Resume Next

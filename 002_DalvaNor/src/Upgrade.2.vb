@@ -1,7 +1,7 @@
 Partial Public Class Upgrade
     Inherits System.Windows.Forms.Form
 
-    Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton1.Click
         Dim vatValue As String
         vatValue = InputBox("Enter the Tax Value (Ex: 5, 14.5) ", "0")
         ' Anything not numeric, including a cancelled dialog, ends with a message and leaves the
@@ -30,7 +30,7 @@ Partial Public Class Upgrade
         End If
     End Sub
 
-    Private Sub UserButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton5.Click
         Dim cnt As Integer
         ' Column 0 is used as the tick column: 1 ticks a row and 0 clears it. An empty grid gives
         ' an upper bound of -1, so the loop does nothing.
@@ -39,18 +39,18 @@ Partial Public Class Upgrade
         Next
     End Sub
 
-    Private Sub UserButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton6.Click
         Dim cnt As Integer
         For cnt = 0 To ledgerzerolists.RowCount - 1 Step +1
             ledgerzerolists(0, cnt).Value = 0
         Next
     End Sub
 
-    Private Sub ledgerlists_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs)
+    Private Sub ledgerlists_DataError(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewDataErrorEventArgs) Handles ledgerlists.DataError
 
     End Sub
 
-    Private Sub UserButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton9.Click
         Dim cnt As Integer
         For cnt = 0 To Me.TxtExpenseList.Rows.Count - 1 Step 1
             TxtExpenseList(0, cnt).Value = 1
@@ -58,7 +58,7 @@ Partial Public Class Upgrade
 
     End Sub
 
-    Private Sub UserButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton10.Click
         Dim cnt As Integer
         For cnt = 0 To Me.TxtExpenseList.Rows.Count - 1 Step 1
             TxtExpenseList(0, cnt).Value = 0
@@ -66,7 +66,7 @@ Partial Public Class Upgrade
 
     End Sub
 
-    Private Sub UserButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton8.Click
         Dim cnt As Integer
         For cnt = 0 To Me.txtIncomesLists.Rows.Count - 1 Step 1
             txtIncomesLists(0, cnt).Value = 1
@@ -74,7 +74,7 @@ Partial Public Class Upgrade
 
     End Sub
 
-    Private Sub UserButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton7.Click
         Dim cnt As Integer
         For cnt = 0 To Me.txtIncomesLists.Rows.Count - 1 Step 1
             txtIncomesLists(0, cnt).Value = 0
@@ -82,7 +82,7 @@ Partial Public Class Upgrade
 
     End Sub
 
-    Private Sub UserButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton14.Click
         Dim cnt As Integer
         For cnt = 0 To Me.TxtOtherLedgersZero.Rows.Count - 1 Step 1
             TxtOtherLedgersZero(0, cnt).Value = 1
@@ -90,7 +90,7 @@ Partial Public Class Upgrade
 
     End Sub
 
-    Private Sub UserButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton13.Click
         Dim cnt As Integer
         For cnt = 0 To Me.TxtOtherLedgersZero.Rows.Count - 1 Step 1
             TxtOtherLedgersZero(0, cnt).Value = 0

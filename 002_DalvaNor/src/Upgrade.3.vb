@@ -7,7 +7,7 @@ Partial Public Class Upgrade
     ''' Copies ledgers, stock groups and stock items from the older Jet database into the current
     ''' one. The passcode and a Yes answer are both required before anything is written.
     ''' </summary>
-    Private Sub UserButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton3.Click
         Timer1.Enabled = True
         ' The passcode must match exactly. Any other input returns before the old database is
         ' opened.

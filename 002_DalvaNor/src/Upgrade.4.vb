@@ -78,7 +78,7 @@ Partial Public Class Upgrade
         End If
     End Function
 
-    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Timer1_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer1.Tick
         ' Static keeps the flag between ticks. Each tick swaps the label between 16pt red and 12pt
         ' green, and the first tick shows red.
         Static bCount As Boolean = True

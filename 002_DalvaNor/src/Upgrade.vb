@@ -1,7 +1,7 @@
 Partial Public Class Upgrade
     Inherits System.Windows.Forms.Form
 
-    Dim OldConn As ADODB.Connection
+    Dim OldConn As New ADODB.Connection
     Friend WithEvents TxtPath As UserLabel.UserLabel
     Friend WithEvents TxtVats As System.Windows.Forms.ListBox
     Friend WithEvents TxtNetProfit As UserNumericTextBox.UserNumericTextBox
@@ -24,7 +24,7 @@ Partial Public Class Upgrade
     ''' Reads the old database at TxtPath.Text and fills the totals, VAT rates, ledger balances and
     ''' stock lists shown on the tabs.
     ''' </summary>
-    Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub BtnProcess_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnProcess.Click
         ' The Jet 4.0 OLE DB provider is available only to 32-bit processes.
         OldConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TxtPath.Text & ";Jet OLEDB:Database Password=YOUR_DB_PASSWORD"
         OldConn.Open()
@@ -336,7 +336,7 @@ Partial Public Class Upgrade
         OldConn.Close()
     End Sub
 
-    Private Sub UserButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub UserButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
         If TxtVats.SelectedItems.Count > 0 Then
             If MsgBox("Do you want to delete ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 ' Only the item at SelectedIndex is removed, even when several are selected.
