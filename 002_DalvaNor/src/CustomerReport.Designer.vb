@@ -517,14 +517,14 @@ Partial Class CustomerReport
         'tTranscode
         '
         Me.tTranscode.HeaderText = "Transcode"
-        Me.tTranscode.Name = "tTranscode"
+        Me.tTranscode.Name = "ttranscode"
         Me.tTranscode.ReadOnly = True
         Me.tTranscode.Visible = False
         '
         'tBillNo
         '
         Me.tBillNo.HeaderText = "Invoice No"
-        Me.tBillNo.Name = "tBillNo"
+        Me.tBillNo.Name = "tbillno"
         Me.tBillNo.ReadOnly = True
         Me.tBillNo.Width = 80
         '
@@ -534,7 +534,7 @@ Partial Class CustomerReport
         DataGridViewCellStyle5.NullValue = Nothing
         Me.TDATE.DefaultCellStyle = DataGridViewCellStyle5
         Me.TDATE.HeaderText = "Date"
-        Me.TDATE.Name = "TDATE"
+        Me.TDATE.Name = "tdate"
         Me.TDATE.ReadOnly = True
         '
         'tAmt
@@ -544,7 +544,7 @@ Partial Class CustomerReport
         DataGridViewCellStyle6.NullValue = Nothing
         Me.tAmt.DefaultCellStyle = DataGridViewCellStyle6
         Me.tAmt.HeaderText = "Amount"
-        Me.tAmt.Name = "tAmt"
+        Me.tAmt.Name = "tamt"
         Me.tAmt.ReadOnly = True
         '
         'ttype

@@ -344,7 +344,7 @@ Partial Class EmployeeReport
         'tTranscode
         '
         Me.tTranscode.HeaderText = "Transcode"
-        Me.tTranscode.Name = "tTranscode"
+        Me.tTranscode.Name = "ttranscode"
         Me.tTranscode.Visible = False
         '
         'tPayDate
@@ -353,7 +353,7 @@ Partial Class EmployeeReport
         DataGridViewCellStyle1.NullValue = Nothing
         Me.tPayDate.DefaultCellStyle = DataGridViewCellStyle1
         Me.tPayDate.HeaderText = "Pay Date"
-        Me.tPayDate.Name = "tPayDate"
+        Me.tPayDate.Name = "Tpaydate"
         '
         'tsdate
         '

@@ -1384,7 +1384,7 @@ Partial Class InventoryFormAdvSimple
         Me.tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.tSno.FillWeight = 54.70953!
         Me.tSno.HeaderText = "SNo"
-        Me.tSno.Name = "tSno"
+        Me.tSno.Name = "tsno"
         Me.tSno.Width = 50
         '
         'titemcode
@@ -1426,7 +1426,7 @@ Partial Class InventoryFormAdvSimple
         Me.tQty.DefaultCellStyle = DataGridViewCellStyle17
         Me.tQty.FillWeight = 54.70953!
         Me.tQty.HeaderText = "Qty"
-        Me.tQty.Name = "tQty"
+        Me.tQty.Name = "tqty"
         Me.tQty.Width = 80
         '
         'trate
@@ -1477,7 +1477,7 @@ Partial Class InventoryFormAdvSimple
         Me.tTax.DefaultCellStyle = DataGridViewCellStyle20
         Me.tTax.FillWeight = 54.70953!
         Me.tTax.HeaderText = "TAX"
-        Me.tTax.Name = "tTax"
+        Me.tTax.Name = "ttax"
         Me.tTax.Width = 80
         '
         'tnetrate
@@ -1519,7 +1519,7 @@ Partial Class InventoryFormAdvSimple
         'tID
         '
         Me.tID.HeaderText = "ID"
-        Me.tID.Name = "tID"
+        Me.tID.Name = "tid"
         Me.tID.Visible = False
         '
         'TxtRefID

@@ -470,7 +470,7 @@ Partial Class InventoryFormAdvVAT
         Me.tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.tSno.FillWeight = 54.70953!
         Me.tSno.HeaderText = "SNo"
-        Me.tSno.Name = "tSno"
+        Me.tSno.Name = "tsno"
         Me.tSno.Width = 50
         '
         'titemcode
@@ -512,7 +512,7 @@ Partial Class InventoryFormAdvVAT
         Me.tQty.DefaultCellStyle = DataGridViewCellStyle2
         Me.tQty.FillWeight = 54.70953!
         Me.tQty.HeaderText = "Qty"
-        Me.tQty.Name = "tQty"
+        Me.tQty.Name = "tqty"
         Me.tQty.Width = 80
         '
         'trate
@@ -561,7 +561,7 @@ Partial Class InventoryFormAdvVAT
         Me.tTax.DefaultCellStyle = DataGridViewCellStyle5
         Me.tTax.FillWeight = 54.70953!
         Me.tTax.HeaderText = "TAX"
-        Me.tTax.Name = "tTax"
+        Me.tTax.Name = "ttax"
         Me.tTax.Width = 80
         '
         'tnetrate
@@ -603,7 +603,7 @@ Partial Class InventoryFormAdvVAT
         'tID
         '
         Me.tID.HeaderText = "ID"
-        Me.tID.Name = "tID"
+        Me.tID.Name = "tid"
         Me.tID.Visible = False
         '
         'stname

@@ -534,7 +534,7 @@ Partial Class InventoryFromAdvSimpleWithoutColor
         Me.tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.tSno.FillWeight = 54.70953!
         Me.tSno.HeaderText = "SNo"
-        Me.tSno.Name = "tSno"
+        Me.tSno.Name = "tsno"
         Me.tSno.Width = 50
         '
         'titemcode
@@ -577,7 +577,7 @@ Partial Class InventoryFromAdvSimpleWithoutColor
         Me.tQty.DefaultCellStyle = DataGridViewCellStyle2
         Me.tQty.FillWeight = 54.70953!
         Me.tQty.HeaderText = "Qty"
-        Me.tQty.Name = "tQty"
+        Me.tQty.Name = "tqty"
         Me.tQty.Width = 80
         '
         'trate
@@ -628,7 +628,7 @@ Partial Class InventoryFromAdvSimpleWithoutColor
         Me.tTax.DefaultCellStyle = DataGridViewCellStyle5
         Me.tTax.FillWeight = 54.70953!
         Me.tTax.HeaderText = "TAX"
-        Me.tTax.Name = "tTax"
+        Me.tTax.Name = "ttax"
         Me.tTax.Width = 80
         '
         'tnetrate
@@ -670,7 +670,7 @@ Partial Class InventoryFromAdvSimpleWithoutColor
         'tID
         '
         Me.tID.HeaderText = "ID"
-        Me.tID.Name = "tID"
+        Me.tID.Name = "tid"
         Me.tID.Visible = False
         '
         'TxtStockColor

@@ -695,7 +695,7 @@ Partial Class PaySalary
         'tTranscode
         '
         Me.tTranscode.HeaderText = "Transcode"
-        Me.tTranscode.Name = "tTranscode"
+        Me.tTranscode.Name = "ttranscode"
         Me.tTranscode.Visible = False
         '
         'tPayDate
@@ -704,7 +704,7 @@ Partial Class PaySalary
         DataGridViewCellStyle1.NullValue = Nothing
         Me.tPayDate.DefaultCellStyle = DataGridViewCellStyle1
         Me.tPayDate.HeaderText = "Pay Date"
-        Me.tPayDate.Name = "tPayDate"
+        Me.tPayDate.Name = "Tpaydate"
         '
         'tsdate
         '

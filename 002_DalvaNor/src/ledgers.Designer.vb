@@ -144,7 +144,7 @@ Partial Class ledgers
         '
         Me.Tsno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.Tsno.HeaderText = "S.No"
-        Me.Tsno.Name = "Tsno"
+        Me.Tsno.Name = "tsno"
         Me.Tsno.ReadOnly = True
         Me.Tsno.Width = 50
         '
@@ -152,20 +152,20 @@ Partial Class ledgers
         '
         Me.TName.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.TName.HeaderText = "Ledger Name"
-        Me.TName.Name = "TName"
+        Me.TName.Name = "tname"
         Me.TName.ReadOnly = True
         Me.TName.Width = 200
         '
         'Tgroup
         '
         Me.Tgroup.HeaderText = "Group"
-        Me.Tgroup.Name = "Tgroup"
+        Me.Tgroup.Name = "tgroup"
         Me.Tgroup.ReadOnly = True
         '
         'topBal
         '
         Me.topBal.HeaderText = "Opening"
-        Me.topBal.Name = "topBal"
+        Me.topBal.Name = "topbal"
         Me.topBal.ReadOnly = True
         '
         'tcurbal
@@ -177,19 +177,19 @@ Partial Class ledgers
         'Taddress
         '
         Me.Taddress.HeaderText = "Address"
-        Me.Taddress.Name = "Taddress"
+        Me.Taddress.Name = "taddress"
         Me.Taddress.ReadOnly = True
         '
         'tCity
         '
         Me.tCity.HeaderText = "City"
-        Me.tCity.Name = "tCity"
+        Me.tCity.Name = "tcity"
         Me.tCity.ReadOnly = True
         '
         'TPhone
         '
         Me.TPhone.HeaderText = "Phone Number"
-        Me.TPhone.Name = "TPhone"
+        Me.TPhone.Name = "tphone"
         Me.TPhone.ReadOnly = True
         '
         'TableLayoutPanel2
