@@ -42,6 +42,7 @@ Partial Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ChildArea = Me.Controls.OfType(Of MdiClient)().First()
+        AddHandler Application.Idle, AddressOf EnableAfterDialog
         TxtStatusCompName.Text = CompanyDetails.Name
         AutoBackupToolStripMenuItem.Checked = CompanyDetails.IsAutobackup
         Try
@@ -56,6 +57,19 @@ Partial Public Class MainForm
         Catch ex As Exception
 
         End Try
+    End Sub
+
+    ''' <summary>
+    ''' A dialog disables the other windows while it is shown. Mono enables them again only when
+    ''' the dialog closes, not when it is disposed (the Close buttons call Me.Dispose), so once no
+    ''' dialog is open the windows it left disabled are enabled here.
+    ''' </summary>
+    Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As System.EventArgs)
+        Dim Forms() As Form = Application.OpenForms.Cast(Of Form)().ToArray()
+        If Forms.Any(Function(f) f.Modal) Then Exit Sub
+        For Each f As Form In Forms
+            If Not f.Enabled Then f.Enabled = True
+        Next
     End Sub
 
     ''' <summary>
