@@ -102,7 +102,7 @@ Public Class ManageBackupFiles
                     End Try
 
                     Try
-                        My.Computer.FileSystem.CopyFile(DbList.Item(3, DbList.SelectedRows(0).Index).Value, APPDataBasePath)
+                        My.Computer.FileSystem.CopyFile(DbList.Item(3, DbList.SelectedRows(0).Index).Value, APPDataBasePath, True)
                         MsgBox("Restore is successfully completed..., Please Close the Application and Run again...")
                     Catch ex As Exception
                         MsgBox("!!!!Error......" & ex.Message & "Please Close and Open Your Application  ")

@@ -1,0 +1,67 @@
+Imports System.IO
+
+''' <summary>
+''' Database upkeep: restoring a backup over the live database and deleting backup files.
+''' </summary>
+Public Class UpkeepTests
+
+    Private Shared Sub AddLedger(name As String)
+        Dim f As New LedgerCreate
+        f.Show()
+        f.TxtLedgerName.Text = name
+        f.TxtLedgerType.Text = "Customers Accounts"
+        f.BtnSave.PerformClick()
+        f.Dispose()
+    End Sub
+
+    Private Shared Sub BackupTo(folder As String)
+        Dim b As New Backup
+        b.Show()
+        b.TxtBackPath.Text = folder
+        TestDb.CallPrivate(b, "BtnBackup_Click")
+        b.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub RestoreBringsBackTheBackupAndTheProgramKeepsWorking()
+        TestDb.FreshCompany()
+        BackupTo(mainModule.DefaultBackupPath)
+        AddLedger("After Backup Ltd")
+        Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from ledgerdbf where sname='After Backup Ltd'")))
+        ' The safety copy of the live file is named to the second, like the backup.
+        Threading.Thread.Sleep(1100)
+
+        Dim f As New ManageBackupFiles
+        f.Show()
+        Assert.Equal(1, f.DbList.RowCount)
+        f.DbList.Rows(0).Selected = True
+        f.BtnRestore.PerformClick()
+        f.Dispose()
+
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Restore is successfully completed"))
+        Assert.Equal(0, CInt(TestDb.Scalar("select count(*) from ledgerdbf where sname='After Backup Ltd'")))
+        Assert.Equal(2, Directory.GetFiles(mainModule.DefaultBackupPath, "DB*.mdb").Length)
+        AddLedger("After Restore Ltd")
+        Assert.Equal(1, CInt(TestDb.Scalar("select count(*) from ledgerdbf where sname='After Restore Ltd'")))
+    End Sub
+
+    <Fact>
+    Public Sub DeleteRemovesSelectedBackupsButNeverTheLiveDatabase()
+        Dim folder As String = TestDb.FreshCompany()
+        BackupTo(folder)
+        Dim f As New ManageBackupFiles
+        f.Show()
+        f.TxtPath.Text = folder
+        f.LoadDbList()
+        Assert.Equal(2, f.DbList.RowCount)
+        f.DbList.SelectAll()
+        f.BtnDelete.PerformClick()
+
+        Assert.Equal(1, f.DbList.RowCount)
+        Assert.Equal("Company.mdb", f.DbList.Item(1, 0).Value)
+        f.Dispose()
+        Assert.Empty(Directory.GetFiles(folder, "DB*.mdb"))
+        Assert.Equal("Test Traders", TestDb.Scalar("select CmpName from company"))
+    End Sub
+
+End Class
