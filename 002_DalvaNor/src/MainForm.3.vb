@@ -134,13 +134,12 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
-        ' The filter is set before Show so that a first-time load already sees it. On an already
-        ' open window only the text boxes change.
-        ShowLedgerTransactions.txtvoucher.Text = "sales"
+        ' The voucher is chosen after Show: the list it picks from is filled by the first Load.
         ShowLedgerTransactions.TxtIsVouchers.Checked = True
         ShowLedgerTransactions.MdiParent = Me
         ShowLedgerTransactions.Dock = DockStyle.Fill
         ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.txtvoucher.Text = "sales"
         ShowLedgerTransactions.WindowState = FormWindowState.Maximized
         ShowLedgerTransactions.BringToFront()
         ShowLedgerTransactions.ResumeLayout()
@@ -152,11 +151,11 @@ Partial Public Class MainForm
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
         ShowLedgerTransactions.TxtIsVouchers.Checked = True
-        ShowLedgerTransactions.txtvoucher.Text = "purchase"
 
         ShowLedgerTransactions.MdiParent = Me
         ShowLedgerTransactions.Dock = DockStyle.Fill
         ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.txtvoucher.Text = "purchase"
         ShowLedgerTransactions.WindowState = FormWindowState.Maximized
         ShowLedgerTransactions.BringToFront()
         ShowLedgerTransactions.ResumeLayout()
@@ -168,11 +167,11 @@ Partial Public Class MainForm
 
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
-        ShowLedgerTransactions.txtvoucher.Text = "Payments"
         ShowLedgerTransactions.TxtIsVouchers.Checked = True
         ShowLedgerTransactions.MdiParent = Me
         ShowLedgerTransactions.Dock = DockStyle.Fill
         ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.txtvoucher.Text = "Payment"
         ShowLedgerTransactions.WindowState = FormWindowState.Maximized
         ShowLedgerTransactions.BringToFront()
         ShowLedgerTransactions.ResumeLayout()
@@ -183,12 +182,12 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.WaitCursor
         Application.DoEvents()
         ShowLedgerTransactions.SuspendLayout()
-        ShowLedgerTransactions.txtvoucher.Text = "Receipt"
 
         ShowLedgerTransactions.TxtIsVouchers.Checked = True
         ShowLedgerTransactions.MdiParent = Me
         ShowLedgerTransactions.Dock = DockStyle.Fill
         ShowLedgerTransactions.Show()
+        ShowLedgerTransactions.txtvoucher.Text = "Receipt"
         ShowLedgerTransactions.WindowState = FormWindowState.Maximized
         ShowLedgerTransactions.BringToFront()
         ShowLedgerTransactions.ResumeLayout()

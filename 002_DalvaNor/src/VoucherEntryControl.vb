@@ -111,14 +111,14 @@ Public Class VoucherEntryControl
 
             Dim tmpcontrol As New VoucherRow(vhtype, 0)
             tmpcontrol.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')")
-            tmpcontrol.TxtDrCr.Text = "Dr"
+            tmpcontrol.TxtDrCr.Text = "Cr"
             tmpcontrol.TxtDrCr.Enabled = False
             Tb.Controls.Add(tmpcontrol)
 
             Dim mainGrp As New VoucherRow(vhtype, 0)
             mainGrp.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')")
             mainGrp.TxtLedgerName.Text = DefCashAccount
-            mainGrp.TxtDrCr.Text = "Cr"
+            mainGrp.TxtDrCr.Text = "Dr"
             mainGrp.TxtDrCr.Enabled = True
             Tb.Controls.Add(mainGrp)
 
@@ -137,13 +137,13 @@ Public Class VoucherEntryControl
 
             Dim tmpcontrol As New VoucherRow(vhtype, 0)
             tmpcontrol.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')")
-            tmpcontrol.TxtDrCr.Text = "Cr"
+            tmpcontrol.TxtDrCr.Text = "Dr"
             tmpcontrol.TxtDrCr.Enabled = False
             Tb.Controls.Add(tmpcontrol)
 
             Dim mainGrp As New VoucherRow(vhtype, 0)
             mainGrp.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')")
-            mainGrp.TxtDrCr.Text = "Dr"
+            mainGrp.TxtDrCr.Text = "Cr"
             mainGrp.TxtLedgerName.Text = DefCashAccount
             mainGrp.TxtDrCr.Enabled = True
             Tb.Controls.Add(mainGrp)
