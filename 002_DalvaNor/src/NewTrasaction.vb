@@ -144,7 +144,7 @@ Public Class NewTrasaction
         On Error Resume Next
         ' The advances count toward TxtTotal but not toward net income or profit.
         TxtTotalAdvance.Text = FormatNumber(Val(TxtDAdavance.Text) + Val(TxtPAdvance.Text), 2)
-        TxtTotal.Text = FormatNumber(Val(TxtFraight.Text) + Val(TxtDAdavance.Text) + Val(TxtPAdvance.Text) + Val(TxtOthers.Text), 2)
+        TxtTotal.Text = FormatNumber(CDbl(TxtFraight.Text) + Val(TxtDAdavance.Text) + Val(TxtPAdvance.Text) + Val(TxtOthers.Text), 2)
         TxtFrightAmount.Text = FormatNumber(CDbl(TxtFraight.Text), 2)
     End Sub
 

@@ -85,14 +85,14 @@ Public Class OpenProduction
     Private Sub BtnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnCancel.Click
         ' -1 tells the caller that no invoice was chosen.
         OpenProductionTransCode = -1
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub BtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpen.Click
         If InvoiceList.SelectedRows.Count > 0 Then
             ' Column 4 holds the TransCode field.
             OpenProductionTransCode = InvoiceList.Item(4, InvoiceList.CurrentRow.Index).Value
-            Me.Dispose()
+            Me.Close()
         Else
             MsgBox("Please Select the Invoice from the list", MsgBoxStyle.Information)
         End If
@@ -106,7 +106,7 @@ Public Class OpenProduction
     Private Sub InvoiceList_CellDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles InvoiceList.CellDoubleClick
         If InvoiceList.SelectedRows.Count > 0 Then
             OpenProductionTransCode = InvoiceList.Item(4, InvoiceList.CurrentRow.Index).Value
-            Me.Dispose()
+            Me.Close()
         Else
             MsgBox("Please Select the Invoice from the list", MsgBoxStyle.Information)
         End If

@@ -3,8 +3,8 @@ Public Class selectchitmembers
     Private ChitId As Integer
     Private Sub Selectmembers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         If My.Computer.Screen.WorkingArea.Width <= 1024 Then Me.Font = New Font(Me.Font.Name, 8, FontStyle.Regular)
-        Me.txtstartDate.Value = Today.Date
-        Me.TxtEndDate.Value = Today.Date.AddDays(-30)
+        Me.txtstartDate.Value = Today.Date.AddDays(-30)
+        Me.TxtEndDate.Value = Today.Date
         ' Dates are compared as OLE Automation numbers: midnight is a whole day count and noon
         ' adds 0.5.
         LoadMembers("Select * from transactions where datevalue between " & Me.txtstartDate.Value.Date.ToOADate & " and " & Me.TxtEndDate.Value.ToOADate)
@@ -33,7 +33,7 @@ Public Class selectchitmembers
     End Sub
     Private Sub UserButton3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton3.Click
         ' Cancel leaves OpendocNo untouched.
-        Me.Dispose()
+        Me.Close()
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
@@ -44,7 +44,7 @@ Public Class selectchitmembers
         If (Me.MembersList.SelectedRows.Count > 0) Then
             ' Column 1 must stay Doc No.
             NewTrasaction.OpendocNo = Me.MembersList.Item(1, Me.MembersList.CurrentRow.Index).Value
-            Me.Dispose()
+            Me.Close()
         Else
             MsgBox("Please Select the Transaction from the List   ")
         End If
