@@ -65,7 +65,7 @@ Public Class GroupAlter
         End If
     End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
-        Me.Dispose()
+        Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono
     End Sub
     Private Sub TxtSelGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSelGroup.SelectedIndexChanged
         ' The selected group is left out so it cannot become its own parent.

@@ -296,8 +296,9 @@ Public Class LedgerCreate
             ' This runs after the ledgerbook rename because it filters on the new name. Every row
             ' of the ledger then carries the edited type.
             Rs.Open("update ledgerbook set ledgergroup='" & SqlText(Me.TxtLedgerType.Text) & "' where LedgerName='" & SqlText(Me.TxtLedgerName.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
-            ' Editing closes the dialog. Creating instead resets the form for the next ledger.
-            Me.Dispose()
+            ' Editing closes the dialog (Close, as Mono leaves the other forms disabled when a
+            ' modal dialog is disposed). Creating instead resets the form for the next ledger.
+            Me.Close()
 
         Else
             Dim Rs As New ADODB.Recordset
@@ -398,7 +399,7 @@ Public Class LedgerCreate
 
     Private Sub BtnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnClose.Click
 
-        Me.Dispose()
+        Me.Close()
 
     End Sub
 

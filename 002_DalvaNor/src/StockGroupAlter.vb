@@ -51,8 +51,8 @@ Public Class StockGroupAlter
             rs.Fields("root").Value = TxtUnderGroup.Text
             ' The new group sits one level below its parent. For example, a parent at level 2 puts
             ' it at level 3.
-            rs.Fields("level").Value = GetGroupLevel(TxtUnderGroup.Text) + 1
-            rs.Fields("AcType").Value = GetGroupAcType(TxtUnderGroup.Text)
+            rs.Fields("level").Value = GetStockGroupLevel(TxtUnderGroup.Text) + 1
+            rs.Fields("AcType").Value = GetStockGroupAcType(TxtUnderGroup.Text)
             rs.Update()
             rs.Close()
 
@@ -68,7 +68,7 @@ Public Class StockGroupAlter
     End Sub
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
-        Me.Dispose()
+        Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono
     End Sub
 
     Private Sub TxtSelGroup_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSelGroup.SelectedIndexChanged

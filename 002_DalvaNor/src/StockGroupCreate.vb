@@ -55,6 +55,6 @@ Public Class StockGroupCreate
     End Sub
 
     Private Sub UserButton2_Click(sender As Object, e As EventArgs) Handles UserButton2.Click
-        Me.Dispose()
+        Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono
     End Sub
 End Class

@@ -128,7 +128,8 @@ Module mainModule
         APPApplicationPath = folder.TrimEnd("\"c, "/"c)
         AppDatabaseName = "Company.mdb"
         APPDataBasePath = APPApplicationPath & "\" & AppDatabaseName
-        APPPhotoPath = APPApplicationPath & "\Image\"
+        ' Image.Save/FromFile reach GDI+ directly, which takes no "\" for a separator on Mono.
+        APPPhotoPath = IO.Path.Combine(APPApplicationPath, "Image") & IO.Path.DirectorySeparatorChar
         DefaultBackupPath = APPApplicationPath & "\Backup"
         IO.Directory.CreateDirectory(APPApplicationPath & "\Image")
         IO.Directory.CreateDirectory(DefaultBackupPath)
