@@ -250,6 +250,8 @@ Public Class CustomerReport
         LoadLedgers(TxtOtherReports, 2)
         LoadLedgers(TxtIDLedgerName, 2)
         LoadLedgers(TxtBLedgerName, 2)
+        ' The day book and the cash book open on a name that is not a customer.
+        If Para1.Length > 0 AndAlso Not TxtOtherReports.Items.Contains(Para1) Then TxtOtherReports.Items.Add(Para1)
 
         If Para1.Length > 0 Then
             TxtOtherReports.Text = Para1

@@ -4,6 +4,27 @@ Imports ADODB
 Public Class DayBookDet
     Dim CustSqlStr As String = ""
     Dim PrintDbf As New ADODB.Recordset
+
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+
+    ''' <summary>
+    ''' Previews the rows of a ledgerbook query built elsewhere, as the Print button of
+    ''' ShowLedgerTransactions does.
+    ''' </summary>
+    Public Sub New(ByVal SqlStr As String)
+        InitializeComponent()
+        CustSqlStr = SqlStr
+    End Sub
+
+    ''' <summary>The ledger box, under the name ShowLedgerTransactions sets.</summary>
+    Public ReadOnly Property TxtLedgerName() As UserComboBox.UserComboBox
+        Get
+            Return TxtOtherReports
+        End Get
+    End Property
+
     Public Sub loadReport()
         Dim tmpstr As String
 
@@ -39,8 +60,8 @@ Public Class DayBookDet
             Me.Font = New Font(Me.Font.Name, 8, System.Drawing.FontStyle.Regular)
         End If
         ' The query is built here from the picker values as they are before the 30-day default is
-        ' set; pressing Show rebuilds it.
-        Call loadReport()
+        ' set; pressing Show rebuilds it. A query handed to New is kept.
+        If CustSqlStr.Length = 0 Then Call loadReport()
         txtStartDate.Value = Today.Date.AddDays(-30)
         LoadVouchers(txtvoucher)
         LoadLedgers(TxtOtherReports, 50)
@@ -161,7 +182,7 @@ Public Class DayBookDet
 
         Ycord = Ycord + 10
 
-
+        Dim LineHeight As Integer = amountfont.Height + 4
         While PrintDbf.EOF = False
             colspace = PrintDocument1.DefaultPageSettings.Margins.Left + 2
             DrawFormat.Alignment = StringAlignment.Near
@@ -171,7 +192,23 @@ Public Class DayBookDet
             colspace = colspace + 80
             Location = New PointF(colspace, Ycord)
             e.Graphics.DrawString(PrintDbf.Fields("AcLedger").Value.ToString, tblheadfont, Brush, Location, DrawFormat)
+            DrawFormat.Alignment = StringAlignment.Center
+            Location = New PointF(mright - 380, Ycord)
+            e.Graphics.DrawString(PrintDbf.Fields("vhname").Value.ToString, amountfont, Brush, Location, DrawFormat)
+            Location = New PointF(mright - 280, Ycord)
+            e.Graphics.DrawString(PrintDbf.Fields("vhno").Value.ToString, amountfont, Brush, Location, DrawFormat)
+            DrawFormat.Alignment = StringAlignment.Far
+            Location = New PointF(mright - 120, Ycord)
+            e.Graphics.DrawString(FormatNumber(PrintDbf.Fields("dr").Value, 2), amountfont, Brush, Location, DrawFormat)
+            Location = New PointF(mright, Ycord)
+            e.Graphics.DrawString(FormatNumber(PrintDbf.Fields("cr").Value, 2), amountfont, Brush, Location, DrawFormat)
+            Ycord = Ycord + LineHeight
             PrintDbf.MoveNext()
+            ' A full page goes on to the next one from the current row.
+            If Ycord > mbottom - PrintDocument1.DefaultPageSettings.Margins.Bottom - LineHeight And PrintDbf.EOF = False Then
+                e.HasMorePages = True
+                Exit While
+            End If
         End While
 
         ' The recordset is closed even when it is empty, so the next Open on PrintDbf starts from
@@ -184,6 +221,8 @@ Public Class DayBookDet
             PrintDbf.Close()
             a = 1
         End If
+        ' The next preview or print starts again from the first page.
+        If Not e.HasMorePages Then isfirstpage = True
     End Sub
 
     ''' <summary>
@@ -191,6 +230,7 @@ Public Class DayBookDet
     ''' </summary>
     Private Sub UserButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton1.Click, UserButton2.Click, UserButton3.Click, UserButton4.Click
         Call loadReport()
+        PrintPreviewControl1.InvalidatePreview()
     End Sub
 
 End Class

@@ -180,7 +180,7 @@ Partial Public Class InventoryFormAddvanceLVH
         If e.Alt And e.KeyCode = Keys.C Then
             Dim ReturnValue As DialogResult
 
-            ReturnValue = StockCreateNewAdv.ShowDialog()
+            ReturnValue = New OpeningStock().ShowDialog()
 
             If ReturnValue = Windows.Forms.DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")

@@ -163,7 +163,7 @@ Partial Public Class InventoryFormAdvSimple
         ' Alt+C creates a stock item, reloads the list, then selects the new code and clears the
         ' shared name so it is not reused.
         If e.Alt And e.KeyCode = Keys.C Then
-            If StockCreateNewAdv.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If New OpeningStock().ShowDialog = Windows.Forms.DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")
                 TxtStockCode.Text = CreateStockCodeName
                 CreateStockCodeName = ""

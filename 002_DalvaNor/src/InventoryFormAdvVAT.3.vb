@@ -162,7 +162,7 @@ Partial Public Class InventoryFormAdvVAT
         ' Alt+C creates a new stock item, reloads the list and selects the new code. The shared
         ' name is then cleared so a later dialog does not reuse it.
         If e.Alt = True And e.KeyCode = Keys.C Then
-            If StockCreateNewAdv.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If New OpeningStock().ShowDialog = Windows.Forms.DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")
                 TxtStockCode.Text = CreateStockCodeName
                 CreateStockCodeName = ""

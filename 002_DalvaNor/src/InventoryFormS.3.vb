@@ -10,7 +10,7 @@ Partial Public Class InventoryFormS
 
     Private Sub TxtStockCode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtStockCode.KeyDown
         If e.Alt = True And e.KeyCode = Keys.C Then
-            If StockCreateNew.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If New StockItem0().ShowDialog() = Windows.Forms.DialogResult.OK Then
                 Call LoadStockItems(TxtStockCode, "")
                 ' The new item code is placed in the box after the list reloads, then cleared so a
                 ' later dialog does not reuse it.

@@ -3,7 +3,7 @@ Partial Public Class InventoryFormSV
 
     Private Sub TxtStockCode_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtStockCode.KeyDown
         If e.Alt = True And e.KeyCode = Keys.C Then
-            If StockCreateNew.ShowDialog = Windows.Forms.DialogResult.OK Then
+            If New StockItem0().ShowDialog = Windows.Forms.DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")
                 ' The list is reloaded before the new code is shown. The shared name is then
                 ' cleared so a later dialog cannot reuse it.

@@ -89,7 +89,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         ' Alt+C opens the new stock dialog. On OK the list is reloaded and the new code is
         ' selected.
         If e.Alt = True And e.KeyCode = Keys.C Then
-            If My.Forms.StockCreateNewAdv.ShowDialog() = DialogResult.OK Then
+            If New OpeningStock().ShowDialog() = DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")
                 TxtStockCode.Text = CreateStockCodeName
                 ' The shared name is cleared so a later dialog result does not reuse it.

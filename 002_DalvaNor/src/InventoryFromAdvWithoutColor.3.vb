@@ -93,7 +93,7 @@ Partial Public Class InventoryFromAdvWithoutColor
         ' Alt+C creates a stock item, reloads the list and selects the new code. The code is then
         ' cleared so it is not reused next time.
         If e.Alt And e.KeyCode = Keys.C Then
-            If StockCreateNewAdv.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            If New OpeningStock().ShowDialog() = Windows.Forms.DialogResult.OK Then
                 LoadStockItems(TxtStockCode, "")
                 TxtStockCode.Text = CreateStockCodeName
                 CreateStockCodeName = ""

@@ -2,6 +2,7 @@ Imports ADODB
 ''' <summary>
 ''' Lets the user pick an invoice of one voucher type and hands its transcode back through that
 ''' type's shared OpenTransCode variable. Cancel and Escape set that variable to -1 instead.
+''' Shown as a list (not as a dialog), Open edits the invoice in OpenInvoiceInEditMode.
 ''' </summary>
 Public Class OpenInvoice
 
@@ -149,6 +150,14 @@ Public Class OpenInvoice
     Private Sub BtnOpen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnOpen.Click
         ' With FullRowSelect and MultiSelect off, the selected row is the current row.
         If InvoiceList.SelectedRows.Count > 0 Then
+            ' Shown as a list from the Show Invoices menus, the invoice opens for editing.
+            If Not Me.Modal Then
+                Dim FormObj As New OpenInvoiceInEditMode(VoucherName, InvoiceList.Item(4, InvoiceList.CurrentRow.Index).Value)
+                FormObj.WindowState = FormWindowState.Maximized
+                FormObj.ShowDialog()
+                LoadInvoices()
+                Exit Sub
+            End If
             If vhtype = VoucherType.Sales Then
                 SalesOpenTransCode = InvoiceList.Item(4, InvoiceList.CurrentRow.Index).Value
             ElseIf vhtype = VoucherType.SalesReturns Then
@@ -170,6 +179,10 @@ Public Class OpenInvoice
     End Sub
 
     Private Sub InvoiceList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles InvoiceList.CellDoubleClick
+        If Not Me.Modal Then
+            BtnOpen_Click(sender, e)
+            Exit Sub
+        End If
         If InvoiceList.SelectedRows.Count > 0 Then
             If vhtype = VoucherType.Sales Then
                 SalesOpenTransCode = InvoiceList.Item(4, InvoiceList.CurrentRow.Index).Value

@@ -218,7 +218,7 @@ Public Class ShowLedgerTransactions
         Application.DoEvents()
         ' The report gets the last query text, so it reflects the most recent Show, not unsaved
         ' filter changes.
-        Dim FormObj As New TransactionReportForm(custSqlStr)
+        Dim FormObj As New DayBookDet(custSqlStr)
         FormObj.SuspendLayout()
         FormObj.MdiParent = MainForm
         FormObj.Dock = DockStyle.Fill
