@@ -155,6 +155,10 @@ Public Class Register
         ' The cash account is added after the ledger list is loaded. Because TxtLedger is sorted,
         ' it lands in alphabetical order rather than at the end.
         TxtLedger.Items.Add(DefCashAccount)
+        ' Mono builds a bound grid's columns again when its handle is first made, which for the
+        ' grids on the VAT tab would drop the headers and formats Show sets; so they are made now.
+        Call MsVat.Handle.ToString()
+        Call MsVatTotals.Handle.ToString()
     End Sub
     Sub LoadVatReports()
         If TxtStartDate.Value > TxtEndDate.Value Then
