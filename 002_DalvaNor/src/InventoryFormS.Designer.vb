@@ -456,7 +456,7 @@ Partial Class InventoryFormS
         Me.tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.tSno.FillWeight = 54.70953!
         Me.tSno.HeaderText = "SNo"
-        Me.tSno.Name = "tSno"
+        Me.tSno.Name = "tsno"
         Me.tSno.Width = 50
         '
         'titemcode
@@ -485,7 +485,7 @@ Partial Class InventoryFormS
         Me.tQty.DefaultCellStyle = DataGridViewCellStyle2
         Me.tQty.FillWeight = 54.70953!
         Me.tQty.HeaderText = "Qty"
-        Me.tQty.Name = "tQty"
+        Me.tQty.Name = "tqty"
         Me.tQty.Width = 80
         '
         'trate
@@ -520,7 +520,7 @@ Partial Class InventoryFormS
         Me.tTax.DefaultCellStyle = DataGridViewCellStyle5
         Me.tTax.FillWeight = 54.70953!
         Me.tTax.HeaderText = "TAX"
-        Me.tTax.Name = "tTax"
+        Me.tTax.Name = "ttax"
         Me.tTax.Visible = False
         Me.tTax.Width = 80
         '
@@ -563,7 +563,7 @@ Partial Class InventoryFormS
         'tID
         '
         Me.tID.HeaderText = "ID"
-        Me.tID.Name = "tID"
+        Me.tID.Name = "tid"
         Me.tID.Visible = False
         '
         'TableLayoutPanel3

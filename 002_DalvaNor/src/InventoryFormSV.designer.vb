@@ -421,7 +421,7 @@ Partial Class InventoryFormSV
         tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         tSno.FillWeight = 54.70953!
         tSno.HeaderText = "SNo"
-        tSno.Name = "tSno"
+        tSno.Name = "tsno"
         tSno.Width = 50
         '
         'titemcode
@@ -449,7 +449,7 @@ Partial Class InventoryFormSV
         tQty.DefaultCellStyle = DataGridViewCellStyle42
         tQty.FillWeight = 54.70953!
         tQty.HeaderText = "Qty"
-        tQty.Name = "tQty"
+        tQty.Name = "tqty"
         tQty.Width = 80
         '
         'trate
@@ -484,7 +484,7 @@ Partial Class InventoryFormSV
         tTax.DefaultCellStyle = DataGridViewCellStyle45
         tTax.FillWeight = 54.70953!
         tTax.HeaderText = "TAX"
-        tTax.Name = "tTax"
+        tTax.Name = "ttax"
         tTax.Width = 80
         '
         'tnetrate
@@ -525,7 +525,7 @@ Partial Class InventoryFormSV
         'tID
         '
         tID.HeaderText = "ID"
-        tID.Name = "tID"
+        tID.Name = "tid"
         tID.Visible = False
         '
         'TableLayoutPanel3
