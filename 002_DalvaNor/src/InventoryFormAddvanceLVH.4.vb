@@ -180,6 +180,7 @@ Partial Public Class InventoryFormAddvanceLVH
 
         Try
             ' The parent is disposed first. If there is no parent, only this control is disposed.
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
         End Try
@@ -299,16 +300,18 @@ Partial Public Class InventoryFormAddvanceLVH
         End If
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.YesNo + MsgBoxStyle.Information) <> MsgBoxResult.Yes Then Exit Sub
 
-        If vhtype = VoucherType.Sales Then
-            ' The typed number only has to pass the empty check. It is replaced here, and the
-            ' TextChanged handler writes the new number to the working rows before SaveInvoice.
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+        If IsOpened Then ' an opened invoice keeps its number
+        ElseIf vhtype = VoucherType.Sales Then
+            ' For a new invoice the typed number only has to pass the empty check. It is replaced
+            ' here by the next one (SaveInvoice takes it), and the TextChanged handler writes it to
+            ' the working rows before SaveInvoice.
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
         ElseIf vhtype = VoucherType.SalesReturns Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
         ElseIf vhtype = VoucherType.Purchase Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
         ElseIf vhtype = VoucherType.PurchaseReturns Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
         End If
 
 

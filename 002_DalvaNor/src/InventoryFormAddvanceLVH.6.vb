@@ -208,6 +208,7 @@ Partial Public Class InventoryFormAddvanceLVH
                     rs1.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, 3, 3)
                     rs1.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, 3, 3)
                     rs1.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, 3, 3)
+                    rs1.Open("delete * from vatregister  where transcode=" & TransCode, Conn, 3, 3)
                     rs1.Open(CreateTextCommand("delete * from " & dbnametemp & " where billname=?", TabPageName), , 3, 3)
 
                 End If
@@ -240,6 +241,8 @@ Partial Public Class InventoryFormAddvanceLVH
                 PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
             End If
             ' Any option other than 1 or 0 neither prints nor previews.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then ' For Local Printer
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then ' For Print Preview

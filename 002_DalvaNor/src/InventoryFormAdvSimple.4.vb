@@ -150,6 +150,7 @@ Partial Public Class InventoryFormAdvSimple
         End If
         Try
             ' Without a parent this throws, and the control is still disposed.
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
 
@@ -255,18 +256,19 @@ Partial Public Class InventoryFormAdvSimple
             Exit Sub
         End If
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            If vhtype = VoucherType.Sales Then
-                ' On confirm, the typed number is replaced by the one GetAndSetInvoiceNo returns
-                ' for the four voucher types. Any other type keeps the typed number. The change
+            If IsOpened Then ' an opened invoice keeps its number
+            ElseIf vhtype = VoucherType.Sales Then
+                ' On confirm, a new invoice's typed number is replaced by the next one, which
+                ' SaveInvoice takes; an opened invoice keeps its number. The change
                 ' fires TxtInvoiceNo_TextChanged, which writes the new number to the bill rows
                 ' before SaveInvoice runs.
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
             ElseIf vhtype = VoucherType.SalesReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
             ElseIf vhtype = VoucherType.Purchase Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
             If IsTrailPeriod(TxtInvoiceNo.Text) = True Then
                 SaveInvoice()

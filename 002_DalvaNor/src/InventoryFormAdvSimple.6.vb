@@ -186,6 +186,7 @@ Partial Public Class InventoryFormAdvSimple
                     rs.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     ' Ledger entries for the same transcode are removed along with the invoice.
                     rs.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    rs.Open("delete * from vatregister  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     rs.Open("delete * from " & dbnametemp & " where billname='" & TabPageName & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 End If
 
@@ -219,6 +220,8 @@ Partial Public Class InventoryFormAdvSimple
                 PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
             End If
             ' 1 prints directly and 0 shows a preview. Any other value does neither.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then

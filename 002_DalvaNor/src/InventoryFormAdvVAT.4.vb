@@ -119,6 +119,7 @@ Partial Public Class InventoryFormAdvVAT
             End If
         End If
         Try
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
         End Try
@@ -201,14 +202,15 @@ Partial Public Class InventoryFormAdvVAT
         ElseIf MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.Information + vbYesNo) <> vbYes Then
             Exit Sub
         End If
-        If vhtype = VoucherType.Sales Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+        If IsOpened Then ' an opened invoice keeps its number
+        ElseIf vhtype = VoucherType.Sales Then
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
         ElseIf vhtype = VoucherType.SalesReturns Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
         ElseIf vhtype = VoucherType.Purchase Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
         ElseIf vhtype = VoucherType.PurchaseReturns Then
-            TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+            TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
         End If
         If IsTrailPeriod(CLng(TxtInvoiceNo.Text)) Then
             SaveInvoice()

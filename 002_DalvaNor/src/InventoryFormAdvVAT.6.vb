@@ -205,6 +205,7 @@ Partial Public Class InventoryFormAdvVAT
                     rstemp.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, 3, 3)
                     rstemp.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, 3, 3)
                     rstemp.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, 3, 3)
+                    rstemp.Open("delete * from vatregister  where transcode=" & TransCode, Conn, 3, 3)
                     rstemp.Open("delete * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "'", Conn, 3, 3)
 
                 End If
@@ -231,6 +232,8 @@ Partial Public Class InventoryFormAdvVAT
             ' Copies is only set when positive, so zero keeps the printer's own copy count.
             If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
             ' 1 prints directly and 0 shows a preview; any other value does nothing.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then

@@ -379,6 +379,7 @@ Partial Public Class InventoryFormS
         ' The parent may be Nothing when the control is not hosted, so any error from that
         ' disposal is ignored.
         Try
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
 

@@ -67,19 +67,20 @@ Partial Public Class InventoryFormS
             Exit Sub
         End If
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.Information Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            ' After confirmation the typed number is replaced by the next number for this voucher
-            ' type; other voucher types keep the typed number.
-            If vhtype = VoucherType.Sales Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+            ' After confirmation a new invoice shows the next number for its voucher type, which
+            ' SaveInvoice then takes; an opened invoice keeps its number.
+            If IsOpened Then ' an opened invoice keeps its number
+            ElseIf vhtype = VoucherType.Sales Then
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
 
             ElseIf vhtype = VoucherType.SalesReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
 
             ElseIf vhtype = VoucherType.Purchase Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
 
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
 
             End If
 

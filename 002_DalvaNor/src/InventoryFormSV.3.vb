@@ -351,6 +351,7 @@ Partial Public Class InventoryFormSV
         Try
             ' The parent is disposed first. If there is no parent, the error is ignored and the
             ' control still disposes itself.
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
 

@@ -63,17 +63,18 @@ Partial Public Class InventoryFormSV
 
         ' The next invoice number is only fetched after Yes, so a cancelled save fetches none.
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
-            'Code for Get and Set New Invoice Number
-            If vhtype = VoucherType.Sales Then       'This will check whether the function is called from Sales form
-                ' Any number typed in is replaced by the fetched one, and that number must convert
-                ' to Long for the trial check.
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+            'Code for Get New Invoice Number
+            If IsOpened Then ' an opened invoice keeps its number
+            ElseIf vhtype = VoucherType.Sales Then       'This will check whether the function is called from Sales form
+                ' A new invoice's typed number is replaced by the next one (SaveInvoice takes it),
+                ' and that number must convert to Long for the trial check.
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
             ElseIf vhtype = VoucherType.SalesReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
             ElseIf vhtype = VoucherType.Purchase Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
          
             '*********Code to check ,for Demo Copy only 10 records allowed(Can be altered for no. of records)

@@ -199,6 +199,7 @@ Partial Public Class InventoryFormSV
                     ' Ledger entries with the same transcode go too, so the accounts no longer
                     ' show the invoice.
                     Rs.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    Rs.Open("delete * from vatregister  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     Rs.Open("delete * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 End If
                 IsInstartupPosition = True
@@ -225,6 +226,8 @@ Partial Public Class InventoryFormSV
             ' A count of zero or less leaves the printer's own copy count as it is.
             If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
             ' 1 prints straight away and 0 shows a preview. Any other value does nothing.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then

@@ -119,6 +119,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         End If
         Try
             ' If the control has no parent, the call throws and the error is ignored.
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
         End Try
@@ -205,16 +206,17 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             Exit Sub
         End If
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-            ' On confirmation, the typed invoice number is replaced by the next number for the
-            ' voucher type. Any other voucher type keeps the typed number.
-            If vhtype = VoucherType.Sales Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+            ' On confirmation, a new invoice's typed number is replaced by the next number for the
+            ' voucher type, which SaveInvoice takes; an opened invoice keeps its number.
+            If IsOpened Then ' an opened invoice keeps its number
+            ElseIf vhtype = VoucherType.Sales Then
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
             ElseIf vhtype = VoucherType.SalesReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
             ElseIf vhtype = VoucherType.Purchase Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+                TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
 
             ' CLng needs the invoice number to be numeric.

@@ -211,6 +211,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                     Rs.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     Rs.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     Rs.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    Rs.Open("delete * from vatregister  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     Rs.Open("delete * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 End If
                 IsInstartupPosition = True
@@ -241,6 +242,8 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             ' Copies is only set when positive; otherwise the printer's current setting is used.
             If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = CShort(PrintCopies)
             ' 1 prints straight away, 0 shows a preview, and any other value does nothing.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then

@@ -80,6 +80,7 @@ Partial Public Class InventoryFromAdvWithoutColor
             End If
         End If
         Try
+            Me.Parent.Parent.Focus() ' Mono leaves the tab selection stale if focus is in the page
             Me.Parent.Dispose()
         Catch ex As Exception
         End Try
@@ -155,14 +156,15 @@ Partial Public Class InventoryFromAdvWithoutColor
         End If
 
         If MsgBox("Do You Want to Save The Invoice ?                       ", MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
-            If vhtype = VoucherType.Sales Then
-                Me.TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
+            If IsOpened Then ' an opened invoice keeps its number
+            ElseIf vhtype = VoucherType.Sales Then
+                Me.TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesInvoice)
             ElseIf vhtype = VoucherType.SalesReturns Then
-                Me.TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.SalesReturn)
+                Me.TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.SalesReturn)
             ElseIf vhtype = VoucherType.Purchase Then
-                Me.TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
+                Me.TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.PurchaseInvoice)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                Me.TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
+                Me.TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
             If Module1.IsTrailPeriod(CLng(Me.TxtInvoiceNo.Text)) Then
                 SaveInvoice()

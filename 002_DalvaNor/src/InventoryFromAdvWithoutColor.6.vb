@@ -209,6 +209,7 @@ Partial Public Class InventoryFromAdvWithoutColor
                     ' The ledger entries posted under this transcode are removed along with the
                     ' invoice.
                     rs.Open("delete * from ledgerbook  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
+                    rs.Open("delete * from vatregister  where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                     rs.Open("delete * from " & dbnametemp & " where billname='" & TabPageName & "'", Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 End If
                 IsInstartupPosition = True
@@ -238,6 +239,8 @@ Partial Public Class InventoryFromAdvWithoutColor
             ' setting stays.
             If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
             ' 1 prints directly and 0 previews; any other value does nothing.
+            ' A preview shown before leaves its own controller on the document under Mono.
+            PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
             If PrintOption = 1 Then
                 PrtDoc.Print()
             ElseIf PrintOption = 0 Then

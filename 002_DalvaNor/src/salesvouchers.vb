@@ -228,6 +228,8 @@ Public Class salesvouchers
         If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
         ' PrintOption 1 prints straight away and 0 opens the preview dialog; any other value does
         ' nothing.
+        ' The preview shown before leaves its own controller on the document under Mono.
+        PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
         If PrintOption = 1 Then
             PrtDoc.Print()
         ElseIf PrintOption = 0 Then

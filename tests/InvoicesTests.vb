@@ -1,0 +1,206 @@
+''' <summary>
+''' Purchase and sales invoices through InventoryEntryForm and the entry control of each company
+''' type (0 InventoryFormS ... 6 InventoryFormAddvanceLVH), as a user enters them.
+''' </summary>
+Public Class InvoicesTests
+
+    ''' <summary>A control (Friend field) of a form or entry control by name.</summary>
+    Private Shared Function Ctl(o As Object, name As String) As Object
+        Return o.GetType().GetProperty(name, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public).GetValue(o)
+    End Function
+
+    ''' <summary>Makes a stock item with the company type's own stock form.</summary>
+    Private Shared Sub AddStock(code As String, qty As Integer, rate As Integer)
+        Dim f As Object
+        If mainModule.CompanyType <= mainModule.CompanyTypeStruct.Simplewithvat Then f = New StockItem0 Else f = New OpeningStock
+        f.Show()
+        Ctl(f, "TxtGroup").Text = "*Primary"
+        Ctl(f, "TxtStockCode").Text = code
+        Ctl(f, "TxtQty").Text = qty.ToString
+        Ctl(f, "TxtRate").Text = rate.ToString
+        If TypeOf f Is OpeningStock Then Ctl(f, "TxtMRP").Text = (rate * 2).ToString
+        If Ctl(f, "TxtTax").Items.Count > 0 Then Ctl(f, "TxtTax").SelectedIndex = 0
+        Ctl(f, "UserButton1").PerformClick()
+        f.Dispose()
+    End Sub
+
+    ''' <summary>Opens the entry window of a voucher kind and returns its first bill's control.</summary>
+    Private Shared Function OpenEntry(kind As String, ByRef host As InventoryEntryForm) As Object
+        host = New InventoryEntryForm(kind, 0)
+        host.Show()
+        Return host.TabControl1.TabPages(0).Controls(0)
+    End Function
+
+    ''' <summary>Picks an item, types quantity and rate, and adds the line.</summary>
+    Private Shared Sub AddLine(c As Object, code As String, qty As Integer, rate As Integer)
+        Ctl(c, "BtnAdd").Focus()
+        Ctl(c, "TxtStockCode").SelectedIndex = Ctl(c, "TxtStockCode").FindStringExact(code)
+        If c.GetType().GetMethod("TxtStockCode_LostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance) IsNot Nothing Then TestDb.CallPrivate(c, "TxtStockCode_LostFocus")
+        Ctl(c, "TxtQty").Text = qty.ToString
+        Ctl(c, "TxtRate").Text = rate.ToString
+        TestDb.CallPrivate(c, "TxtQty_LostFocus")
+        Ctl(c, "BtnAdd").PerformClick()
+    End Sub
+
+    Private Shared Function Qty(code As String) As Double
+        Return CDbl(TestDb.Scalar("select sum(stockqty) from stockdbf where stockcode='" & code & "'"))
+    End Function
+
+    ''' <summary>A fresh company of the type with a party ledger and two stock items.</summary>
+    Private Shared Sub Start(companyType As Integer)
+        TestDb.FreshCompany(companyType)
+        Dim l As New LedgerCreate
+        l.Show()
+        l.TxtLedgerName.Text = "Ravi Traders"
+        l.TxtLedgerType.Text = "Customers Accounts"
+        l.BtnSave.PerformClick()
+        l.Dispose()
+        AddStock("Soap", 10, 25)
+        AddStock("Oil", 5, 100)
+    End Sub
+
+    ''' <summary>Enters a two-line credit invoice for Ravi Traders and saves it.</summary>
+    Private Shared Function Enter(kind As String, q1 As Integer, r1 As Integer, q2 As Integer, r2 As Integer, ByRef host As InventoryEntryForm) As Object
+        Dim c = OpenEntry(kind, host)
+        Ctl(c, "TxtLedgerName").Text = "Ravi Traders"
+        Ctl(c, "TxtPayMethod").Text = "Credit"
+        AddLine(c, "Soap", q1, r1)
+        AddLine(c, "Oil", q2, r2)
+        Assert.Equal(2, Ctl(c, "StockList").RowCount)
+        Ctl(c, "BtnSave").PerformClick()
+        Return c
+    End Function
+
+    <Theory>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
+    Public Sub PurchaseAndSaleMoveStockAndBalance(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Enter("Purchase", 4, 20, 2, 90, host)
+        host.Dispose()
+        Assert.Equal(14.0, Qty("Soap"))
+        Assert.Equal(7.0, Qty("Oil"))
+        Assert.Equal("260.00 Cr", mainModule.GetCurrentBalance("Ravi Traders"))
+        Enter("Sales", 3, 30, 1, 120, host)
+        host.Dispose()
+        Assert.Equal(11.0, Qty("Soap"))
+        Assert.Equal(6.0, Qty("Oil"))
+        Assert.Equal("50.00 Cr", mainModule.GetCurrentBalance("Ravi Traders"))
+        Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchregister"))
+        Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from salesregister"))
+    End Sub
+    <Theory>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
+    Public Sub NewInvoicesNumberedInTurnOpenedOneKeepsItsNumberAndDeleteUndoesIt(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = Enter("Purchase", 4, 20, 2, 90, host)
+        Ctl(c, "BtnNew").PerformClick()
+        AddLine(c, "Soap", 1, 20)
+        Ctl(c, "BtnSave").PerformClick()
+        host.Dispose()
+        Assert.Equal("1,2", "" & TestDb.Scalar("select group_concat(StockInvoiceno, ',') from (select StockInvoiceno from purchregister order by transcode)"))
+        Dim code = TestDb.Scalar("select transcode from purchregister where StockInvoiceno='1'")
+        If companyType <> 0 Then Assert.NotEqual(0L, CLng(TestDb.Scalar("select count(*) from vatregister where transcode=" & code)))
+
+        Dim edit As New OpenInvoiceInEditMode("Purchase", code)
+        edit.Show()
+        c = edit.TabControl1.TabPages(0).Controls(0)
+        Assert.Equal(2, Ctl(c, "StockList").RowCount)
+        AddLine(c, "Soap", 1, 20)
+        Ctl(c, "BtnSave").PerformClick()
+        Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchregister where transcode=" & code))
+        Assert.Equal("3", mainModule.GetInvoiceNo(mainModule.InvoiceTypeEnm.PurchaseInvoice))
+        Assert.Equal(16.0, Qty("Soap"))
+
+        Ctl(c, "BtnDelete").PerformClick()
+        edit.Dispose()
+        Assert.Equal(11.0, Qty("Soap"))
+        Assert.Equal(5.0, Qty("Oil"))
+        For Each t In {"purchregister", "purchdbf", "ledgerbook", "vatregister"}
+            Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from " & t & " where transcode=" & code)))
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub InvoiceNumberedTenIsRefusedInTheTrial()
+        Start(3)
+        mainModule.Conn.Execute("update company set SalesNo=10")
+        Dim host As InventoryEntryForm = Nothing
+        Enter("Sales", 1, 30, 1, 120, host)
+        host.Dispose()
+        Assert.Contains("The Demo Period allows only 10 Invoice......", TestDb.Messages)
+        Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from salesregister")))
+    End Sub
+
+    <Fact>
+    Public Sub ZeroAmountLineIsRefusedUnlessAllowed()
+        Start(0)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Purchase", host)
+        AddLine(c, "Soap", 1, 0)
+        Assert.Equal(0, Ctl(c, "StockList").RowCount)
+        mainModule.MyAppSettings.IsAllowZeroAmount = True
+        Try
+            AddLine(c, "Soap", 1, 0)
+            Assert.Equal(1, Ctl(c, "StockList").RowCount)
+        Finally
+            mainModule.MyAppSettings.IsAllowZeroAmount = False
+            host.Dispose()
+        End Try
+    End Sub
+    <Fact>
+    Public Sub SecondBillOpensInATabAndClosesAgain()
+        Start(3)
+        Dim host As InventoryEntryForm = Nothing
+        OpenEntry("Sales", host)
+        host.BtnNewInvoice.PerformClick()
+        Assert.Equal(2, host.TabControl1.TabCount)
+        Dim second = host.TabControl1.TabPages(1).Controls(0)
+        Ctl(second, "BtnClose").PerformClick()
+        host.Refresh()
+        Application.DoEvents()
+        Assert.Equal(1, host.TabControl1.TabCount)
+        Assert.Equal(0, host.TabControl1.SelectedIndex)
+        host.Dispose()
+    End Sub
+    <Fact>
+    Public Sub SavedInvoicePreviewsThroughThePrintScheme()
+        Start(0)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = Enter("Purchase", 4, 20, 2, 90, host)
+        Dim t As New Timer With {.Interval = 100}
+        AddHandler t.Tick, Sub()
+                               Dim f = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(x) x.Modal AndAlso x.Visible)
+                               If TypeOf f Is PrintDlg Then
+                                   DirectCast(f, PrintDlg).OptPreview.Checked = True
+                                   DirectCast(f, PrintDlg).OK_Button.PerformClick()
+                               ElseIf TypeOf f Is PrintPreviewDialog AndAlso "" & TestDb.Scalar("select printtext from PrintFieldLabels where dbfield='netinvoiceamount'") <> "" Then
+                                   f.Close()
+                               End If
+                           End Sub
+        t.Start()
+        Ctl(c, "BtnPrint").PerformClick()
+        t.Dispose()
+        host.Dispose()
+        Assert.Equal("Ravi Traders", TestDb.Scalar("select printtext from PrintFieldLabels where dbfield='ledgername'"))
+        Assert.Equal(260.0, CDbl(TestDb.Scalar("select printtext from PrintFieldLabels where dbfield='netinvoiceamount'")))
+    End Sub
+    <Theory>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
+    Public Sub PurchaseReturnAndSalesReturnMoveStockBack(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Enter("Debit Note", 2, 25, 1, 100, host)
+        host.Dispose()
+        Assert.Equal(8.0, Qty("Soap"))
+        Assert.Equal(4.0, Qty("Oil"))
+        Enter("Credit Note", 1, 30, 1, 120, host)
+        host.Dispose()
+        Assert.Equal(9.0, Qty("Soap"))
+        Assert.Equal(5.0, Qty("Oil"))
+        Assert.Equal("150|150", "" & TestDb.Scalar("select sum(dr) || '|' || sum(cr) from ledgerbook where ledgername='Ravi Traders'"))
+        Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchretregister"))
+        Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from salesretregister"))
+    End Sub
+End Class
