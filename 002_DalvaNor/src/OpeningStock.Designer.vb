@@ -803,7 +803,7 @@ Partial Class OpeningStock
         Me.tSno.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.None
         Me.tSno.FillWeight = 54.70953!
         Me.tSno.HeaderText = "SNo"
-        Me.tSno.Name = "tSno"
+        Me.tSno.Name = "tsno"
         Me.tSno.Width = 40
         '
         'titemcode
@@ -848,7 +848,7 @@ Partial Class OpeningStock
         Me.tQty.DefaultCellStyle = DataGridViewCellStyle2
         Me.tQty.FillWeight = 54.70953!
         Me.tQty.HeaderText = "Qty"
-        Me.tQty.Name = "tQty"
+        Me.tQty.Name = "tqty"
         Me.tQty.Width = 50
         '
         'topqty
@@ -883,7 +883,7 @@ Partial Class OpeningStock
         Me.tTax.DefaultCellStyle = DataGridViewCellStyle5
         Me.tTax.FillWeight = 54.70953!
         Me.tTax.HeaderText = "TAX"
-        Me.tTax.Name = "tTax"
+        Me.tTax.Name = "ttax"
         Me.tTax.Width = 50
         '
         'tnetrate
@@ -924,7 +924,7 @@ Partial Class OpeningStock
         'tID
         '
         Me.tID.HeaderText = "ID"
-        Me.tID.Name = "tID"
+        Me.tID.Name = "tid"
         Me.tID.Visible = False
         '
         'OpeningStock

@@ -357,7 +357,14 @@ Public Class OpeningStock
             RS.Close()
         End If
         If MsgBox("Do You want to Add? ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+            Dim NewStockCode As String = TxtStockCode.Text
             Call SaveStock()
+            ' Opened as a dialog from an invoice's Alt+C, the new code goes back to the caller.
+            If Me.Modal Then
+                CreateStockCodeName = NewStockCode
+                Me.DialogResult = Windows.Forms.DialogResult.OK
+                Exit Sub
+            End If
             If IsLoadStockItems.Checked Then
                 LoadStockItems(TxtStockCode, "")
                 LoadStockSize(TxtSize, "")

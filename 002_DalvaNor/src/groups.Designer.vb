@@ -99,24 +99,28 @@ Partial Class groups
         Me.tsno.HeaderText = "S.No"
         Me.tsno.Name = "tsno"
         Me.tsno.ReadOnly = True
+        Me.tsno.FillWeight = 20!
         '
         'tname
         '
         Me.tname.HeaderText = "Group Name"
         Me.tname.Name = "tname"
         Me.tname.ReadOnly = True
+        Me.tname.FillWeight = 100!
         '
         'troot
         '
         Me.troot.HeaderText = "Under Group"
         Me.troot.Name = "troot"
         Me.troot.ReadOnly = True
+        Me.troot.FillWeight = 100!
         '
         'tlevel
         '
         Me.tlevel.HeaderText = "Level"
         Me.tlevel.Name = "tlevel"
         Me.tlevel.ReadOnly = True
+        Me.tlevel.FillWeight = 20!
         '
         'Panel2
         '
