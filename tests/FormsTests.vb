@@ -4,29 +4,6 @@
 ''' </summary>
 Public Class FormsTests
 
-    ''' <summary>Runs an action once on the first open modal form of type T.</summary>
-    Private Class OnDialog(Of T As Form)
-        Implements IDisposable
-        Private WithEvents Tick As New Timer With {.Interval = 50}
-        Private ReadOnly Act As Action(Of T)
-
-        Public Sub New(act As Action(Of T))
-            Me.Act = act
-            Tick.Start()
-        End Sub
-
-        Private Sub Tick_Tick(sender As Object, e As EventArgs) Handles Tick.Tick
-            Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Modal)
-            If f Is Nothing Then Exit Sub
-            Tick.Stop()
-            Act(f)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Tick.Dispose()
-        End Sub
-    End Class
-
     Private Shared Function Cells(c As Control) As List(Of String)
         Dim l As New List(Of String)
         If TypeOf c Is DataGridView Then
@@ -106,7 +83,7 @@ Public Class FormsTests
         list.InvoiceList.CurrentCell = list.InvoiceList.Rows(0).Cells(0)
         Dim opened As Single = 0
         Dim shownNo As String = ""
-        Using New OnDialog(Of OpenInvoiceInEditMode)(Sub(f)
+        Using New OnModal(Of OpenInvoiceInEditMode)(Sub(f)
                                                          opened = f.InvOpenedTransCode
                                                          shownNo = f.Controls.Find("TxtInvoiceNo", True).First().Text
                                                          f.Close()
@@ -140,7 +117,7 @@ Public Class FormsTests
     Public Sub StockItemCreatedFromInvoiceReturnsItsCode()
         TestDb.FreshCompany(0)
         Dim item As New StockItem0
-        Using New OnDialog(Of StockItem0)(Sub(f)
+        Using New OnModal(Of StockItem0)(Sub(f)
                                               f.TxtGroup.Text = "*Primary"
                                               f.TxtStockCode.Text = "Soap"
                                               f.TxtQty.Text = "10"

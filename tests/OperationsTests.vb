@@ -4,29 +4,6 @@
 ''' </summary>
 Public Class OperationsTests
 
-    ''' <summary>Once a modal form of type T is open, runs the action on it.</summary>
-    Private Class OnModal(Of T As Form)
-        Implements IDisposable
-        Private WithEvents Tick As New Timer With {.Interval = 50}
-        Private ReadOnly Act As Action(Of T)
-
-        Public Sub New(act As Action(Of T))
-            Me.Act = act
-            Tick.Start()
-        End Sub
-
-        Private Sub Tick_Tick(sender As Object, e As EventArgs) Handles Tick.Tick
-            Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Modal)
-            If f Is Nothing Then Exit Sub
-            Tick.Stop()
-            Act(f)
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Tick.Dispose()
-        End Sub
-    End Class
-
     Private Shared Sub Employees(ParamArray names() As String)
         Dim emp As New Employeee
         emp.Show()

@@ -80,3 +80,26 @@ Public Module TestDb
         Next
     End Sub
 End Module
+
+''' <summary>Runs an action once on the first open modal form of type T (a dialog the code shows).</summary>
+Public Class OnModal(Of T As Form)
+    Implements IDisposable
+    Private WithEvents Tick As New Timer With {.Interval = 50}
+    Private ReadOnly Act As Action(Of T)
+
+    Public Sub New(act As Action(Of T))
+        Me.Act = act
+        Tick.Start()
+    End Sub
+
+    Private Sub Tick_Tick(sender As Object, e As EventArgs) Handles Tick.Tick
+        Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Modal)
+        If f Is Nothing Then Exit Sub
+        Tick.Stop()
+        Act(f)
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Tick.Dispose()
+    End Sub
+End Class
