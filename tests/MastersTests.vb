@@ -140,8 +140,10 @@ Public Class MastersTests
         Assert.Equal(1, f.StockList.RowCount)
         f.StockList.CurrentCell = f.StockList.Rows(0).Cells("titemcode")
         TestDb.CallPrivate(f, "StockList_CellDoubleClick", f.StockList, New DataGridViewCellEventArgs(1, 0))
+        Assert.Equal("Alter", f.UserButton1.Text)
         f.TxtQty.Text = "60"
         f.UserButton1.PerformClick()
+        Assert.Equal("Add", f.UserButton1.Text)
         Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockqty from stockdbf where stockcode='Lux 100g'")))
         Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockopqty from stockdbf where stockcode='Lux 100g'")))
         f.Dispose()

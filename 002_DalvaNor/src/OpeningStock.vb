@@ -438,7 +438,7 @@ Public Class OpeningStock
             ' Alter mode ends here whatever the outcome, so the next save is a plain add.
             IsModifingStock = False
             BtnopCancel.Visible = False
-            BtnAdd.Text = "Add"
+            UserButton1.Text = "Add"
             TxtTax.Enabled = True
         Else
             ' The key is checked again here, so a caller that skips the button's check still
@@ -550,7 +550,7 @@ Public Class OpeningStock
                 End If
                 IsModifingStock = True
                 BtnopCancel.Visible = True
-                BtnAdd.Text = "Alter"
+                UserButton1.Text = "Alter"
                 TxtStockCode.Focus()
                 MainForm.SetStatusText("Alter Mode is activated, to cancel, press Cancel")
             Else
@@ -563,7 +563,7 @@ Public Class OpeningStock
         ' The Op fields are left as they are. They are only read while IsModifingStock is True.
         IsModifingStock = False
         BtnopCancel.Visible = False
-        BtnAdd.Text = "Add"
+        UserButton1.Text = "Add"
         TxtStockCode.Text = ""
         TxtSize.Text = ""
         TxtColor.Text = ""
