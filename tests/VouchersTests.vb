@@ -70,6 +70,18 @@ Public Class VouchersTests
         Assert.False(f.IsDisposed)
         Assert.Equal(0L, Rows(""))
         f.Dispose()
+        ' The totals follow an edited middle line and a zeroed last line.
+        f = Enter("Journal", "Salary A/C", 1000, "Cash", 600, "CD Cr")
+        For Each edit In {({1, 700, 1100}), ({2, 0, 700})}
+            Dim r = DirectCast(f.PayList.Tb.Controls(edit(0)), VoucherRow)
+            r.TxtAmount.Text = CStr(edit(1))
+            TestDb.CallPrivate(r, "TxtAmount_LostFocus")
+            Assert.Equal(FormatNumber(edit(2), 2), f.TxtCreditTotal.Text)
+        Next
+        f.BtnSave2.PerformClick()
+        Assert.Contains("The Debit and Credit Amount must match", TestDb.Messages.Last())
+        Assert.Equal(0L, Rows(""))
+        f.Dispose()
     End Sub
 
     <Fact>

@@ -268,9 +268,10 @@ Public Class VoucherEntryControl
             End If
 
         Else
-            ' A zero amount on a third or later row returns here, before AmountEnteredEvent is
-            ' raised.
+            ' A zero amount on a third or later row adds or removes no row; the totals still
+            ' follow it.
             If CDbl(DirectCast(Tb.Controls(Tb.Controls.IndexOf(mainobj)), VoucherRow).TxtAmount.Text) = 0 Then
+                RaiseEvent AmountEnteredEvent(Me)
                 Exit Sub
             End If
             Dim CrTotal As Double = 0, drtotal As Double = 0
@@ -296,9 +297,10 @@ Public Class VoucherEntryControl
 
             If loadnewrow = True Then
                 ' Only the last row adds a balancing row. Editing a middle row returns here
-                ' without raising AmountEnteredEvent.
+                ' once the totals are recomputed.
                 If Tb.Controls.IndexOf(mainobj) < Tb.Controls.Count - 1 Then
                     ' if this row is not last then exit
+                    RaiseEvent AmountEnteredEvent(Me)
                     Exit Sub
                 End If
                 ' Any row whose amount is zero blocks a new row, so at most one open balancing row
