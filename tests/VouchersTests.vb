@@ -85,6 +85,43 @@ Public Class VouchersTests
     End Sub
 
     <Fact>
+    Public Sub ContraVoucherIsEnteredFromTheAccountsMenuAndListed()
+        TestDb.FreshCompany(0)
+        For Each bank In {"SBI Bank", "Canara Bank"}
+            Dim l As New LedgerCreate
+            l.Show()
+            l.TxtLedgerName.Text = bank
+            l.TxtLedgerType.Text = "Bank Accounts"
+            l.BtnSave.PerformClick()
+            l.Dispose()
+        Next
+        Dim main = DalvaNor.My.MyProject.Forms.MainForm
+        main.Show()
+        main.AccountsToolStripMenuItem.DropDownItems.OfType(Of ToolStripMenuItem)().Single(Function(m) m.Text = "Contra Voucher").PerformClick()
+        Dim f = main.MdiChildren.OfType(Of VoucherAlter)().Single()
+        Assert.Equal("CONTRA VOUCHER ENTRY", f.Text)
+        Dim r = Function(i As Integer) DirectCast(f.PayList.Tb.Controls(i), VoucherRow)
+        r(0).TxtLedgerName.Text = "Cash"
+        r(0).TxtAmount.Text = "2000"
+        TestDb.CallPrivate(r(0), "TxtAmount_LostFocus")
+        r(1).TxtLedgerName.Text = "SBI Bank"
+        r(1).TxtDrCr.Text = "Dr"
+        r(1).TxtAmount.Text = "1200"
+        TestDb.CallPrivate(r(1), "TxtAmount_LostFocus")
+        r(2).TxtLedgerName.Text = "Canara Bank"
+        TestDb.CallPrivate(r(2), "TxtAmount_LostFocus")
+        f.BtnSave2.PerformClick()
+        Assert.True(f.IsDisposed, String.Join(" | ", TestDb.Messages))
+        Assert.Equal(1L, Rows("where vhname='Contra' and vhno='1' and ledgername='Cash' and cr=2000"))
+        Assert.Equal(2000L, CLng(TestDb.Scalar("select sum(dr) from ledgerbook where vhname='Contra' and ledgername like '%Bank'")))
+        main.ShowAllTransactionsToolStripMenuItem.PerformClick()
+        Dim s = main.MdiChildren.OfType(Of ShowLedgerTransactions)().Single()
+        s.UserButton3.PerformClick()
+        Assert.Equal("Contra", s.ListData(4, 0).Value)
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TrialCheckKeepsTheTenthVoucherUnsaved()
         TestDb.FreshCompany(0)
         Dim rs As New ADODB.Recordset

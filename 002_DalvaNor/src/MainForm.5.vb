@@ -218,6 +218,25 @@ Partial Public Class MainForm
         Me.Cursor = Cursors.Arrow
     End Sub
 
+    Private Sub ContraVoucherToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ContraVoucherToolStripMenuItem.Click
+        Me.Cursor = Cursors.WaitCursor
+        Application.DoEvents()
+        If ContraVoucherEntry Is Nothing OrElse ContraVoucherEntry.IsDisposed Then
+            ContraVoucherEntry = New VoucherAlter("Contra", 0)
+            ContraVoucherEntry.MdiParent = Me
+            ContraVoucherEntry.BringToFront()
+            ContraVoucherEntry.Dock = DockStyle.Fill
+            ContraVoucherEntry.Show()
+            ContraVoucherEntry.WindowState = FormWindowState.Maximized
+        Else
+            ContraVoucherEntry.MdiParent = Me
+            ContraVoucherEntry.Dock = DockStyle.Fill
+            ContraVoucherEntry.Show()
+            ContraVoucherEntry.BringToFront()
+        End If
+        Me.Cursor = Cursors.Arrow
+    End Sub
+
     ''' <summary>
     ''' The four voucher books share one handler; the clicked item picks the slot and the kind
     ''' passed to salesvouchers.

@@ -78,6 +78,7 @@ Partial Public Class MainForm
         Me.SingleLedgerReceiptToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripSeparator()
         Me.JournalVoucherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ContraVoucherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ShowJournalsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripSeparator()
         Me.PurchaseVoucherToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -416,7 +417,7 @@ Partial Public Class MainForm
         '
         'AccountsToolStripMenuItem
         '
-        Me.AccountsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PaymentsToolStripMenuItem, Me.ToolStripMenuItem2, Me.ReceiptsToolStripMenuItem, Me.ShowReceiptsToolStripMenuItem, Me.SingleLedgerReceiptToolStripMenuItem, Me.ToolStripMenuItem3, Me.JournalVoucherToolStripMenuItem, Me.ShowJournalsToolStripMenuItem, Me.ToolStripMenuItem4, Me.PurchaseVoucherToolStripMenuItem, Me.SalesVoucherToolStripMenuItem, Me.DisplayVouchersToolStripMenuItem, Me.ToolStripMenuItem17, Me.PurchaseReturnVoucherToolStripMenuItem, Me.SalesReturnVoucherToolStripMenuItem, Me.DisplySalesVoucherToolStripMenuItem})
+        Me.AccountsToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.PaymentsToolStripMenuItem, Me.ToolStripMenuItem2, Me.ReceiptsToolStripMenuItem, Me.ShowReceiptsToolStripMenuItem, Me.SingleLedgerReceiptToolStripMenuItem, Me.ToolStripMenuItem3, Me.JournalVoucherToolStripMenuItem, Me.ContraVoucherToolStripMenuItem, Me.ShowJournalsToolStripMenuItem, Me.ToolStripMenuItem4, Me.PurchaseVoucherToolStripMenuItem, Me.SalesVoucherToolStripMenuItem, Me.DisplayVouchersToolStripMenuItem, Me.ToolStripMenuItem17, Me.PurchaseReturnVoucherToolStripMenuItem, Me.SalesReturnVoucherToolStripMenuItem, Me.DisplySalesVoucherToolStripMenuItem})
         Me.AccountsToolStripMenuItem.Name = "AccountsToolStripMenuItem"
         Me.AccountsToolStripMenuItem.Text = "Accounts"
         '
@@ -468,6 +469,11 @@ Partial Public Class MainForm
         '
         Me.JournalVoucherToolStripMenuItem.Name = "JournalVoucherToolStripMenuItem"
         Me.JournalVoucherToolStripMenuItem.Text = "Journal Voucher"
+        '
+        'ContraVoucherToolStripMenuItem
+        '
+        Me.ContraVoucherToolStripMenuItem.Name = "ContraVoucherToolStripMenuItem"
+        Me.ContraVoucherToolStripMenuItem.Text = "Contra Voucher"
         '
         'ShowJournalsToolStripMenuItem
         '
@@ -953,4 +959,5 @@ Partial Public Class MainForm
 
     End Sub
     Friend WithEvents ReportsMenu As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ContraVoucherToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
 End Class
