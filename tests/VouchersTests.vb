@@ -122,6 +122,26 @@ Public Class VouchersTests
     End Sub
 
     <Fact>
+    Public Sub VoucherListMenusListTheirVouchersOverAllLedgers()
+        TestDb.FreshCompany(0)
+        Save("Payment", "Salary A/C", 500, "CD Cr")
+        Save("Sales Voucher", "CD Dr", 800, "Sales A/c")
+        Save("Journal", "Salary A/C", 100, "Cash")
+        Dim main = DalvaNor.My.MyProject.Forms.MainForm
+        main.Show()
+        Dim listed = Function(item As ToolStripMenuItem) As String
+                         item.PerformClick()
+                         Dim s = main.MdiChildren.OfType(Of ShowLedgerTransactions)().Single()
+                         s.UserButton3.PerformClick()
+                         Return String.Join(",", s.ListData.Rows.Cast(Of DataGridViewRow)().Select(Function(x) CStr(x.Cells(4).Value)).OrderBy(Function(x) x))
+                     End Function
+        Assert.Equal("Payment", listed(main.ShowPaymentsToolStripMenuItem))
+        Assert.Equal("Sales Voucher", listed(main.DisplySalesVoucherToolStripMenuItem))
+        Assert.Equal("Journal,Payment,Sales Voucher", listed(main.DisplayVouchersToolStripMenuItem))
+        main.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub TrialCheckKeepsTheTenthVoucherUnsaved()
         TestDb.FreshCompany(0)
         Dim rs As New ADODB.Recordset

@@ -267,8 +267,9 @@ Partial Public Class MainForm
     End Sub
 
     ''' <summary>
-    ''' Voucher lists open ShowLedgerTransactions with the voucher filter on; the filter is set after
-    ''' Show because the form's Load fills the voucher and ledger lists.
+    ''' Voucher lists open ShowLedgerTransactions over all ledgers with the voucher filter on (off for
+    ''' all vouchers); the filters are set after Show because the form's Load fills the voucher and
+    ''' ledger lists.
     ''' </summary>
     Private Sub VoucherListItems_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ShowPaymentsToolStripMenuItem.Click, ShowReceiptsToolStripMenuItem.Click, ShowJournalsToolStripMenuItem.Click, DisplySalesVoucherToolStripMenuItem.Click, DisplayVouchersToolStripMenuItem.Click, ShowAllTransactionsToolStripMenuItem.Click
         Me.Cursor = Cursors.WaitCursor
@@ -277,8 +278,8 @@ Partial Public Class MainForm
         ShowLedgerTransactions.MdiParent = Me
         ShowLedgerTransactions.Dock = DockStyle.Fill
         ShowLedgerTransactions.Show()
-        If sender Is ShowAllTransactionsToolStripMenuItem Then
-            ShowLedgerTransactions.TxtLedgerName.Text = "*All"
+        ShowLedgerTransactions.TxtLedgerName.Text = "*All"
+        If sender Is ShowAllTransactionsToolStripMenuItem Or sender Is DisplayVouchersToolStripMenuItem Then
             ShowLedgerTransactions.TxtIsVouchers.Checked = False
         Else
             ShowLedgerTransactions.TxtIsVouchers.Checked = True
