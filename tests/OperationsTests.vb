@@ -1,6 +1,6 @@
 ''' <summary>
 ''' Payroll (PaySalary, EmployeeReport), lorry trips (NewTrasaction, selectchitmembers,
-''' TransactionAccounts) and production entries (production, OpenProduction).
+''' TransactionAccounts) and production entries (production, ProductionAdv, OpenProduction).
 ''' </summary>
 Public Class OperationsTests
 
@@ -197,6 +197,46 @@ Public Class OperationsTests
         p.BtnDelete.PerformClick()
         Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from production")) + CLng(TestDb.Scalar("select count(*) from productions")))
         Assert.Equal("50|200|0", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
+        p.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ProductionAdvResavedWithANewLineSavesEveryLineAndOpenSearchesByName()
+        TestDb.FreshCompany(2)
+        Employees("Anil Kumar", "Ravi Das")
+        mainModule.Conn.Execute("insert into stockdbf (stockcode, stocksize, stockcolor, stockmrp, stockqty) values ('Fabric', '-', '-', 0, 100), ('Button', '-', '-', 0, 200), ('Shirt', 'M', 'Blue', 499, 0), ('Shirt', 'L', 'Blue', 499, 0)")
+        Dim p As New ProductionAdv
+        p.Show()
+        For Each line As String() In {({"Fabric", "10"}), ({"Button", "20"})}
+            p.TxtSITemName.Text = line(0) : p.TxtSITemSize.Text = "-" : p.TxtSITemColor.Text = "-" : p.TxtSMRP.Text = "0"
+            p.TxtSQty.Text = line(1) : p.TxtSRate.Text = "5"
+            p.BtnSAdd.PerformClick()
+        Next
+        Dim made = Sub(size As String, qty As String)
+                       p.TxtDItemName.Text = "Shirt" : p.TxtDItemSize.Text = size : p.TxtDItemColor.Text = "Blue" : p.TxtDMRP.Text = "499"
+                       p.TxtDQty.Text = qty : p.TxtDRate.Text = "150"
+                       p.BtnDAdd.PerformClick()
+                   End Sub
+        made("M", "3")
+        p.TxtEmployeeName.Text = "Ravi Das"
+        p.BtnSave.PerformClick()
+        Dim listed As New List(Of Integer)
+        Using New OnModal(Of OpenProduction)(Sub(d)
+                                                  d.TxtSearchByName.Text = "Anil"
+                                                  listed.Add(d.InvoiceList.RowCount)
+                                                  d.TxtSearchByName.Text = "Ravi"
+                                                  listed.Add(d.InvoiceList.RowCount)
+                                                  d.InvoiceList.CurrentCell = d.InvoiceList.Item(0, 0)
+                                                  d.BtnOpen.PerformClick()
+                                              End Sub)
+            p.BtnOpen.PerformClick()
+        End Using
+        Assert.Equal({0, 1}, listed)
+        made("L", "2")
+        p.BtnSave.PerformClick()
+        Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from production")))
+        Assert.Equal(5.0, CDbl(TestDb.Scalar("select totadqty from production")))
+        Assert.Equal("90|180|3|2", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
         p.Dispose()
     End Sub
 End Class

@@ -75,7 +75,7 @@ Public Class OpenProduction
     End Sub
 
     Private Sub TxtSearchByName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TxtSearchByName.TextChanged
-        If TxtsearchBox.TextLength > 0 Then
+        If TxtSearchByName.TextLength > 0 Then
             LoadInvoices("  and  EmployeeName like '%" & Replace(TxtSearchByName.Text, "'", "''") & "%'")
         Else
             LoadInvoices()

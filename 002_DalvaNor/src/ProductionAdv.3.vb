@@ -25,7 +25,6 @@ Partial Public Class ProductionAdv
             rs.Close()
             rs.Open("Select * from " & ProductionDestinationDbf & " where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
             If rs.RecordCount > 0 Then
-                ItemListD.RowCount = rs.RecordCount
                 rs.MoveFirst()
                 For i As Integer = 0 To rs.RecordCount - 1
                     Sql = "update stockdbf set stockqty=stockqty-" & rs.Fields("itemqty").Value & "  where stockcode='" & SqlText(rs.Fields("itemName").Value) & "' and stocksize='" & SqlText(rs.Fields("itemsize").Value) & "' and stockcolor='" & SqlText(rs.Fields("itemcolor").Value) & "' and stockmrp=" & rs.Fields("itemMrp").Value
