@@ -87,6 +87,20 @@ Public Class OperationsTests
         r.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SalaryModifiedKeepsItsVoucherNumber()
+        TestDb.FreshCompany(0)
+        Employees("Ravi Das")
+        Dim f As New PaySalary
+        f.Show()
+        Pay(f, "Ravi Das", "Pay By Cash", "12000")
+        f.SalaryList.CurrentCell = f.SalaryList.Item(1, 0)
+        TestDb.CallPrivate(f, "SalaryList_CellDoubleClick", f.SalaryList, New DataGridViewCellEventArgs(1, 0))
+        Pay(f, "Ravi Das", "Pay By Cash", "12500")
+        Assert.Equal("1|1", TestDb.Scalar("select group_concat(vhno, '|') from ledgerbook where vhname='Salary'"))
+        f.Dispose()
+    End Sub
+
     Private Shared Sub Trip(t As NewTrasaction, lorry As String, tons As String, expense As String)
         t.TxtLorryNo.Text = lorry
         t.TxtDriverName.Text = "Anil Kumar"

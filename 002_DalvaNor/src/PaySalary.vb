@@ -323,6 +323,14 @@ Public Class PaySalary
                 TxtSalaryLedger.Text = rs.Fields("salaryac").Value
 
                 rs.Close()
+                ' The voucher number is kept only on the entry's ledgerbook rows.
+                Dim Cmd As New ADODB.Command
+                Cmd.ActiveConnection = Conn
+                Cmd.CommandText = "Select vhno from ledgerbook where transcode=?"
+                Cmd.Parameters.Append(Cmd.CreateParameter(, ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , TransCode))
+                rs.Open(Cmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                If rs.RecordCount > 0 Then Txtinvoiceno.Text = rs.Fields("vhno").Value
+                rs.Close()
                 BtnPay.Text = "Modify"
                 ' Set last, after all fields are filled from the stored row.
                 IsOpen = True
