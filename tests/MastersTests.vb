@@ -53,6 +53,22 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub EmployeeLedgerWithoutPostingsIsDeletedFromTheLedgerList()
+        TestDb.FreshCompany(0)
+        Dim emp As New Employeee
+        emp.Show()
+        emp.TxtEmpName.Text = "Ravi Das"
+        emp.BtnSave.PerformClick()
+        emp.Dispose()
+        Dim f As New ledgers
+        f.Show()
+        SelectRow(f.LedgerList, "tname", "Ravi Das")
+        f.UserButton2.PerformClick()
+        Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from ledgerdbf where sname='Ravi Das'")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub LedgerPhotoIsSavedAndARenameReachesEveryTable()
         Dim folder As String = TestDb.FreshCompany(0)
         Dim f As New LedgerCreate("")

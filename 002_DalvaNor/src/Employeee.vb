@@ -94,7 +94,6 @@ Public Class Employeee
             rs.AddNew()
             rs.Fields("sname").Value = TxtEmpName.Text
             rs.Fields("snametemp").Value = Replace(TxtEmpName.Text, " ", "")
-            rs.Fields("IsActive").Value = True
         End If
         rs.Fields("ledgertype").Value = TxtGroup.Text
         rs.Fields("street").Value = TxtStreet.Text
