@@ -166,6 +166,39 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub OpeningStockAlterAfterAGroupRenameKeepsPurchasedStockAndTheNewGroup()
+        TestDb.FreshCompany(2)
+        AddRow("stockgroups", "groupname", "Garments", "root", "*Primary", "level", 1)
+        Dim f As New OpeningStock
+        f.Show()
+        f.TxtGroup.Text = "Garments"
+        f.TxtStockCode.Text = "Shirt A1"
+        f.TxtSize.Text = "L"
+        f.TxtColor.Text = "Blue"
+        f.TxtMRP.Text = "499"
+        f.TxtQty.Text = "10"
+        f.TxtRate.Text = "300"
+        f.TxtTax.Text = "0"
+        f.UserButton1.PerformClick()
+        f.Dispose()
+        Dim a As New StockGroupAlter("Garments")
+        a.Show()
+        a.TxtSubGroup.Text = "Apparel"
+        a.UserButton1.PerformClick()
+        a.Dispose()
+        mainModule.Conn.Execute("update stockdbf set stockqty=stockqty+20")
+        f = New OpeningStock
+        f.Show()
+        f.StockList.CurrentCell = f.StockList.Rows(0).Cells("titemcode")
+        TestDb.CallPrivate(f, "StockList_CellDoubleClick", f.StockList, New DataGridViewCellEventArgs(1, 0))
+        f.TxtQty.Text = "12"
+        f.UserButton1.PerformClick()
+        Assert.Equal(32.0, CDbl(TestDb.Scalar("select stockqty from stockdbf where stockcode='Shirt A1'")))
+        Assert.Equal("Apparel", TestDb.Scalar("select stockgroup from stockdbf where stockcode='Shirt A1'"))
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub StockListSavesTheRowsNewRatesAndQuantity()
         TestDb.FreshCompany(3)
         AddRow("stockdbf", "stockcode", "Surf", "stockname", "Surf", "stockgroup", "*Primary", "stocksize", "M", "stockcolor", "Red", "stockmrp", 90, "stockqty", 20, "stockrate", 75)

@@ -417,8 +417,8 @@ Public Class OpeningStock
                     RS.Fields("stockvat").Value = TxtTax.Text
                 End If
 
-                RS.Fields("stockqty").Value = CDbl(TxtQty.Text)
-                RS.Fields("stockqty").Value = CDbl(TxtQty.Text)
+                RS.Fields("stockqty").Value = Me.PresentQty - Me.OpStockQty
+                RS.Fields("stockqty").Value = RS.Fields("stockqty").Value + CDbl(TxtQty.Text)
                 RS.Fields("stockrate").Value = TxtRate.Text
                 RS.Fields("StockSalesRate").Value = TxtRate.Text
                 RS.Fields("stockopqty").Value = TxtQty.Text

@@ -466,10 +466,10 @@ Module mainModule
         Return Nz(Scalar("select sum(stockqty) as v from stockdbf where stockcode=?", code & "")).ToString
     End Function
 
-    ''' <summary>The stock group of an item code (from the item list, else the stock), else *Primary.</summary>
+    ''' <summary>The stock group of an item code (from the stock, else the item list), else *Primary.</summary>
     Public Function GetStockGroupName(ByVal stockCode As String) As String
-        Dim G As Object = Scalar("select stockgroup as v from stockitems where stocktempname=?", Replace(stockCode & "", " ", ""))
-        If G Is Nothing Then G = Scalar("select stockgroup as v from stockdbf where stockcode=?", stockCode & "")
+        Dim G As Object = Scalar("select stockgroup as v from stockdbf where stockcode=?", stockCode & "")
+        If G Is Nothing Then G = Scalar("select stockgroup as v from stockitems where stocktempname=?", Replace(stockCode & "", " ", ""))
         If G Is Nothing OrElse (G & "") = "" Then Return "*Primary"
         Return G
     End Function
