@@ -250,6 +250,24 @@ Public Class ReportJobsTests
     End Sub
 
     <Fact>
+    Public Sub DayBookDetailShowsTheOtherLinesOfThePeriodsVouchers()
+        Trading()
+        Dim f As New CustomerReport("Day Book")
+        f.Show()
+        f.TxtIsPeriod.Checked = True
+        f.txtStartDate.Value = Today.AddDays(-3)
+        f.txtEndDate.Value = Today
+        f.TxtDetailedView.Checked = True
+        Dim g = Grids(f.ledgerwiseviewer)(1)
+        Dim names = Column(g, g.Columns("VhName").Index)
+        ' Under the first lines of the last three days' four vouchers, only their other lines: none of
+        ' the purchase of five days ago (the last row is the total line).
+        Assert.Equal({"Debit Note", "Credit Note", "Sales", ""}, names.Distinct())
+        Assert.Equal(15, names.Count)
+        f.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub StockPricePanelListsAndSearchesByCode()
         Trading()
         Dim s As New Sidebarwindow

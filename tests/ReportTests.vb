@@ -98,8 +98,9 @@ Public Class ReportTests
         ' The brought-forward row is added after SetDataSource and still heads the statement.
         Assert.StartsWith("BF ", Column(gs(0), "AcLedger")(0))
         Assert.Equal({"500.00", "300.00", "800.00"}, Column(gs(0), "Dr"))
-        ' The detail subreport holds the other vouchers' lines (CD Dr against Cash).
-        Assert.Equal({"CD Dr", "Cash", ""}, Column(gs(1), "LedgerName"))
+        ' The detail subreport holds only the statement's vouchers' other lines: a two-line journal has
+        ' none, and CD Dr against Cash is another voucher.
+        Assert.Equal(0, gs(1).Rows.Count)
         f.Dispose()
     End Sub
 

@@ -15,6 +15,15 @@ Imports System.ComponentModel
 Public Class DayBookRep1
     Inherits ReportClass
     
+    ''' <summary>
+    ''' The detail subreport is linked to the main report by the voucher's transcode: under each row
+    ''' it shows only the other lines of that row's voucher.
+    ''' </summary>
+    Public Sub New()
+        MyBase.New()
+        Me.Subreports(0).DataDefinition.RecordSelectionFormula = "{LEDGERBOOK.TransCode} = {?Pm-LEDGERBOOK.TransCode}"
+    End Sub
+    
     Public Overrides Property ResourceName() As String
         Get
             Return "DayBookRep1.rpt"

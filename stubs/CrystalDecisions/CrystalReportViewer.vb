@@ -2,6 +2,9 @@
 ' shows the report's text objects and formula texts as a heading, then every table handed to SetDataSource
 ' (of the report and of each subreport) in a read-only grid, rows in table order, with a total line for the
 ' amount columns. The DataSet is read when the report is shown, so rows added after SetDataSource appear.
+' A subreport linked as Crystal links one, by the selection formula {TABLE.field} = {?Pm-MAINTABLE.field},
+' shows for each main row in turn only its rows whose field equals that main row's.
+Imports System.Text.RegularExpressions
 Imports CrystalDecisions.CrystalReports.Engine
 
 Namespace CrystalDecisions.Windows.Forms
@@ -54,7 +57,7 @@ Namespace CrystalDecisions.Windows.Forms
                 Next
                 AddTables(rep)
                 For Each sr In rep.Subreports.List
-                    AddTables(sr)
+                    AddTables(sr, rep)
                 Next
             End If
             _page.ResumeLayout()
@@ -69,13 +72,29 @@ Namespace CrystalDecisions.Windows.Forms
             _page.Controls.Add(l)
         End Sub
 
-        Private Sub AddTables(ByVal rep As ReportDocument)
+        Private Sub AddTables(ByVal rep As ReportDocument, Optional ByVal main As ReportDocument = Nothing)
             If rep.DataSource Is Nothing Then Exit Sub
+            Dim link = Regex.Match(rep.DataDefinition.RecordSelectionFormula, "^\s*\{(\w+)\.(\w+)\}\s*=\s*\{\?Pm-(\w+)\.(\w+)\}\s*$")
             For Each table As DataTable In rep.DataSource.Tables
+                If link.Success AndAlso main IsNot Nothing AndAlso main.DataSource IsNot Nothing AndAlso String.Equals(table.TableName, link.Groups(1).Value, StringComparison.OrdinalIgnoreCase) Then
+                    table = Linked(table, link.Groups(2).Value, main.DataSource.Tables(link.Groups(3).Value), link.Groups(4).Value)
+                End If
                 AddLine(table.TableName, True)
                 _page.Controls.Add(MakeGrid(table))
             Next
         End Sub
+
+        ' The rows of table linked to each row of main in turn; a main row with no value links none.
+        Private Shared Function Linked(ByVal table As DataTable, ByVal field As String, ByVal main As DataTable, ByVal mainField As String) As DataTable
+            Dim rows = table.Clone
+            For Each m As DataRow In main.Rows
+                If m.RowState = DataRowState.Deleted OrElse IsDBNull(m(mainField)) Then Continue For
+                For Each r As DataRow In table.Rows
+                    If r.RowState <> DataRowState.Deleted AndAlso m(mainField).Equals(r(field)) Then rows.ImportRow(r)
+                Next
+            Next
+            Return rows
+        End Function
 
         Private Function MakeGrid(ByVal table As DataTable) As DataGridView
             Dim g As New DataGridView

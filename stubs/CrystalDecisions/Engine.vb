@@ -192,6 +192,8 @@ Namespace CrystalDecisions.CrystalReports.Engine
                 Return _groups
             End Get
         End Property
+
+        Public Property RecordSelectionFormula As String = ""
     End Class
 
     Public Class FormulaFields
