@@ -267,6 +267,49 @@ Public Class ReportJobsTests
         f.Dispose()
     End Sub
 
+    ''' <summary>Pixels the control draws neither in its background colour nor white: a previewed page's text.</summary>
+    Private Shared Function Ink(c As Control) As Integer
+        Using b As New Bitmap(c.Width, c.Height)
+            c.DrawToBitmap(b, New Rectangle(0, 0, c.Width, c.Height))
+            Dim n = 0, back = b.GetPixel(0, 0).ToArgb()
+            For x = 0 To b.Width - 1
+                For y = 0 To b.Height - 1
+                    Dim p = b.GetPixel(x, y).ToArgb()
+                    If p <> back AndAlso p <> Color.White.ToArgb() Then n += 1
+                Next
+            Next
+            Return n
+        End Using
+    End Function
+
+    <Fact>
+    Public Sub BillWisePreviewsAndPrintsEveryInvoiceChosen()
+        Trading()
+        Dim f As New CustomerReport("")
+        f.Show()
+        f.TabControl1.SelectedTab = f.TabPage2
+        f.TxtBLedgerName.Text = "Shah Traders"
+        f.UserButton5.PerformClick()
+        Assert.NotEqual(0, Ink(f.PrintPreviewControl1))
+        ' A second invoice chosen, and the print button's preview after it, draw their page too.
+        f.TxtInvoiceList.CurrentCell = f.TxtInvoiceList.Rows(1).Cells("tbillno")
+        TestDb.CallPrivate(f, "TxtInvoiceList_CellClick", f.TxtInvoiceList, New DataGridViewCellEventArgs(0, 1))
+        Assert.NotEqual(0, Ink(f.PrintPreviewControl1))
+        mainModule.PrintOption = 0
+        Dim shown = 0
+        Using New OnModal(Of PrintPreviewDialog)(Sub(d)
+                                                      Try
+                                                          shown = Ink(d.Controls.OfType(Of PrintPreviewControl)().Single())
+                                                      Finally
+                                                          d.Close()
+                                                      End Try
+                                                  End Sub)
+            f.UserButton8.PerformClick()
+        End Using
+        Assert.NotEqual(0, shown)
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub StockPricePanelListsAndSearchesByCode()
         Trading()

@@ -414,6 +414,8 @@ Public Class CustomerReport
         PrintPreviewControl1.SuspendLayout()
         PrintPreviewControl1.Dock = DockStyle.Fill
         PrintPreviewControl1.Refresh()
+        ' The preview shown before leaves its own controller on the document under Mono.
+        PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
         PrintPreviewControl1.Document = PrtDoc
         PrintPreviewControl1.ResumeLayout()
         PrintGroup.Controls.Add(PrintPreviewControl1)
@@ -459,6 +461,8 @@ Public Class CustomerReport
             PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
         End If
         ' PrintOption 1 prints straight away and 0 shows a preview. Any other value does nothing.
+        ' The preview shown before leaves its own controller on the document under Mono.
+        PrtDoc.PrintController = New System.Drawing.Printing.StandardPrintController
         If PrintOption = 1 Then
             PrtDoc.Print()
         ElseIf PrintOption = 0 Then
