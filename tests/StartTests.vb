@@ -90,6 +90,53 @@ Public Class StartTests
         Assert.Null(TestDb.Scalar("select cmpname from company"))
     End Sub
 
+    ''' <summary>
+    ''' Forgot Password at the login: the right answer opens UserSettings, which saves a new password
+    ''' and disposes itself. PasswordRecover then takes clicks again and can be closed, the Login
+    ''' after it, and the new password logs in. Each step acts on the window a click reaches.
+    ''' </summary>
+    <Fact>
+    Public Sub PasswordRecoveredAtLogin_LeavesTheWindowsUsable_NewPasswordLogsIn()
+        TestDb.FreshCompany()
+        Dim steps As New Queue(Of Action(Of Form))({
+            Sub(f) TestDb.CallPrivate(f, "LnkForgot_LinkClicked", f, New LinkLabelLinkClickedEventArgs(Nothing)),
+            Sub(f)
+                CType(f, PasswordRecover).TxtPassA.Text = "DEFAULT_ADMIN_PASSWORD"
+                CType(f, PasswordRecover).UserButton1.PerformClick()
+            End Sub,
+            Sub(f)
+                CType(f, UserSettings).TxtNewPassword.Text = "Secret123"
+                CType(f, UserSettings).TxtNewConPassword.Text = "Secret123"
+                CType(f, UserSettings).UserButton2.PerformClick()
+            End Sub,
+            Sub(f) f.Close(),
+            Sub(f)
+                CType(f, Login).TxtPassword.Text = "Secret123"
+                CType(f, Login).BtnLogin.PerformClick()
+            End Sub})
+        Dim kinds As New Queue(Of Type)({GetType(Login), GetType(PasswordRecover), GetType(UserSettings), GetType(PasswordRecover), GetType(Login)})
+        Dim giveUp As Date = Date.Now.AddSeconds(10)
+        Dim driver As New Timer With {.Interval = 100}
+        AddHandler driver.Tick, Sub()
+                                    Dim open As Form() = Application.OpenForms.Cast(Of Form)().ToArray()
+                                    Dim reached As Form = open.LastOrDefault(Function(f) f.Enabled AndAlso f.Visible)
+                                    If Date.Now > giveUp AndAlso open.Length > 0 Then ' stuck: end the dialogs, innermost first
+                                        open.Last().Dispose()
+                                    ElseIf kinds.Count > 0 AndAlso reached IsNot Nothing AndAlso reached.GetType() Is kinds.Peek() Then
+                                        kinds.Dequeue()
+                                        Dim act As Action(Of Form) = steps.Dequeue()
+                                        reached.BeginInvoke(New MethodInvoker(Sub() act(reached)))
+                                    End If
+                                End Sub
+        driver.Start()
+        Dim started As Boolean = MainForm.StartSession()
+        driver.Stop()
+
+        Assert.Equal(0, kinds.Count)
+        Assert.True(started)
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Password is changed"))
+    End Sub
+
     ''' <summary>Items with no screen of their own; the four trial-locked ones only show a message.</summary>
     Private Shared ReadOnly Inert As String() = {"ProfitReport", "StockFlow", "IncommingStock", "OutgoiningStock", "Attendance",
         "CreateSalary", "SingleLedgerPayment", "SingleLedgerReceipt", "PaymentVouchers", "ReceiptVouchers", "SetDefaultBackupPath",

@@ -21,6 +21,7 @@ Partial Public Class MainForm
     ''' created or the login was closed.
     ''' </summary>
     Public Shared Function StartSession() As Boolean
+        AddHandler Application.Idle, AddressOf EnableAfterDialog
         If Not IsCompanyCreated() Then
             Company.ShowDialog()
             If Not IsCompanyCreated() Then Return False
@@ -42,7 +43,6 @@ Partial Public Class MainForm
 
     Private Sub MainForm_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ChildArea = Me.Controls.OfType(Of MdiClient)().First()
-        AddHandler Application.Idle, AddressOf EnableAfterDialog
         TxtStatusCompName.Text = CompanyDetails.Name
         AutoBackupToolStripMenuItem.Checked = CompanyDetails.IsAutobackup
         Try
@@ -61,14 +61,15 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' A dialog disables the other windows while it is shown. Mono enables them again only when
-    ''' the dialog closes, not when it is disposed (the Close buttons call Me.Dispose), so once no
-    ''' dialog is open the windows it left disabled are enabled here.
+    ''' the dialog closes, not when it is disposed (the Close buttons call Me.Dispose), so the
+    ''' windows it left disabled are enabled here: the dialog under it while one is open (as
+    ''' PasswordRecover under UserSettings at the login), else every window.
     ''' </summary>
-    Private Sub EnableAfterDialog(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Shared Sub EnableAfterDialog(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim Forms() As Form = Application.OpenForms.Cast(Of Form)().ToArray()
-        If Forms.Any(Function(f) f.Modal) Then Exit Sub
+        Dim Dialog As Form = Forms.LastOrDefault(Function(f) f.Modal)
         For Each f As Form In Forms
-            If Not f.Enabled Then f.Enabled = True
+            If Not f.Enabled AndAlso (Dialog Is Nothing OrElse f Is Dialog) Then f.Enabled = True
         Next
     End Sub
 
