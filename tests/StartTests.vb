@@ -137,6 +137,35 @@ Public Class StartTests
         Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Password is changed"))
     End Sub
 
+    ''' <summary>
+    ''' The status bar's Opened Forms list holds every open screen (the Day Book and Cash Book too,
+    ''' whose handlers once showed them before they were children); the one chosen comes forward
+    ''' maximised and active, as its menu item shows it.
+    ''' </summary>
+    <Fact>
+    Public Sub OpenedFormsList_HoldsEveryScreen_ChosenOneComesForwardMaximised()
+        TestDb.FreshCompany()
+        Dim main As New MainForm
+        main.Show()
+        main.DayBookToolStripMenuItem.PerformClick()
+        main.CashBookToolStripMenuItem.PerformClick()
+        main.LedgerAddressListToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Dim books As CustomerReport() = main.MdiChildren.OfType(Of CustomerReport)().ToArray()
+        Dim addressList As ledgers = main.MdiChildren.OfType(Of ledgers)().Single()
+        Dim maximised As Rectangle = addressList.Bounds
+
+        main.OpenedFormList.ShowDropDown()
+        Dim listed As List(Of String) = main.OpenedFormList.DropDownItems.Cast(Of ToolStripItem)().Select(Function(i) i.Text).ToList()
+        Assert.Contains(addressList.Text, listed)
+        Assert.Equal(2, listed.Where(Function(t) t = books(0).Text).Count())
+        main.OpenedFormList.DropDownItems(listed.IndexOf(books(0).Text)).PerformClick()
+        Application.DoEvents()
+        Assert.Contains(main.ActiveMdiChild, books)
+        Assert.Equal(maximised, main.ActiveMdiChild.Bounds)
+        main.Dispose()
+    End Sub
+
     ''' <summary>Items with no screen of their own; the four trial-locked ones only show a message.</summary>
     Private Shared ReadOnly Inert As String() = {"ProfitReport", "StockFlow", "IncommingStock", "OutgoiningStock", "Attendance",
         "CreateSalary", "SingleLedgerPayment", "SingleLedgerReceipt", "PaymentVouchers", "ReceiptVouchers", "SetDefaultBackupPath",

@@ -101,9 +101,6 @@ Partial Public Class MainForm
         Application.DoEvents()
 
         Dim bsheet As New CustomerReport("Day Book")
-        ' The day book is shown before MdiParent is set. SuspendLayout therefore covers only the
-        ' later steps, and the second Show comes after the MDI setup.
-        bsheet.Show()
         bsheet.SuspendLayout()
         bsheet.MdiParent = Me
         bsheet.Dock = DockStyle.Fill
@@ -121,7 +118,6 @@ Partial Public Class MainForm
         ' This uses the same CustomerReport class as the day book. Only the constructor argument differs:
         ' DefCashAccount instead of a fixed caption.
         Dim bsheet As New CustomerReport(DefCashAccount)
-        bsheet.Show()
         bsheet.SuspendLayout()
         bsheet.MdiParent = Me
         bsheet.Dock = DockStyle.Fill

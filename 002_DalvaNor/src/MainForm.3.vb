@@ -239,7 +239,9 @@ Partial Public Class MainForm
 
     ''' <summary>
     ''' Items are matched to windows by caption, ignoring case, because the list holds only text and
-    ''' no form reference. Every window sharing that caption is brought forward.
+    ''' no form reference. Every window sharing that caption is brought forward, a child docked and
+    ''' maximised as the menu items show it (Mono restores a child to Normal when another is
+    ''' maximised).
     ''' </summary>
     Private Sub OpenedFormList_DropDownItemClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ToolStripItemClickedEventArgs) Handles OpenedFormList.DropDownItemClicked
         Try
@@ -248,6 +250,10 @@ Partial Public Class MainForm
             For Each frm As Form In My.Application.OpenForms
                 If Not frm.Equals(Me) Then
                     If Not UCase(frm.Text) = UCase(e.ClickedItem.Text) Then Continue For
+                    If frm.IsMdiChild Then
+                        frm.Dock = DockStyle.Fill
+                        frm.WindowState = FormWindowState.Maximized
+                    End If
                     frm.BringToFront()
 
                 End If
