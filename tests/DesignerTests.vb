@@ -67,7 +67,7 @@ Public Class DesignerTests
     End Function
 
     ''' <summary>Opens the upgrade screen, picks the old database through "Select Older Database" and checks it.</summary>
-    Private Shared Function CheckOldDatabase(folder As String) As Upgrade
+    Friend Shared Function CheckOldDatabase(folder As String) As Upgrade
         MakeOldDatabase(folder)
         Dim f As New Upgrade
         f.Show()

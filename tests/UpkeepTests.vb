@@ -1,7 +1,8 @@
 Imports System.IO
 
 ''' <summary>
-''' Database upkeep: restoring a backup over the live database and deleting backup files.
+''' Database upkeep: restoring a backup over the live database, deleting backup files, checking an
+''' older database for the upgrade.
 ''' </summary>
 Public Class UpkeepTests
 
@@ -62,6 +63,18 @@ Public Class UpkeepTests
         f.Dispose()
         Assert.Empty(Directory.GetFiles(folder, "DB*.mdb"))
         Assert.Equal("Test Traders", TestDb.Scalar("select CmpName from company"))
+    End Sub
+
+    ''' <summary>
+    ''' Upgrade From Older, Check: the old income ledger's 200 Cr counts as income 200, so the net
+    ''' profit is gross 600 + income 200 - expenses 300.
+    ''' </summary>
+    <Fact>
+    Public Sub UpgradeCheck_CountsIncomeCreditsAsIncome()
+        Dim f As Upgrade = DesignerTests.CheckOldDatabase(TestDb.Fresh())
+        Assert.Equal(200.0, CDbl(f.TxtIncomeAmount.Text))
+        Assert.Equal(500.0, CDbl(f.TxtNetProfit.Text))
+        f.Dispose()
     End Sub
 
 End Class

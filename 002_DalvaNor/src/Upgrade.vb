@@ -89,14 +89,14 @@ Partial Public Class Upgrade
         oldrs.Close()
 
         TxtIncomeAmount.Text = 0
-        ' Incomes are summed over both tables the same way as expenses.
+        ' Incomes are credits minus debits, summed over both tables the same way as expenses.
         oldrs.Open("select sum(ldebit) as damt,sum(lcredit) as camt from ledgerdbf where lgroup='Indirect Incomes' or lgroup='Incomes' ", OldConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If oldrs.RecordCount > 0 Then
             If Not IsDBNull(oldrs("damt").Value) Then
-                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) + oldrs("damt").Value
+                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) - oldrs("damt").Value
             End If
             If Not IsDBNull(oldrs("camt").Value) Then
-                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) - oldrs("camt").Value
+                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) + oldrs("camt").Value
             End If
         End If
         oldrs.Close()
@@ -104,10 +104,10 @@ Partial Public Class Upgrade
         oldrs.Open("select sum(ldebit) as damt,sum(lcredit) as camt from ledgerbook where lgroup='Indirect Incomes' or lgroup='Incomes' ", OldConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
         If oldrs.RecordCount > 0 Then
             If Not IsDBNull(oldrs("damt").Value) Then
-                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) + oldrs("damt").Value
+                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) - oldrs("damt").Value
             End If
             If Not IsDBNull(oldrs("camt").Value) Then
-                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) - oldrs("camt").Value
+                TxtIncomeAmount.Text = CDbl(TxtIncomeAmount.Text) + oldrs("camt").Value
             End If
         End If
         oldrs.Close()
