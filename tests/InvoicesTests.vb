@@ -203,4 +203,22 @@ Public Class InvoicesTests
         Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchretregister"))
         Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from salesretregister"))
     End Sub
+    <Theory>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
+    Public Sub ModifiedLineKeepsItsDiscount(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Ctl(c, If(companyType <= 1, "TxtDisc", "TxtDisc1")).Text = "10"
+        AddLine(c, "Oil", 2, 100)
+        Dim list = Ctl(c, "StockList")
+        Dim amount = CDbl(list.Item("tamount", 0).Value)
+        Assert.NotEqual(200.0, amount)
+        list.CurrentCell = list.Item("tamount", 0)
+        TestDb.CallPrivate(c, "StockList_CellDoubleClick", list, New DataGridViewCellEventArgs(0, 0))
+        Ctl(c, "BtnAdd").PerformClick()
+        Assert.Equal(1, list.RowCount)
+        Assert.Equal(amount, CDbl(list.Item("tamount", 0).Value))
+        host.Dispose()
+    End Sub
 End Class

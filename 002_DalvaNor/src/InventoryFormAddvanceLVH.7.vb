@@ -60,13 +60,13 @@ Partial Public Class InventoryFormAddvanceLVH
                     TxtStockColor.Text = .Item("tcolor", p).Value
                     TxtMRP.Text = .Item("tmrp", p).Value
                     TxtQty.Text = .Item("tqty", p).Value
-                    TxtRate.Text = .Item("trate", p).Value
                     ' Discount and rebate values are shown with two decimals to match how they are
                     ' typed in.
                     TxtDisc1.Text = FormatNumber(.Item("tdisc", p).Value, 2)
                     TxtDisc2.Text = FormatNumber(.Item("tdisc2", p).Value, 2)
                     TxtRebat.Text = FormatNumber(.Item("trebat", p).Value, 2)
                     TxtTax.Text = CDbl(.Item("ttax", p).Value)
+                    TxtRate.Text = .Item("trate", p).Value
                     ' Focus goes back to the stock code so the user starts editing from the first
                     ' field.
                     TxtStockCode.Focus()

@@ -64,15 +64,15 @@ Partial Public Class InventoryFormAdvSimple
                 TxtStockColor.Text = StockList.Item("tcolor", currentrow).Value
                 TxtMRP.Text = StockList.Item("tmrp", currentrow).Value
                 TxtQty.Text = StockList.Item("tqty", currentrow).Value
-                ' Setting the rate raises TxtRate.TextChanged, which recalculates the amounts
-                ' while the row is loading.
-                TxtRate.Text = StockList.Item("trate", currentrow).Value
                 ' Discounts and rebate are shown with two decimals, so 5 appears as "5.00".
                 TxtDisc1.Text = FormatNumber(StockList.Item("tdisc", currentrow).Value, 2)
                 TxtDisc2.Text = FormatNumber(StockList.Item("tdisc2", currentrow).Value, 2)
                 TxtRebat.Text = FormatNumber(StockList.Item("trebat", currentrow).Value, 2)
                 ' The CDbl round trip drops trailing zeros, so "12.50" becomes "12.5".
                 TxtTax.Text = CStr(CDbl(StockList.Item("ttax", currentrow).Value))
+                ' Setting the rate raises TxtRate.TextChanged, which recalculates the amounts
+                ' from the discounts, rebate and tax loaded above, so it comes last.
+                TxtRate.Text = StockList.Item("trate", currentrow).Value
                 TxtStockCode.Focus()
             End If
         End If

@@ -54,13 +54,13 @@ Partial Public Class InventoryFormAdvVAT
                 TxtStockColor.Text = StockList.Item("tcolor", curRow).Value
                 TxtMRP.Text = StockList.Item("tmrp", curRow).Value
                 TxtQty.Text = StockList.Item("tqty", curRow).Value
-                TxtRate.Text = StockList.Item("trate", curRow).Value
                 ' Discounts and rebate are shown with two decimals, so 5 becomes 5.00.
                 TxtDisc1.Text = FormatNumber(StockList.Item("tdisc", curRow).Value, 2)
                 TxtDisc2.Text = FormatNumber(StockList.Item("tdisc2", curRow).Value, 2)
                 TxtRebat.Text = FormatNumber(StockList.Item("trebat", curRow).Value, 2)
                 ' CDbl throws if the tax cell holds a value that cannot be read as a number.
                 TxtTax.Text = CDbl(StockList.Item("ttax", curRow).Value)
+                TxtRate.Text = StockList.Item("trate", curRow).Value
                 TxtStockCode.Focus()
             End If
         End If

@@ -49,14 +49,14 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                 TxtStockColor.Text = StockList.Item("tcolor", clickedRow).Value
                 TxtMRP.Text = StockList.Item("tmrp", clickedRow).Value
                 TxtQty.Text = StockList.Item("tqty", clickedRow).Value
-                ' Setting TxtRate.Text raises TextChanged, which calls FindAmounts.
-                TxtRate.Text = StockList.Item("trate", clickedRow).Value
                 ' Discounts and rebate are shown with two decimals, so 5 becomes "5.00".
                 TxtDisc1.Text = FormatNumber(StockList.Item("tdisc", clickedRow).Value, 2)
                 TxtDisc2.Text = FormatNumber(StockList.Item("tdisc2", clickedRow).Value, 2)
                 TxtRebat.Text = FormatNumber(StockList.Item("trebat", clickedRow).Value, 2)
                 ' The tax cell must hold a number, because CDbl fails on an empty or null value.
                 TxtTax.Text = CDbl(StockList.Item("ttax", clickedRow).Value)
+                ' Setting TxtRate.Text raises TextChanged, which calls FindAmounts, so it comes last.
+                TxtRate.Text = StockList.Item("trate", clickedRow).Value
                 TxtStockCode.Focus()
             End If
         End If

@@ -59,13 +59,13 @@ Partial Public Class InventoryFromAdvWithoutColor
                 TxtStockColor.Text = StockList.Item("tcolor", pr).Value
                 TxtMRP.Text = StockList.Item("tmrp", pr).Value
                 TxtQty.Text = StockList.Item("tqty", pr).Value
-                ' Setting the rate raises TxtRate.TextChanged, which calls FindAmounts before the
-                ' discounts and tax below are loaded.
-                TxtRate.Text = StockList.Item("trate", pr).Value
                 TxtDisc1.Text = FormatNumber(StockList.Item("tdisc", pr).Value, 2)
                 TxtDisc2.Text = FormatNumber(StockList.Item("tdisc2", pr).Value, 2)
                 TxtRebat.Text = FormatNumber(StockList.Item("trebat", pr).Value, 2)
                 TxtTax.Text = CDbl(StockList.Item("ttax", pr).Value)
+                ' Setting the rate raises TxtRate.TextChanged, which calls FindAmounts after the
+                ' discounts and tax above are loaded.
+                TxtRate.Text = StockList.Item("trate", pr).Value
                 TxtStockCode.Focus()
             End If
         End If
