@@ -221,4 +221,52 @@ Public Class InvoicesTests
         Assert.Equal(amount, CDbl(list.Item("tamount", 0).Value))
         host.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' A printer whose page is a 72-dpi bitmap, so one unit of its graphics is a point, as Mono's
+    ''' printer places text; the sheet is larger than A4 (595 x 842 points), so what falls off the
+    ''' page shows as ink outside it.
+    ''' </summary>
+    Private Class PointPrinter
+        Inherits Printing.PrintController
+        Public ReadOnly Sheet As New Bitmap(900, 1200)
+        Public Overrides Function OnStartPage(document As Printing.PrintDocument, e As Printing.PrintPageEventArgs) As Graphics
+            Sheet.SetResolution(72, 72)
+            Return Graphics.FromImage(Sheet)
+        End Function
+    End Class
+
+    ''' <summary>Prints a document of the program on the point printer; the ink's right and bottom edges.</summary>
+    Private Shared Function PrintedExtent(doc As Printing.PrintDocument) As Point
+        Dim p As New PointPrinter
+        doc.PrintController = p
+        doc.Print()
+        Dim r = 0, b = 0
+        For x = 0 To p.Sheet.Width - 1
+            For y = 0 To p.Sheet.Height - 1
+                If p.Sheet.GetPixel(x, y).A > 0 Then r = Math.Max(r, x) : b = Math.Max(b, y)
+            Next
+        Next
+        Return New Point(r, b)
+    End Function
+
+    <Fact>
+    Public Sub PrintedInvoiceAndSalesVouchersStayOnTheA4Page()
+        Start(0)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = Enter("Sales", 3, 30, 1, 120, host)
+        c.GetType().GetField("PrintingScheme", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).SetValue(c, "Default")
+        Dim invoice = PrintedExtent(Ctl(c, "PrtDoc"))
+        host.Dispose()
+        Dim v As New salesvouchers("Sales")
+        v.Show()
+        v.TxtBLedgerName.Text = "*All"
+        v.UserButton5.PerformClick()
+        Dim register = PrintedExtent(v.PrtDoc)
+        v.Dispose()
+        For Each p In {invoice, register}
+            Assert.InRange(p.X, 500, 595)
+            Assert.InRange(p.Y, 700, 842)
+        Next
+    End Sub
 End Class

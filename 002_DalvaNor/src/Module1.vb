@@ -33,6 +33,13 @@ Module Module1
         Dim im As System.Drawing.Image
         TotalAmount = 0
         ds = New Recordset
+        ' Under Mono the printer's graphics places and sizes text in points whatever its PageUnit,
+        ' while lines follow PageUnit Display (hundredths of an inch). Drawn in points scaled to
+        ' hundredths of an inch, both land where the print preview shows them.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not sender.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
         ' Doubling single quotes lets the scheme name sit inside the '...' literals of every query
         ' below.
         PrintingScheme = Replace(PrintingScheme, "'", "''")
@@ -550,6 +557,11 @@ Module Module1
         Dim im As System.Drawing.Image
         TotalAmount = 0
         ds = New Recordset
+        ' As in Printingset: under Mono's printer, points scaled to hundredths of an inch.
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not sender.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
         ' Index is the position in InvoiceList of the next invoice to open. It stays static across
         ' pages and invoices.
         Static Index As Long = 0
