@@ -10,6 +10,17 @@ Module Module1
     ''' </summary>
     Dim PrtDbf As New ADODB.Recordset
     Public TotalPagesPrint As Long
+    ''' <summary>
+    ''' Under Mono the printer's graphics places and sizes text in points whatever its PageUnit,
+    ''' while lines follow PageUnit Display (hundredths of an inch). Drawn in points scaled to
+    ''' hundredths of an inch, both land where the print preview shows them.
+    ''' </summary>
+    Private Sub PrinterUnits(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs)
+        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not sender.PrintController.IsPreview Then
+            e.Graphics.PageUnit = GraphicsUnit.Point
+            e.Graphics.ScaleTransform(0.72F, 0.72F)
+        End If
+    End Sub
     Sub Printingset(ByRef sender As Object, ByRef e As System.Drawing.Printing.PrintPageEventArgs, ByVal Transcode As Single, ByVal Vhtype As Byte, ByVal PrintingScheme As String, ByVal Dbitemsname As String, ByVal dbname As String)
         ' PrintPage calls this method once per page. These Static locals carry the paging state
         ' from one page to the next. They go back to their start values only in the final-page
@@ -33,13 +44,7 @@ Module Module1
         Dim im As System.Drawing.Image
         TotalAmount = 0
         ds = New Recordset
-        ' Under Mono the printer's graphics places and sizes text in points whatever its PageUnit,
-        ' while lines follow PageUnit Display (hundredths of an inch). Drawn in points scaled to
-        ' hundredths of an inch, both land where the print preview shows them.
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not sender.PrintController.IsPreview Then
-            e.Graphics.PageUnit = GraphicsUnit.Point
-            e.Graphics.ScaleTransform(0.72F, 0.72F)
-        End If
+        PrinterUnits(sender, e)
         ' Doubling single quotes lets the scheme name sit inside the '...' literals of every query
         ' below.
         PrintingScheme = Replace(PrintingScheme, "'", "''")
@@ -557,11 +562,7 @@ Module Module1
         Dim im As System.Drawing.Image
         TotalAmount = 0
         ds = New Recordset
-        ' As in Printingset: under Mono's printer, points scaled to hundredths of an inch.
-        If Type.GetType("Mono.Runtime") IsNot Nothing AndAlso Not sender.PrintController.IsPreview Then
-            e.Graphics.PageUnit = GraphicsUnit.Point
-            e.Graphics.ScaleTransform(0.72F, 0.72F)
-        End If
+        PrinterUnits(sender, e)
         ' Index is the position in InvoiceList of the next invoice to open. It stays static across
         ' pages and invoices.
         Static Index As Long = 0
