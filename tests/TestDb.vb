@@ -16,6 +16,14 @@ Public Module TestDb
     Public Function Fresh() As String
         Dim folder As String = Path.Combine(Path.GetTempPath(), "dalvanor-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(folder)
+        ' Forms an earlier test left open are disposed and the garbage finalized here, while nothing
+        ' draws: left to the finalizer thread beside later tests, or to the end of the run, libgdiplus
+        ' has aborted runs freeing fonts; and a check of open forms (a ledger rename) saw them.
+        For Each f As Form In Application.OpenForms.Cast(Of Form)().ToArray()
+            f.Dispose()
+        Next
+        GC.Collect()
+        GC.WaitForPendingFinalizers()
         Messages.Clear()
         Answers.Clear()
         StartAnswering()
