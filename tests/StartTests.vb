@@ -175,9 +175,6 @@ Public Class StartTests
     <Fact>
     Public Sub EveryWiredMenuItem_OpensItsScreen()
         TestDb.FreshCompany(0)
-        For Each old As Form In Application.OpenForms.Cast(Of Form)().ToArray()
-            old.Dispose()
-        Next
         Dim main As New MainForm
         main.Show()
         Dim dialogs As New List(Of String)
