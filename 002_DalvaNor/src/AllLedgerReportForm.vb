@@ -160,7 +160,7 @@ Public Class AllLedgerReportForm
         Crep.SetDataSource(ld)
         CType(Crep.Section1.ReportObjects.Item("cmpname"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = CompanyDetails.Name
         CType(Crep.Section1.ReportObjects.Item("cmptitle"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = CompanyDetails.Address & ", " & CompanyDetails.City
-        If ShowbyGroup Then
+        If Not ShowbyGroup Then
             CType(Crep.Section1.ReportObjects.Item("cmpledger"), CrystalDecisions.CrystalReports.Engine.TextObject).Text = TxtLedgerName.Text.ToString()
         End If
         If IsDateWiseOn.Checked Then
@@ -171,7 +171,7 @@ Public Class AllLedgerReportForm
         If CheckBox1.Checked Then
             Crep.GroupFooterSection2.SectionFormat.EnableSuppress = True
         Else
-            Crep.GroupFooterSection2.SectionFormat.EnableSuppress = True
+            Crep.GroupFooterSection2.SectionFormat.EnableSuppress = False
         End If
         ' When checked, a new page starts after every footer of the first group level.
         If CheckBox2.Checked Then
@@ -228,6 +228,7 @@ Public Class AllLedgerReportForm
                 ' The loop runs RecordCount times and moves forward with MoveNext, so each ledger
                 ' row is read once.
                 For ro = 1 To fsrc.RecordCount
+                    BfDate = ""
                     If Not IsDBNull(fsrc.Fields("cramt").Value) Then
                         ' A net of exactly zero adds no row, unlike the single-ledger report.
                         If fsrc.Fields("cramt").Value > 0 Then
