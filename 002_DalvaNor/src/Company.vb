@@ -14,18 +14,18 @@ Public Class Company
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim RtvDb As Recordset
 
-        ' Len counts spaces, so "   " passes this check. The name is trimmed only when it is
+        ' The name is trimmed before its length is checked, and again when it is
         ' stored.
-        If Len(TxtCmpName.Text) < 3 Then
+        If Len(Trim(TxtCmpName.Text)) < 3 Then
             MsgBox("Please Enter The Company Name With Minimum 3 Letter Long.....      ", MsgBoxStyle.Information, " -- Invalid Entry")
             Exit Sub
         End If
-        If Len(TxtCmpStreet.Text) < 3 Then
+        If Len(Trim(TxtCmpStreet.Text)) < 3 Then
             MsgBox("Please Enter The Company Address With Minimum 3 Letter Long.....      ", MsgBoxStyle.Information, " -- Invalid Entry")
             Exit Sub
         End If
 
-        If Len(TxtCmpCity.Text) < 3 Then
+        If Len(Trim(TxtCmpCity.Text)) < 3 Then
             MsgBox("Please Enter The Company City With Minimum 3 Letter Long.....      ", MsgBoxStyle.Information, " -- Invalid Entry")
             Exit Sub
         End If
