@@ -68,7 +68,7 @@ Public Class CustomerPriceList
             MsgBox("Please Select the ledger name from the List")
             TxtLedgerList.Focus()
 
-        ElseIf Txtmargin.Text < 0 Then
+        ElseIf Not IsNumeric(Txtmargin.Text) OrElse CDbl(Txtmargin.Text) < 0 Then
             MsgBox("Please Enter the Non-nagetive Number only ")
             Txtmargin.Focus()
         ElseIf MsgBox("Do you want to Apply the Margin for the Ledger " & TxtLedgerList.Text, MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
