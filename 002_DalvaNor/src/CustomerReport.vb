@@ -220,7 +220,11 @@ Public Class CustomerReport
             CType(rep.Section1.ReportObjects.Item("cmpperiod"), TextObject).Text = ""
         End If
 
+        Dim oldRep As ReportDocument = TryCast(ledgerwiseviewer.ReportSource, ReportDocument)
         ledgerwiseviewer.ReportSource = rep
+        If oldRep IsNot Nothing AndAlso oldRep IsNot rep Then
+            oldRep.Dispose()
+        End If
         ledgerwiseviewer.RefreshReport()
         Me.Cursor = Cursors.Arrow
     End Sub
@@ -406,7 +410,9 @@ Public Class CustomerReport
     ''' </summary>
     Sub LoadReport()
         Try
+            Dim OldPrv As Control = PrintGroup.Controls(0)
             PrintGroup.Controls.RemoveAt(0)
+            OldPrv.Dispose()
         Catch ex As Exception
         End Try
         PrintPreviewControl1 = New PrintPreviewControl
@@ -468,6 +474,7 @@ Public Class CustomerReport
         ElseIf PrintOption = 0 Then
             PrintPrv.ShowDialog()
         End If
+        PrintPrv.Dispose()
     End Sub
 
     Private Sub TxtInvoiceList_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles TxtInvoiceList.CellClick
