@@ -38,7 +38,16 @@ Partial Public Class DatabaseRepairst
         ' free destination, so the database is moved aside first and then compacted back to
         ' APPDataBasePath.
         My.Computer.FileSystem.RenameFile(APPDataBasePath, TempName)
-        jeEngine.CompactDatabase((((("Provider=microsoft.jet.oledb.4.0;data source=" & mainModule.APPApplicationPath & "\") + TempName + ";Jet OLEDB:Database Password=DB_PASSWORD"))), "Provider=microsoft.jet.oledb.4.0;data source=" & mainModule.APPDataBasePath & "; jet OLEDB:Engine type=5")
+        Try
+            jeEngine.CompactDatabase((((("Provider=microsoft.jet.oledb.4.0;data source=" & mainModule.APPApplicationPath & "\") + TempName + ";Jet OLEDB:Database Password=DB_PASSWORD"))), "Provider=microsoft.jet.oledb.4.0;data source=" & mainModule.APPDataBasePath & "; jet OLEDB:Engine type=5")
+        Catch
+            Timer1.Enabled = False
+            If My.Computer.FileSystem.FileExists(APPDataBasePath) Then
+                My.Computer.FileSystem.DeleteFile(APPDataBasePath)
+            End If
+            My.Computer.FileSystem.RenameFile(mainModule.APPApplicationPath & "\" & TempName, System.IO.Path.GetFileName(APPDataBasePath))
+            Throw
+        End Try
         ProgressBar1.PerformStep()
         Timer1.Enabled = False
         Dim cn As New ADODB.Connection
