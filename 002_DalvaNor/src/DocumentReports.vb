@@ -67,7 +67,11 @@ Public Class DocumentReports
         Crep.Subreports(0).SetDataSource(ExpenseSet)
         Crep.Subreports(1).SetDataSource(IncomesSet)
 
+        Dim OldRep As Object = CrystalReportViewer2.ReportSource
+
         CrystalReportViewer2.ReportSource = Crep
+
+        If TypeOf OldRep Is IDisposable Then DirectCast(OldRep, IDisposable).Dispose()
 
         CrystalReportViewer2.RefreshReport()
 
