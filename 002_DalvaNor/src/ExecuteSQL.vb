@@ -4,23 +4,23 @@ Public Class ExecuteSQL
         Dim Ors As New ADODB.Recordset
         Dim RC As Integer = 0
         Dim Qr As String = ""
-        Qr = TxtQ.Text.Substring(StartPos)
+        Qr = TxtQ.Text.Substring(If(StartPos > TxtQ.Text.Length, TxtQ.Text.Length, StartPos))
         If MsgBox("The Enter SQL : " & Qr & vbCr & " Do You want to Execute ", MsgBoxStyle.Question + MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Try
             Ors.Open(Qr, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             RC = TxtQ.Text.Length
-            TxtQ.Text = TxtQ.Text & vbCr & vbCr & "Successfully....." & vbCr
+            TxtQ.AppendText(vbCr & vbCr & "Successfully....." & vbCr)
             TxtQ.SelectionStart = RC
             TxtQ.SelectionLength = TxtQ.Text.Length - RC
             TxtQ.SelectionColor = Color.Green
-            TxtQ.Text = TxtQ.Text & "SQL> "
+            TxtQ.AppendText("SQL> ")
         Catch ex As Exception
             RC = TxtQ.Text.Length
-            TxtQ.Text = TxtQ.Text & vbCr & vbCr & "!!!!Error in SQL Query...., Please Try Again..." & vbCr
+            TxtQ.AppendText(vbCr & vbCr & "!!!!Error in SQL Query...., Please Try Again..." & vbCr)
             TxtQ.SelectionStart = RC
             TxtQ.SelectionLength = TxtQ.Text.Length - RC
             TxtQ.SelectionColor = Color.Red
-            TxtQ.Text = TxtQ.Text & "SQL> "
+            TxtQ.AppendText("SQL> ")
             MsgBox(ex.Message)
         End Try
         ' Close fails when no recordset was opened, so that error is ignored.
