@@ -31,6 +31,10 @@ Public Class GroupAlter
             MsgBox("Given group is Already exists....,Please Try with different Name...")
             Exit Sub
         End If
+        If IsUnderGroup(TxtUnderGroup.Text, TxtSelGroup.Text) Then
+            MsgBox("A group cannot be placed under itself or one of its own sub groups.....", MsgBoxStyle.OkOnly)
+            Exit Sub
+        End If
         If MsgBox("Do you want to Create (Y/N)?         ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             'save data in new sub group
             Dim rscmd = New ADODB.Recordset
@@ -53,9 +57,10 @@ Public Class GroupAlter
                 rscmd.Update()
             End If
             rscmd.Close()
-            ' Ledgers and ledger-book entries take the new name so they stay linked to the group.
+            ' Ledgers, ledger-book entries and child groups take the new name so they stay linked to the group.
             rscmd.Open("update ledgerdbf set ledgertype='" & SqlText(TxtSubGroup.Text) & "' where ledgertype='" & SqlText(TxtSelGroup.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             rscmd.Open("update ledgerbook set ledgergroup='" & SqlText(TxtSubGroup.Text) & "' where ledgergroup='" & SqlText(TxtSelGroup.Text) & "'", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+            Query("update groups set root=? where root=?", TxtSubGroup.Text, TxtSelGroup.Text)
             TxtSubGroup.Enabled = False
             Call ReArrangeGroup()
             TxtSubGroup.Text = ""
@@ -64,6 +69,18 @@ Public Class GroupAlter
             Call LoadGroups(Me.TxtSelGroup, "select * from groups where level<>0")
         End If
     End Sub
+    Private Function IsUnderGroup(ByVal gname As String, ByVal ancestor As String) As Boolean
+        Dim rs As ADODB.Recordset
+        Dim seen As New List(Of String)
+        Do While gname.Length > 0 And Not seen.Contains(gname)
+            If String.Equals(gname, ancestor, StringComparison.OrdinalIgnoreCase) Then Return True
+            seen.Add(gname)
+            rs = Query("Select root from groups where groupname=?", gname)
+            gname = If(rs.RecordCount > 0, "" & rs("root").Value, "")
+            rs.Close()
+        Loop
+        Return False
+    End Function
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
         Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono
     End Sub

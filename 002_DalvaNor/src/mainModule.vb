@@ -226,7 +226,7 @@ Module mainModule
 
 #Region "Data access"
     ''' <summary>Opens a static recordset on Conn; the values fill the ? markers in order.</summary>
-    Private Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As Recordset
+    Friend Function Query(ByVal sql As String, ByVal ParamArray values() As Object) As Recordset
         Dim Cmd As New ADODB.Command
         Cmd.ActiveConnection = Conn
         Cmd.CommandText = sql
