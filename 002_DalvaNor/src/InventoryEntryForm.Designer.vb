@@ -3,9 +3,13 @@ Partial Class InventoryEntryForm
     Inherits System.Windows.Forms.Form
 
     'Form overrides dispose to clean up the component list.
+    Protected Overrides Sub OnFormClosing(ByVal e As System.Windows.Forms.FormClosingEventArgs)
+        If MsgBox("Do you want to Exit without Save ?      ", MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then e.Cancel = True
+        MyBase.OnFormClosing(e)
+    End Sub
+
     <System.Diagnostics.DebuggerNonUserCode()> _
     Protected Overrides Sub Dispose(ByVal disposing As Boolean)
-        If MsgBox("Do you want to Exit without Save ?      ", MsgBoxStyle.DefaultButton2 Or MsgBoxStyle.Critical Or MsgBoxStyle.YesNo) = MsgBoxResult.No Then Exit Sub
         Try
             If disposing AndAlso components IsNot Nothing Then
                 components.Dispose()
