@@ -82,6 +82,7 @@ Public Class InventoryEntryForm
         If TabControl1.SelectedIndex = e.Index Then
             b = New System.Drawing.SolidBrush(Drawing.Color.Green)
             g.FillRectangle(b, e.Bounds)
+            b.Dispose()
 
             b = New SolidBrush(Drawing.Color.White)
             g.DrawString(tabHeadwr, TabControl1.Font, b, HeaderRect, StringF)
@@ -92,9 +93,12 @@ Public Class InventoryEntryForm
         Else
             b = New System.Drawing.SolidBrush(Drawing.Color.Yellow)
             g.FillRectangle(b, e.Bounds)
+            b.Dispose()
             b = New SolidBrush(Drawing.Color.Black)
             g.DrawString(tabHeadwr, TabControl1.Font, b, HeaderRect, StringF)
         End If
+        b.Dispose()
+        StringF.Dispose()
     End Sub
 
     Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNewInvoice.Click
