@@ -247,6 +247,7 @@ Partial Public Class InventoryFormAddvanceLVH
         ' With no stored tax, "0" is added so FindAmounts can still read a number.
         If TxtTax.Items.Count = 0 Then
             TxtTax.Items.Add("0")
+            TxtTax.SelectedIndex = 0
         Else
             TxtTax.SelectedIndex = 0
 
@@ -358,6 +359,7 @@ Partial Public Class InventoryFormAddvanceLVH
         ' This undoes FindAmounts step by step in reverse order. Example: net rate 105, tax 5
         ' gives 100; plus rebate 4.5 gives 104.5; Disc2 5 gives 110; Disc1 10 gives a rate of
         ' 100.00. The divisor becomes zero when Disc2 is 100 or tax is -100.
+        If Not IsNumeric(TxtNetRate.Text) Then Exit Sub
         RateVat = (CDbl(TxtNetRate.Text) * 100) / (100 + CDbl(TxtTax.Text))
 
         RateVat = RateVat + CDbl(TxtRebat.Text)
@@ -457,12 +459,12 @@ Partial Public Class InventoryFormAddvanceLVH
 
             Dim RateLineamount As Double
             ' The tax amount is worked out separately from FindAmounts. Example: rate 100, Disc1
-            ' 10, Disc2 0, rebate 2, qty 3, tax 5 gives 90 - 6 = 84, so the tax is 3 * 84 * 5 /
-            ' 100 = 12.6.
-            RateLineamount = CDbl(TxtRate.Text) - CDbl(TxtRate.Text) * CDbl(TxtDisc1.Text) / 100
+            ' 10, Disc2 0, rebate 2, qty 3, tax 5 gives 110 - 2 = 108, so the tax is 3 * 108 * 5 /
+            ' 100 = 16.2.
+            RateLineamount = CDbl(TxtRate.Text) + CDbl(TxtRate.Text) * CDbl(TxtDisc1.Text) / 100
 
             RateLineamount = RateLineamount - RateLineamount * CDbl(TxtDisc2.Text) / 100
-            RateLineamount = RateLineamount - (CDbl(TxtRebat.Text) * CDbl(TxtQty.Text))
+            RateLineamount = RateLineamount - CDbl(TxtRebat.Text)
             tmpVatamount = CDbl(TxtQty.Text) * RateLineamount * CDbl(TxtTax.Text) / 100
             tmpRS.Fields("vatamount").Value = tmpVatamount
 
