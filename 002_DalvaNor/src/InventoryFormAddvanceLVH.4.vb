@@ -100,8 +100,8 @@ Partial Public Class InventoryFormAddvanceLVH
 
         TxtSubtotal.Text = FormatNumber(amt - vatamt, 2)
         TxtTaxTotal.Text = FormatNumber(vatamt, 2)
-        TxtNetTotal.Text = FormatNumber(amt - TxtLessAdd.Text, 2)
-        amt = amt - TxtLessAdd.Text
+        TxtNetTotal.Text = FormatNumber(amt - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0), 2)
+        amt = amt - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)
         ' Round-off is the gap to the nearest whole amount: 1234.56 gives 1235 and -0.44.
         ' Math.Round rounds halves to even, so 1234.50 becomes 1234.
         TxtRoundOff.Text = FormatNumber(amt - Math.Round(amt), 2)
@@ -111,13 +111,14 @@ Partial Public Class InventoryFormAddvanceLVH
         ' A percentage is turned into an amount once and then reset to 0. Later passes keep the
         ' stored amount instead of recomputing it. For example, 2% of 1000 stores 20 and leaves a
         ' balance of 980.
-        If TxtCashPer.Text > 0 Then
+        If IsNumeric(TxtCashPer.Text) AndAlso TxtCashPer.Text > 0 Then
             vatamt = amt * TxtCashPer.Text / 100
             ' Setting this text raises TxtCashDiscount.TextChanged, which calls this method again
             ' while TxtCashPer still holds the percentage.
             TxtCashDiscount.Text = FormatNumber(vatamt, 2)
             TxtCashPer.Text = "0"
         Else
+            vatamt = 0
             vatamt = TxtCashDiscount.Text
         End If
 
@@ -133,6 +134,7 @@ Partial Public Class InventoryFormAddvanceLVH
     Private Sub StockList_KeyDown(sender As Object, e As KeyEventArgs) Handles StockList.KeyDown
 
         If e.KeyCode = Keys.Delete Then
+            If StockList.CurrentRow Is Nothing Then Exit Sub
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
 
                 Dim rs As New ADODB.Recordset
@@ -140,6 +142,7 @@ Partial Public Class InventoryFormAddvanceLVH
                 ' Rows are deleted by their stored id, not their position. The reload then
                 ' renumbers the serial column.
                 rs.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, 3, 3)
+                IsSaved = False
 
                 LoadStockList()
             End If
@@ -193,6 +196,7 @@ Partial Public Class InventoryFormAddvanceLVH
         If e.Alt And e.KeyCode = Keys.C Then
             Dim crl As New LedgerCreate("")
             crl.ShowDialog()
+            crl.Dispose()
             crl = Nothing
             ' The list is reloaded so the new ledger appears. It is limited to cash, bank,
             ' supplier and customer ledgers.
