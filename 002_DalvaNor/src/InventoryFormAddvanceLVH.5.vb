@@ -62,6 +62,7 @@ Partial Public Class InventoryFormAddvanceLVH
                     DelRs.MoveNext()
                 Next
             End If
+            DelRs.Close()
 
             ' These deletes come after the reversal loop. Run earlier, the old quantities would be
             ' gone and the stock could not be restored.
@@ -339,7 +340,7 @@ Partial Public Class InventoryFormAddvanceLVH
                 Dim RSVat As New ADODB.Recordset
 
                 RSVat.Open("select * from vatregister where transcode=" & TransCode, Conn, adOpenStatic, adLockOptimistic)
-                RSVat.MoveFirst()
+                If RSVat.RecordCount > 0 Then RSVat.MoveFirst()
                 ' Each VAT rate produces a line for the taxable amount. A nonzero rate adds a
                 ' second line for the tax.
                 For ii = 1 To RSVat.RecordCount
@@ -657,7 +658,7 @@ Partial Public Class InventoryFormAddvanceLVH
                 Dim RSVat As New ADODB.Recordset
 
                 RSVat.Open("select * from vatregister where transcode=" & TransCode, Conn, adOpenStatic, adLockOptimistic)
-                RSVat.MoveFirst()
+                If RSVat.RecordCount > 0 Then RSVat.MoveFirst()
                 For ii = 1 To RSVat.RecordCount
 
                     RS.AddNew()
