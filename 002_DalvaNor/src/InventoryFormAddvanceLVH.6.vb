@@ -203,6 +203,7 @@ Partial Public Class InventoryFormAddvanceLVH
                             rs.MoveNext()
                         Next
                     End If
+                    rs.Close()
                     ' Header, item lines, ledger entries and this tab's temp lines are all removed
                     ' for the transcode.
                     rs1.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, 3, 3)
