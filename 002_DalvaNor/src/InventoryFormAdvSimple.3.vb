@@ -211,10 +211,10 @@ Partial Public Class InventoryFormAdvSimple
         TmpRec.Close()
         If TxtTax.Items.Count = 0 Then
             TxtTax.Items.Add("0")
+            TxtTax.SelectedIndex = 0
         Else
             ' Selecting the first tax rate raises SelectedIndexChanged, which recalculates the
-            ' line; the "0" placeholder is added without selecting, so no recalculation happens
-            ' then.
+            ' line; the "0" placeholder above is selected the same way.
             TxtTax.SelectedIndex = 0
         End If
 
@@ -302,6 +302,7 @@ Partial Public Class InventoryFormAdvSimple
 
         Dim ActPrc As Double
         Dim Rt As Double
+        If Not IsNumeric(TxtNetRate.Text) Then Exit Sub
         Rt = (TxtNetRate.Text * 100) / (100 + TxtTax.Text)
         Rt = Rt + TxtRebat.Text
         ' Each discount must stay below 100, since the rate is divided by 100 minus the discount.
@@ -383,7 +384,7 @@ Partial Public Class InventoryFormAdvSimple
         TempRec.Fields("BillName").Value = TabPageName
         TempRec.Fields("netrate").Value = TxtNetRate.Text
         TempRec.Fields("amount").Value = TxtAmount.Text
-        TempRec.Fields("vatamount").Value = (TxtQty.Text * (TxtRate.Text - ((TxtRate.Text * TxtDisc1.Text) / 100)) * TxtTax.Text) / 100
+        TempRec.Fields("vatamount").Value = (TxtQty.Text * ((TxtRate.Text - ((TxtRate.Text * TxtDisc1.Text) / 100)) * (100 - TxtDisc2.Text) / 100 - TxtRebat.Text) * TxtTax.Text) / 100
         TempRec.Update()
         TempRec.Close()
         ' The bill now holds lines not yet saved.
