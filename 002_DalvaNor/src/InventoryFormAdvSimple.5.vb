@@ -39,6 +39,7 @@ Partial Public Class InventoryFormAdvSimple
                     Rs1.MoveNext()
                 Next
             End If
+            Rs1.Close()
             ' Everything stored under this transcode is removed and rebuilt from the screen, so
             ' the edited invoice keeps its transcode and invoice number. Every ledgerbook and
             ' vatregister row with this transcode is deleted.
@@ -284,7 +285,7 @@ Partial Public Class InventoryFormAdvSimple
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Rs1 = New ADODB.Recordset
                 Rs1.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                Rs1.MoveFirst()
+                If Rs1.RecordCount > 0 Then Rs1.MoveFirst()
                 For X = 1 To Rs1.RecordCount
                     Rs.AddNew()
                     Rs("username").Value = CurrentUserName
@@ -567,7 +568,7 @@ Partial Public Class InventoryFormAdvSimple
             If CompanyType <> CompanyTypeStruct.Simple Then
                 rsCol = New ADODB.Recordset
                 rsCol.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                rsCol.MoveFirst()
+                If rsCol.RecordCount > 0 Then rsCol.MoveFirst()
                 For X = 1 To rsCol.RecordCount
                     Rs.AddNew()
                     Rs("username").Value = CurrentUserName
