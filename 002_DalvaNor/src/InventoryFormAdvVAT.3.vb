@@ -209,6 +209,7 @@ Partial Public Class InventoryFormAdvVAT
         rsm.Close()
         If TxtTax.Items.Count = 0 Then
             TxtTax.Items.Add("0")
+            TxtTax.SelectedIndex = 0
         Else
             TxtTax.SelectedIndex = 0
         End If
@@ -285,6 +286,7 @@ Partial Public Class InventoryFormAdvVAT
     ''' divided by 0.90 gives 100. Both discounts must be below 100 for the divisions.
     ''' </summary>
     Public Sub GetNetRateChangedValues()
+        If Not IsNumeric(TxtNetRate.Text) Then Exit Sub
         Dim Amt As Double = CDbl(TxtNetRate.Text) * 100 / (100 + CDbl(TxtTax.Text))
         Amt = Amt + CDbl(TxtRebat.Text)
         Dim discafter2 As Double = Amt * 100 / (100 - CDbl(TxtDisc2.Text))
@@ -352,10 +354,10 @@ Partial Public Class InventoryFormAdvVAT
             rstemp.Fields("amount").Value = TxtAmount.Text
             Amt = TxtRate.Text - (TxtRate.Text * TxtDisc1.Text / 100)
             Amt = Amt - (Amt * TxtDisc2.Text / 100)
-            ' Here the rebate is multiplied by qty before VAT is applied to qty times Amt.
-            ' Example: rate 100, Disc1 10, Disc2 5, rebate 0.5, qty 2 gives Amt 84.5 and a VAT
-            ' amount of 8.45.
-            Amt = Amt - (CDbl(TxtRebat.Text) * CDbl(TxtQty.Text))
+            ' Here the per-unit rebate comes off before VAT is applied to qty times Amt.
+            ' Example: rate 100, Disc1 10, Disc2 5, rebate 0.5, qty 2 gives Amt 85 and a VAT
+            ' amount of 8.50.
+            Amt = Amt - CDbl(TxtRebat.Text)
             rstemp.Fields("vatamount").Value = (CDbl(TxtQty.Text) * Amt * CDbl(TxtTax.Text) / 100)
             rstemp.Update()
             rstemp.Close()
