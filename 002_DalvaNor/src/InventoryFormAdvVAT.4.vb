@@ -70,15 +70,15 @@ Partial Public Class InventoryFormAdvVAT
         TxtSubtotal.Text = FormatNumber(tamount - amt, 2)
         TxtTaxTotal.Text = FormatNumber(amt, 2)
 
-        TxtNetTotal.Text = FormatNumber(tamount - CDbl(TxtLessAdd.Text), 2)
-        tamount -= CDbl(TxtLessAdd.Text)
+        TxtNetTotal.Text = FormatNumber(tamount - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0), 2)
+        tamount -= If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)
         TxtRoundOff.Text = FormatNumber(Math.Round(tamount) - tamount, 2)
         tamount = Math.Round(tamount)
-        If CDbl(TxtCashPer.Text) > 0 Then
+        If IsNumeric(TxtCashPer.Text) AndAlso CDbl(TxtCashPer.Text) > 0 Then
             amt = tamount * CDbl(TxtCashPer.Text) / 100
             TxtCashDiscount.Text = FormatNumber(amt, 2)
             TxtCashPer.Text = "0"
-        Else : amt = CDbl(TxtCashDiscount.Text)
+        Else : amt = If(TxtCashDiscount.Text.Length > 0, CDbl(TxtCashDiscount.Text), 0)
         End If
         txtCashDiscbalance.Text = FormatNumber(tamount - amt, 2)
         TxtPaidBalance.Text = FormatNumber(tamount - amt - CDbl(TxtPaidAmount.Text), 2)
@@ -86,10 +86,11 @@ Partial Public Class InventoryFormAdvVAT
     End Sub
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso StockList.CurrentRow IsNot Nothing Then
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.Information + vbYesNo) = vbYes Then
                 Dim Rs As New ADODB.Recordset
                 Rs.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, 3, 3)
+                IsSaved = False
                 LoadStockList()
             End If
         End If
@@ -131,6 +132,7 @@ Partial Public Class InventoryFormAdvVAT
 
             With New LedgerCreate("")
                 .ShowDialog()
+                .Dispose()
             End With
             LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
             TxtLedgerName.Text = CreateLedgerName
