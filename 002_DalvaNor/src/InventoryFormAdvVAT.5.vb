@@ -60,6 +60,7 @@ Partial Public Class InventoryFormAdvVAT
                     rssk.MoveNext()
                 Next
             End If
+            rssk.Close()
             ' Header, items, ledger and VAT register rows for this transcode are all removed, so
             ' the rest of the method can insert them fresh. Every posting below is written as new
             ' rows, never updated in place.
@@ -305,9 +306,9 @@ Partial Public Class InventoryFormAdvVAT
 
                 Dim rsvat As New Recordset
                 rsvat.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-                ' Expects register rows for this transcode. The grouping step writes one for each
-                ' distinct rate whenever the invoice has item lines.
-                rsvat.MoveFirst()
+                ' The grouping step writes one register row for each distinct rate, so an invoice
+                ' without item lines has none.
+                If rsvat.RecordCount > 0 Then rsvat.MoveFirst()
                 For i As Integer = 1 To rsvat.RecordCount
                     'doing vat entries for ledgerbooks
 
@@ -606,7 +607,7 @@ Partial Public Class InventoryFormAdvVAT
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Dim rsvat As New Recordset
                 rsvat.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-                rsvat.MoveFirst()
+                If rsvat.RecordCount > 0 Then rsvat.MoveFirst()
                 For i As Integer = 1 To rsvat.RecordCount
                     'doing vat entries for ledgerbooks
 
