@@ -201,6 +201,7 @@ Partial Public Class InventoryFormAdvVAT
                             rsitems.MoveNext()
                         Next
                     End If
+                    rsitems.Close()
                     '<==================================Code Ends Here=========================== 
                     rstemp.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, 3, 3)
                     rstemp.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, 3, 3)
@@ -287,7 +288,8 @@ Partial Public Class InventoryFormAdvVAT
     Private Sub TxtDisc_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles TxtDisc2.Validating
         On Error Resume Next
         ' Discounts above 99 keep focus in the box until corrected.
-        If CDbl(TxtDisc2.Text) > 99 Then
+        Dim disc2 As Double
+        If Double.TryParse(TxtDisc2.Text, disc2) AndAlso disc2 > 99 Then
             e.Cancel = True
         Else
             e.Cancel = False
