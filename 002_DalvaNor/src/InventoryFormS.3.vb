@@ -145,15 +145,20 @@ Partial Public Class InventoryFormS
     Public Sub GetNetRateChangedValues()
         Dim rate, netrate As Double
         netrate = TxtNetRate.Text * 100 / (100 + TxtTax.Text)
-        rate = netrate * 100 / (100 - TxtDisc.Text)
+        rate = netrate * 100 / (100 - NumOrZero(TxtDisc.Text))
         TxtRate.Text = FormatNumber(rate, 2)
     End Sub
+
+    Private Function NumOrZero(ByVal Value As String) As Double
+        If Value.Trim.Length = 0 Then Return 0
+        Return CDbl(Value)
+    End Function
 
     Public Sub GetAmountChangedValues()
         Dim rate, netrate, amount As Double
         ' A quantity of zero treats the amount as the price of one unit. For example, an amount of
         ' 189 with quantity 2 gives a net rate of 94.50, then a rate of 100.00.
-        If TxtQty.Text = 0 Then
+        If NumOrZero(TxtQty.Text) = 0 Then
             amount = (TxtAmount.Text) / 1
             TxtNetRate.Text = FormatNumber(amount, 2)
         Else
@@ -161,7 +166,7 @@ Partial Public Class InventoryFormS
             TxtNetRate.Text = FormatNumber(amount, 2)
         End If
         netrate = amount * 100 / (100 + TxtTax.Text)
-        rate = netrate * 100 / (100 - TxtDisc.Text)
+        rate = netrate * 100 / (100 - NumOrZero(TxtDisc.Text))
         TxtRate.Text = FormatNumber(rate, 2)
     End Sub
 
@@ -318,8 +323,8 @@ Partial Public Class InventoryFormS
         TxtTaxTotal.Text = FormatNumber(tottax, 2)
         ' Math.Round uses banker's rounding by default, so a total of 1234.5 becomes 1234. The
         ' round-off is the rounded total minus the raw total: 1234.56 gives 1235 and 0.44.
-        TxtNetTotal.Text = FormatNumber(System.Math.Round(totamount - (TxtLessAdd.Text)), 2)
-        totamount = totamount - (TxtLessAdd.Text)
+        TxtNetTotal.Text = FormatNumber(System.Math.Round(totamount - NumOrZero(TxtLessAdd.Text)), 2)
+        totamount = totamount - NumOrZero(TxtLessAdd.Text)
 
         TxtRoundOff.Text = FormatNumber(System.Math.Round(totamount) - totamount, 2)
         totamount = Math.Round(totamount)
@@ -327,25 +332,27 @@ Partial Public Class InventoryFormS
         ' A percentage is turned into an amount from the rounded total and then reset to 0, so
         ' later passes read the discount from the amount box. For example, 2% of 1000 gives 20.00
         ' and a balance of 980.00.
-        If TxtCashPer.Text > 0 Then
+        If NumOrZero(TxtCashPer.Text) > 0 Then
             tottax = totamount * TxtCashPer.Text / 100
             TxtCashDiscount.Text = FormatNumber(tottax, 2)
             TxtCashPer.Text = "0"
         Else
+            tottax = 0
             tottax = TxtCashDiscount.Text
         End If
         txtCashDiscbalance.Text = FormatNumber(totamount - tottax, 2)
-        TxtPaidBalance.Text = FormatNumber(totamount - tottax - TxtPaidAmount.Text, 2)
-        TxtInwords.Text = "In Words : " & GetInWords(totamount - tottax - TxtPaidAmount.Text)
+        TxtPaidBalance.Text = FormatNumber(totamount - tottax - NumOrZero(TxtPaidAmount.Text), 2)
+        TxtInwords.Text = "In Words : " & GetInWords(totamount - tottax - NumOrZero(TxtPaidAmount.Text))
     End Sub
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
-        If e.KeyCode = Keys.Delete Then
+        If e.KeyCode = Keys.Delete AndAlso StockList.CurrentRow IsNot Nothing Then
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 Dim mrds As New ADODB.Recordset
                 ' The row is deleted by the id held in the hidden tid column, not by its serial.
                 ' Sno is not moved back.
                 mrds.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, 3, 3)
+                IsSaved = False
                 Call LoadStockList()
             End If
         End If
@@ -395,7 +402,7 @@ Partial Public Class InventoryFormS
             ' The ledger list is limited to ledgers whose subgroup is under cash, bank, supplier
             ' or customer accounts. It reloads whether or not a ledger was created.
             Call LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')" & "")
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub
