@@ -52,6 +52,7 @@ Partial Public Class InventoryFormS
                     rsopen.MoveNext()
                 Next
             End If
+            rsopen.Close()
 
             ' The old header, item, ledger and VAT rows are deleted only after the loop above has
             ' read the item rows to undo their stock effect. Deleting first would leave the old
@@ -131,7 +132,7 @@ Partial Public Class InventoryFormS
         rsEntry.Fields("lessadd").Value = TxtLessAdd.Text
         rsEntry.Fields("roundoff").Value = TxtRoundOff.Text
         rsEntry.Fields("netinvoiceamount").Value = TxtNetTotal.Text
-        rsEntry.Fields("cashdiscount").Value = TxtCashDiscount.Text
+        rsEntry.Fields("cashdiscount").Value = If(Trim(TxtCashDiscount.Text) = "", "0", TxtCashDiscount.Text)
         rsEntry.Fields("paidamount").Value = TxtPaidAmount.Text
         rsEntry.Fields("CashDiscountbalance").Value = txtCashDiscbalance.Text
         rsEntry.Fields("netbalance").Value = TxtPaidBalance.Text
@@ -339,7 +340,7 @@ Partial Public Class InventoryFormS
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Dim rsvatregister As New ADODB.Recordset
                 rsvatregister.Open("select * from vatregister where transcode=" & TransCode, Conn, 3, 3)
-                rsvatregister.MoveFirst()
+                If rsvatregister.RecordCount > 0 Then rsvatregister.MoveFirst()
                 Dim K As Integer
                 ' Per rate, the first row (last argument 1) posts the taxable amount and the
                 ' second (argument 0) posts the tax. Both go on the same side as the sales or
@@ -475,9 +476,9 @@ Partial Public Class InventoryFormS
 
                 rsEntry.Update()
             End If
-            ' The discount row is posted only for a positive discount. CDbl throws on an empty or
-            ' non-numeric box, which ends the save at that point.
-            If CDbl(TxtCashDiscount.Text) > 0 Then
+            ' The discount row is posted only for a positive discount. An empty box posts no row,
+            ' while CDbl throws on a non-numeric box, which ends the save at that point.
+            If Trim(TxtCashDiscount.Text) <> "" AndAlso CDbl(TxtCashDiscount.Text) > 0 Then
                 rsEntry.AddNew()
                 rsEntry.Fields("username").Value = CurrentUserName
                 rsEntry.Fields("transcode").Value = TransCode
@@ -638,7 +639,7 @@ Partial Public Class InventoryFormS
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Dim rsvatregister As New ADODB.Recordset
                 rsvatregister.Open("select * from vatregister where transcode=" & TransCode, Conn, 3, 3)
-                rsvatregister.MoveFirst()
+                If rsvatregister.RecordCount > 0 Then rsvatregister.MoveFirst()
                 Dim K As Integer
                 For K = 1 To rsvatregister.RecordCount
                     rsEntry.AddNew()
@@ -778,7 +779,7 @@ Partial Public Class InventoryFormS
                 rsEntry.Update()
 
             End If
-            If CDbl(TxtCashDiscount.Text) > 0 Then
+            If Trim(TxtCashDiscount.Text) <> "" AndAlso CDbl(TxtCashDiscount.Text) > 0 Then
                 rsEntry.AddNew()
                 rsEntry.Fields("username").Value = CurrentUserName
                 rsEntry.Fields("transcode").Value = TransCode
