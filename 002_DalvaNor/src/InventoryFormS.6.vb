@@ -201,6 +201,7 @@ Partial Public Class InventoryFormS
                             rsitem.MoveNext()
                         Next
                     End If
+                    rsitem.Close()
                     'Delete the invoice datas the database
                     rs.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                     rs.Open("delete * from " & dbitemsname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
