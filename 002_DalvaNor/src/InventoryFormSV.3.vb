@@ -122,9 +122,14 @@ Partial Public Class InventoryFormSV
         ' Reverses FindAmounts. For example, net rate 94.5 with tax 5 gives 90, and with discount
         ' 10 gives rate 100.00.
         Rate = TxtNetRate.Text * 100 / (100 + TxtTax.Text)
-        FinalRate = Rate * 100 / (100 - TxtDisc.Text)
+        FinalRate = Rate * 100 / (100 - NumOrZero(TxtDisc.Text))
         TxtRate.Text = FormatNumber(FinalRate, 2)
     End Sub
+
+    Private Function NumOrZero(ByVal Value As String) As Double
+        If Value.Trim.Length = 0 Then Return 0
+        Return CDbl(Value)
+    End Function
 
     Public Sub GetAmountChangedValues()
         Dim Rate As Double
@@ -132,7 +137,7 @@ Partial Public Class InventoryFormSV
         Dim NetRate As Double
         ' With zero quantity the amount is taken as the net rate of one unit. Otherwise, amount
         ' 189 and qty 2 give net rate 94.50.
-        If TxtQty.Text = 0 Then
+        If NumOrZero(TxtQty.Text) = 0 Then
             NetRate = TxtAmount.Text / 1
             TxtNetRate.Text = FormatNumber(NetRate, 2)
         Else
@@ -140,7 +145,7 @@ Partial Public Class InventoryFormSV
             TxtNetRate.Text = FormatNumber(NetRate, 2)
         End If
         Rate = NetRate * 100 / (100 + TxtTax.Text)
-        FinalRate = Rate * 100 / (100 - TxtDisc.Text)
+        FinalRate = Rate * 100 / (100 - NumOrZero(TxtDisc.Text))
         TxtRate.Text = FormatNumber(FinalRate, 2)
 
     End Sub
@@ -293,8 +298,8 @@ Partial Public Class InventoryFormSV
         ' settles because a repeated run writes the same text, and unchanged text raises no event.
         TxtSubtotal.Text = FormatNumber(FooterTotal - TFooterCGST, 2)
         TxtTaxTotal.Text = FormatNumber(TFooterCGST, 2)
-        TxtNetTotal.Text = FormatNumber(Math.Round(FooterTotal - TxtLessAdd.Text), 2)
-        FooterTotal = FooterTotal - TxtLessAdd.Text
+        TxtNetTotal.Text = FormatNumber(Math.Round(FooterTotal - NumOrZero(TxtLessAdd.Text)), 2)
+        FooterTotal = FooterTotal - NumOrZero(TxtLessAdd.Text)
         ' Round-off is the rounded total minus the unrounded total. For example, 1234.56 becomes
         ' 1235 with round-off 0.44. Math.Round rounds halves to even, so 1234.5 gives 1234.
         TxtRoundOff.Text = FormatNumber(Math.Round(FooterTotal) - FooterTotal, 2)
@@ -302,26 +307,29 @@ Partial Public Class InventoryFormSV
         ' A percentage is turned into a fixed discount amount and then reset to 0. Later
         ' recalculations, which run on every TextChanged of the cash discount, then keep that
         ' amount. For example, 2% of 1235 is 24.70.
-        If TxtCashPer.Text > 0 Then
+        If NumOrZero(TxtCashPer.Text) > 0 Then
             TFooterCGST = FooterTotal * TxtCashPer.Text / 100
             TxtCashDiscount.Text = FormatNumber(TFooterCGST, 2)
             TxtCashPer.Text = "0"
         Else
+            TFooterCGST = 0
             TFooterCGST = TxtCashDiscount.Text
         End If
 
         txtCashDiscbalance.Text = FormatNumber(FooterTotal - TFooterCGST, 2)
-        TxtPaidBalance.Text = FormatNumber(FooterTotal - TFooterCGST - TxtPaidAmount.Text, 2)
-        TxtInwords.Text = "In Words : " & GetInWords(FooterTotal - TFooterCGST - TxtPaidAmount.Text)
+        TxtPaidBalance.Text = FormatNumber(FooterTotal - TFooterCGST - NumOrZero(TxtPaidAmount.Text), 2)
+        TxtInwords.Text = "In Words : " & GetInWords(FooterTotal - TFooterCGST - NumOrZero(TxtPaidAmount.Text))
     End Sub
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
         If e.KeyCode = Keys.Delete Then
+            If StockList.CurrentRow Is Nothing Then Exit Sub
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Dim RsTemp As New ADODB.Recordset
                 ' The row is deleted by the id kept in the hidden tid column, not by its grid
                 ' position.
                 RsTemp.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                IsSaved = False
                 LoadStockList()
             End If
         End If
@@ -370,7 +378,7 @@ Partial Public Class InventoryFormSV
             LoadVouchersLedgers(TxtLedgerName, "ledgertype  in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
             ' As with stock codes, the ledger list is refreshed before the new name is placed, and
             ' the shared name is cleared.
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub
