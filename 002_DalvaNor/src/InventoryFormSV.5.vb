@@ -39,6 +39,7 @@ Partial Public Class InventoryFormSV
                     rs1.MoveNext()
                 Next
             End If
+            rs1.Close()
             ' Must follow the reversal loop, because the item rows deleted here are its only
             ' record of the old quantities. The ledger and VAT rows are deleted too, so the
             ' rewritten invoice is not posted twice.
@@ -108,7 +109,7 @@ Partial Public Class InventoryFormSV
         rs.Fields("lessadd").Value = TxtLessAdd.Text
         rs.Fields("roundoff").Value = TxtRoundOff.Text
         rs.Fields("netinvoiceamount").Value = TxtNetTotal.Text
-        rs.Fields("cashdiscount").Value = TxtCashDiscount.Text
+        rs.Fields("cashdiscount").Value = If(Trim(TxtCashDiscount.Text) = "", "0", TxtCashDiscount.Text)
         rs.Fields("paidamount").Value = TxtPaidAmount.Text
         rs.Fields("CashDiscountbalance").Value = txtCashDiscbalance.Text
         rs.Fields("netbalance").Value = TxtPaidBalance.Text
@@ -269,9 +270,9 @@ Partial Public Class InventoryFormSV
                 Dim rs2 As New Recordset
                 ' Reads back the VAT register written above, so that step must come first.
                 rs2.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                ' Needs at least one VAT register row for this transcode. MoveFirst on an empty
-                ' recordset raises an error, which happens when the grid had no rows.
-                rs2.MoveFirst()
+                ' When the grid had no rows there is no VAT register row for this transcode, and
+                ' MoveFirst, which raises an error on an empty recordset, is skipped.
+                If rs2.RecordCount > 0 Then rs2.MoveFirst()
                 For i As Integer = 1 To rs2.RecordCount
                     'vat and value
                     rs.AddNew()
@@ -399,9 +400,9 @@ Partial Public Class InventoryFormSV
                 End If
                 rs.Update()
             End If
-            ' CDbl throws on an empty or non-numeric box. A discount row is written only for a
-            ' positive discount.
-            If CDbl(TxtCashDiscount.Text) > 0 Then
+            ' An empty box writes no row, while CDbl throws on a non-numeric box. A discount row
+            ' is written only for a positive discount.
+            If Trim(TxtCashDiscount.Text) <> "" AndAlso CDbl(TxtCashDiscount.Text) > 0 Then
                 rs.AddNew()
                 rs.Fields("username").Value = CurrentUserName
                 rs.Fields("transcode").Value = TransCode
@@ -547,9 +548,9 @@ Partial Public Class InventoryFormSV
                 'vat ledgers
                 Dim rs2 As New Recordset
                 rs2.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                ' As in the cash path, at least one VAT register row must exist for this
-                ' transcode, or MoveFirst raises an error.
-                rs2.MoveFirst()
+                ' As in the cash path, MoveFirst is skipped when no VAT register row exists for
+                ' this transcode.
+                If rs2.RecordCount > 0 Then rs2.MoveFirst()
                 For i As Integer = 1 To rs2.RecordCount
                     'vat and value
                     rs.AddNew()
@@ -680,7 +681,7 @@ Partial Public Class InventoryFormSV
                 End If
                 rs.Update()
             End If
-            If CDbl(TxtCashDiscount.Text) > 0 Then
+            If Trim(TxtCashDiscount.Text) <> "" AndAlso CDbl(TxtCashDiscount.Text) > 0 Then
                 rs.AddNew()
                 rs.Fields("username").Value = CurrentUserName
                 rs.Fields("transcode").Value = TransCode
