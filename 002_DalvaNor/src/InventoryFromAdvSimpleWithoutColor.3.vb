@@ -113,9 +113,8 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         ' hold a number for the amount calculation.
         If TxtMRP.Items.Count = 0 Then
             TxtMRP.Items.Add("0.00")
-        Else
-            TxtMRP.SelectedIndex = 0
         End If
+        TxtMRP.SelectedIndex = 0
 
         Try
             TxtMRP.SelectAll()
@@ -136,9 +135,8 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         rs.Close()
         If TxtTax.Items.Count = 0 Then
             TxtTax.Items.Add("0")
-        Else
-            TxtTax.SelectedIndex = 0
         End If
+        TxtTax.SelectedIndex = 0
 
     End Sub
     ''' <summary>
@@ -291,9 +289,12 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             rs.Fields("BillName").Value = TabPageName
             rs.Fields("netrate").Value = TxtNetRate.Text
             rs.Fields("amount").Value = TxtAmount.Text
-            ' Tax amount is quantity times the rate after Disc1 only, times tax percent; Disc2 and
-            ' Rebat do not enter it. Qty 2, rate 100, Disc1 10, tax 5 gives 9.
-            rs.Fields("vatamount").Value = CDbl(TxtQty.Text) * (CDbl(TxtRate.Text) - (((CDbl(TxtRate.Text)) * CDbl(TxtDisc1.Text)) / 100)) * CDbl(TxtTax.Text) / 100
+            ' Tax amount is quantity times the rate after Disc1, Disc2 and Rebat, times tax percent.
+            ' Qty 2, rate 100, Disc1 10, Disc2 5, Rebat 0.5, tax 5 gives 8.5.
+            Dim taxBase As Double = CDbl(TxtRate.Text) - ((CDbl(TxtRate.Text) * CDbl(TxtDisc1.Text)) / 100)
+            taxBase = taxBase - (taxBase * CDbl(TxtDisc2.Text)) / 100
+            taxBase = taxBase - CDbl(TxtRebat.Text)
+            rs.Fields("vatamount").Value = CDbl(TxtQty.Text) * taxBase * CDbl(TxtTax.Text) / 100
             rs.Update()
             rs.Close()
             IsSaved = False
