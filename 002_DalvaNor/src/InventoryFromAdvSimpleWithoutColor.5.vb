@@ -59,6 +59,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                     RatervatRec.MoveNext()
                 Next
             End If
+            RatervatRec.Close()
             ' All four tables are cleared for this transcode, so the save below rewrites the whole
             ' invoice instead of merging with old rows. The transcode itself is kept.
             Rec.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
@@ -333,7 +334,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Dim VatLedRec As New ADODB.Recordset
                 VatLedRec.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                VatLedRec.MoveFirst()
+                If VatLedRec.RecordCount > 0 Then VatLedRec.MoveFirst()
                 For j = 1 To VatLedRec.RecordCount
                     'TOTAL Vat.
                     Rec.AddNew()
@@ -640,7 +641,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             If CompanyType <> CompanyTypeStruct.Simple Then
                 Dim VatLedRec As New ADODB.Recordset
                 VatLedRec.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                VatLedRec.MoveFirst()
+                If VatLedRec.RecordCount > 0 Then VatLedRec.MoveFirst()
                 For j = 1 To VatLedRec.RecordCount
                     'TOTAL Vat.
                     Rec.AddNew()
