@@ -205,6 +205,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                             RsTemp.MoveNext()
                         Next
                     End If
+                    RsTemp.Close()
                     ' Stock is given back first because the item rows are where the quantities
                     ' come from. After that the invoice, its items, its ledger entries and this
                     ' tab's temp rows are removed.
