@@ -116,9 +116,8 @@ Partial Public Class InventoryFromAdvWithoutColor
         ' The box always has at least one entry, with "0.00" used when the item has no stored MRP.
         If TxtMRP.Items.Count = 0 Then
             TxtMRP.Items.Add("0.00")
-        Else
-            TxtMRP.SelectedIndex = 0
         End If
+        TxtMRP.SelectedIndex = 0
         ' Exceptions from SelectAll are ignored so the tax values still load.
         Try
             TxtMRP.SelectAll()
@@ -139,9 +138,8 @@ Partial Public Class InventoryFromAdvWithoutColor
         ' With no stored tax rate, "0" is offered so FindAmounts has a numeric tax.
         If TxtTax.Items.Count = 0 Then
             TxtTax.Items.Add("0")
-        Else
-            TxtTax.SelectedIndex = 0
         End If
+        TxtTax.SelectedIndex = 0
     End Sub
 
     Private Sub TxtQty_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtQty.LostFocus, TxtDisc1.LostFocus, TxtDisc2.LostFocus, TxtRebat.LostFocus, TxtRate.LostFocus
@@ -304,7 +302,7 @@ Partial Public Class InventoryFromAdvWithoutColor
             Dim tempAmount As Double
             tempAmount = TxtRate.Text - (TxtRate.Text * (TxtDisc1.Text / 100))
             tempAmount = tempAmount - (tempAmount * (TxtDisc2.Text / 100))
-            tempAmount = tempAmount - ((TxtRebat.Text) * TxtQty.Text)
+            tempAmount = tempAmount - TxtRebat.Text
             ' The tax amount is the tax share of the pre-tax price times quantity. It feeds
             ' vatamount and the tax total.
             VatAmount = TxtQty.Text * (tempAmount * TxtTax.Text / 100)
