@@ -28,27 +28,33 @@ Partial Public Class InventoryFromAdvWithoutColor
         rs.Close()
         TxtSubtotal.Text = FormatNumber(TxtTotalNetAmt - TxtTotalVatAmt, 2)
         TxtTaxTotal.Text = FormatNumber(TxtTotalVatAmt, 2)
-        TxtNetTotal.Text = FormatNumber(Math.Round(TxtTotalNetAmt - TxtLessAdd.Text), 2)
-        TxtTotalNetAmt = TxtTotalNetAmt - TxtLessAdd.Text
+        TxtNetTotal.Text = FormatNumber(Math.Round(TxtTotalNetAmt - AmountOf(TxtLessAdd.Text)), 2)
+        TxtTotalNetAmt = TxtTotalNetAmt - AmountOf(TxtLessAdd.Text)
         TxtRoundOff.Text = FormatNumber(Math.Round(TxtTotalNetAmt) - TxtTotalNetAmt, 2)
         '-------Caculate Cash Discount---Amount---------------
         TxtTotalNetAmt = Math.Round(TxtTotalNetAmt)
-        If TxtCashPer.Text > 0 Then
-            TxtTotalVatAmt = (TxtTotalNetAmt * TxtCashPer.Text) / 100
+        If AmountOf(TxtCashPer.Text) > 0 Then
+            TxtTotalVatAmt = (TxtTotalNetAmt * AmountOf(TxtCashPer.Text)) / 100
             TxtCashDiscount.Text = FormatNumber(TxtTotalVatAmt, 2)
             TxtCashPer.Text = "0"
         Else
-            TxtTotalVatAmt = TxtCashDiscount.Text
+            TxtTotalVatAmt = AmountOf(TxtCashDiscount.Text)
         End If
 
         txtCashDiscbalance.Text = FormatNumber(TxtTotalNetAmt - TxtTotalVatAmt, 2)
-        TxtPaidBalance.Text = FormatNumber((TxtTotalNetAmt - TxtTotalVatAmt) - TxtPaidAmount.Text, 2)
-        TxtInwords.Text = "In Words : " & GetInWords(CLng((TxtTotalNetAmt - TxtTotalVatAmt) - TxtPaidAmount.Text))
+        TxtPaidBalance.Text = FormatNumber((TxtTotalNetAmt - TxtTotalVatAmt) - AmountOf(TxtPaidAmount.Text), 2)
+        TxtInwords.Text = "In Words : " & GetInWords(CLng((TxtTotalNetAmt - TxtTotalVatAmt) - AmountOf(TxtPaidAmount.Text)))
     End Sub
 
+    Private Function AmountOf(ByVal text As String) As Double
+        Dim value As Double
+        If Double.TryParse(text, value) Then Return value
+        Return 0
+    End Function
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
         If e.KeyCode = Keys.Delete Then
+            If StockList.CurrentRow Is Nothing Then Exit Sub
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Dim rs As New Recordset
                 rs.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
