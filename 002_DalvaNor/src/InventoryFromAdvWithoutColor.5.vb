@@ -67,6 +67,7 @@ Partial Public Class InventoryFromAdvWithoutColor
                     rstMaster.MoveNext()
                 Next
             End If
+            rstMaster.Close()
             'Deleting Master table records
             RecRow.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
 
@@ -392,9 +393,9 @@ Partial Public Class InventoryFromAdvWithoutColor
 
                 rstVatReg = New ADODB.Recordset
                 rstVatReg.Open("select * from vatregister where transcode=" & TransCode & "", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                ' This expects at least one register row for this transcode, which exists only
-                ' when the grid had lines.
-                rstVatReg.MoveFirst()
+                ' Register rows for this transcode exist only when the grid had lines. With none,
+                ' no per-rate entries are posted.
+                If rstVatReg.RecordCount > 0 Then rstVatReg.MoveFirst()
 
                 For k = 1 To rstVatReg.RecordCount
 
@@ -819,7 +820,7 @@ Partial Public Class InventoryFromAdvWithoutColor
 
                 rstVatReg = New ADODB.Recordset
                 rstVatReg.Open("select * from vatregister where transcode=" & TransCode & "", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
-                rstVatReg.MoveFirst()
+                If rstVatReg.RecordCount > 0 Then rstVatReg.MoveFirst()
 
                 For k = 1 To rstVatReg.RecordCount
 
