@@ -201,6 +201,7 @@ Partial Public Class InventoryFromAdvWithoutColor
                             rsitems.MoveNext()
                         Next
                     End If
+                    rsitems.Close()
 
                     ' The stock is put back before the item rows are deleted, because the
                     ' quantities are read from those rows.
