@@ -156,6 +156,7 @@ Public Class LedgerCreate
             ' The old opening entry (transcode 0) is deleted under the old name first. It is
             ' written again below only when the balance is above zero, so setting the balance to
             ' zero leaves the ledger with no opening entry.
+            Dim OpeningBalance As Double = CDbl(Me.txtbalance.Text)
             Rs.Open("delete * from ledgerbook where ledgername='" & SqlText(Me.txtOpenedLedgerName) & "' and transcode = 0", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Rs.Open("Select * from ledgerdbf where sname='" & SqlText(txtOpenedLedgerName) & "'", Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             Rs.Fields("sname").Value = Me.TxtLedgerName.Text
@@ -440,7 +441,9 @@ Public Class LedgerCreate
 
         If fdlg.ShowDialog() = DialogResult.OK Then
 
-            TxtledgerPhoto.Image = System.Drawing.Image.FromFile(fdlg.FileName)
+            Dim OldImage As System.Drawing.Image = TxtledgerPhoto.Image
+            TxtledgerPhoto.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(fdlg.FileName)))
+            If OldImage IsNot Nothing AndAlso OldImage IsNot TxtledgerPhoto.InitialImage Then OldImage.Dispose()
             IsPhotoIsSelected = True
         End If
     End Sub
@@ -475,9 +478,9 @@ Public Class LedgerCreate
         pid = Rs.Fields("id").Value
         Try
 
-            ' A missing or unreadable photo falls back to the default picture. Image.FromFile
-            ' keeps the file open for as long as the Image is alive.
-            Me.TxtledgerPhoto.Image = System.Drawing.Image.FromFile(mainModule.APPPhotoPath & pid.ToString & ".jpg")
+            ' A missing or unreadable photo falls back to the default picture. The file is read
+            ' into memory, so it is not kept open while the Image is alive.
+            Me.TxtledgerPhoto.Image = System.Drawing.Image.FromStream(New MemoryStream(File.ReadAllBytes(mainModule.APPPhotoPath & pid.ToString & ".jpg")))
         Catch ex As Exception
             Me.TxtledgerPhoto.Image = Me.TxtledgerPhoto.InitialImage
         End Try
