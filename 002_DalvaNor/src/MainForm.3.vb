@@ -404,8 +404,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub AutoBackupToolStripMenuItem_CheckStateChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles AutoBackupToolStripMenuItem.CheckStateChanged
+        Dim rsdefault As New ADODB.Recordset
         Try
-            Dim rsdefault As New ADODB.Recordset
             ' Only the first Company row is written, because the setting is stored once per
             ' company database.
             rsdefault.Open("Select * from Company", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -423,12 +423,14 @@ Partial Public Class MainForm
                 CompanyDetails.IsAutobackup = False
             End If
             ' Nothing is saved until Update runs. An exception before it drops the change
-            ' silently.
+            ' and is reported to the user.
             rsdefault.Update()
             rsdefault.Close()
 
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            If rsdefault.State = ADODB.ObjectStateEnum.adStateOpen Then rsdefault.Close()
         End Try
 
 

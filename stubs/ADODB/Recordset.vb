@@ -74,6 +74,12 @@ Namespace ADODB
             _rows.Clear()
         End Sub
 
+        Public ReadOnly Property State As ObjectStateEnum
+            Get
+                Return If(_open, ObjectStateEnum.adStateOpen, ObjectStateEnum.adStateClosed)
+            End Get
+        End Property
+
         Public Sub Requery(Optional Options As Integer = -1)
             CheckOpen()
             _new = Nothing
