@@ -69,13 +69,13 @@ Module Module1
             Topstart = VarTop
             ' The table name and the transaction code are joined straight into the SQL text. Only
             ' PrintingScheme has its quotes doubled.
-            PrtDbf.Open("select * from  " & Dbitemsname & " where transcode=" & Transcode, Conn, 3, 3)
-            PrtDbf.MoveFirst()
+            PrtDbf.Open("select * from  " & Dbitemsname & " where transcode=" & CDbl(Transcode), Conn, 3, 3)
+            If PrtDbf.RecordCount > 0 Then PrtDbf.MoveFirst()
             ' Limit the rows per page to the number of item rows. For example, 45 rows with
             ' maxrowsperpage 20 gives Ceiling(45/20) = 3 pages, while 3 rows gives MaxRecord 3 and
             ' 1 page.
             If PrtDbf.RecordCount < MaxRecord Then MaxRecord = PrtDbf.RecordCount
-            TotalPages = Math.Ceiling(PrtDbf.RecordCount / MaxRecord)
+            If PrtDbf.RecordCount > 0 Then TotalPages = Math.Ceiling(PrtDbf.RecordCount / MaxRecord) Else TotalPages = 1
             CurPage = 1
         End If
 
@@ -87,7 +87,7 @@ Module Module1
 
         If ds.RecordCount > 0 Then
             Dim rsrefdbfbasic As New Recordset
-            rsrefdbfbasic.Open("select * from " & dbname & " where transcode=" & Transcode, Conn, 3, 3)
+            rsrefdbfbasic.Open("select * from " & dbname & " where transcode=" & CDbl(Transcode), Conn, 3, 3)
             Dim rsrefdbf As New Recordset
             ' Concatenating "" turns a Null ledger name into an empty string before the quotes are
             ' doubled. The ledger row is matched by name, not by code.
@@ -111,6 +111,8 @@ Module Module1
                         ds.Fields("printtext").Value = rsrefdbf.Fields(ds.Fields("dbfield").Value).Value
                         ds.Update()
                     Catch ex2 As Exception
+                        ds.Fields("printtext").Value = ""
+                        ds.Update()
                     End Try
                 End Try
                 ds.MoveNext()
@@ -127,6 +129,7 @@ Module Module1
                 If ds!LeftLogoIsOn.Value = True Then
                     im = Bitmap.FromFile(ds!leftlogopath.Value)
                     e.Graphics.DrawImage(im, CSng(ds!Leftlogoleft.Value), CSng(ds!leftlogotop.Value), CSng(ds!Leftlogowidth.Value), CSng(ds!Leftlogoheight.Value))
+                    im.Dispose()
                 End If
             Catch ex As Exception
 
@@ -135,6 +138,7 @@ Module Module1
                 If ds!rightLogoIsOn.Value = True Then
                     im = Bitmap.FromFile(ds!rightlogopath.Value)
                     e.Graphics.DrawImage(im, CSng(ds!rightlogoleft.Value), CSng(ds!rightlogotop.Value), CSng(ds!rightlogowidth.Value), CSng(ds!rightlogoheight.Value))
+                    im.Dispose()
                 End If
             Catch ex As Exception
             End Try
@@ -310,7 +314,11 @@ Module Module1
                         Else
                             ' Any formattype other than 0 prints the value as a number with 2
                             ' decimals.
-                            e.Graphics.DrawString(FormatNumber(ds!printtext.Value, 2).ToString(), Font, color, secondColumnTargetBounds, sf)
+                            Try
+                                e.Graphics.DrawString(FormatNumber(ds!printtext.Value, 2).ToString(), Font, color, secondColumnTargetBounds, sf)
+                            Catch ex As Exception
+                                e.Graphics.DrawString(ds!printtext.Value.ToString(), Font, color, secondColumnTargetBounds, sf)
+                            End Try
                         End If
                     Else
                         If ds!formattype.Value = 0 Then
@@ -592,10 +600,10 @@ Module Module1
             Topstart = VarTop
             ' The item rows of the current invoice only. They are closed again once that invoice's
             ' last page is drawn.
-            PrtDbf.Open("select * from  " & Dbitemsname & " where transcode=" & Printingid, Conn, 3, 3)
-            PrtDbf.MoveFirst()
+            PrtDbf.Open("select * from  " & Dbitemsname & " where transcode=" & CDbl(Printingid), Conn, 3, 3)
+            If PrtDbf.RecordCount > 0 Then PrtDbf.MoveFirst()
             If PrtDbf.RecordCount < MaxRecord Then MaxRecord = PrtDbf.RecordCount
-            TotalPages = Math.Ceiling(PrtDbf.RecordCount / MaxRecord)
+            If PrtDbf.RecordCount > 0 Then TotalPages = Math.Ceiling(PrtDbf.RecordCount / MaxRecord) Else TotalPages = 1
             CurPage = 1
         End If
 
@@ -606,7 +614,7 @@ Module Module1
             Dim rsrefdbfbasic As New Recordset
             ' Header values for field labels come from the current invoice, not from the first one
             ' in the list.
-            rsrefdbfbasic.Open("select * from " & dbname & " where transcode=" & Printingid, Conn, 3, 3)
+            rsrefdbfbasic.Open("select * from " & dbname & " where transcode=" & CDbl(Printingid), Conn, 3, 3)
             Dim rsrefdbf As New Recordset
             rsrefdbf.Open("select * from ledgerdbf where sname='" & Replace(rsrefdbfbasic("ledgername").Value & "", "'", "''") & "'", Conn, 3, 3)
 
@@ -622,6 +630,8 @@ Module Module1
                         ds.Fields("printtext").Value = rsrefdbf.Fields(ds.Fields("dbfield").Value).Value
                         ds.Update()
                     Catch ex2 As Exception
+                        ds.Fields("printtext").Value = ""
+                        ds.Update()
                     End Try
                 End Try
                 ds.MoveNext()
@@ -636,6 +646,7 @@ Module Module1
                 If ds!LeftLogoIsOn.Value = True Then
                     im = Bitmap.FromFile(ds!leftlogopath.Value)
                     e.Graphics.DrawImage(im, CSng(ds!Leftlogoleft.Value), CSng(ds!leftlogotop.Value), CSng(ds!Leftlogowidth.Value), CSng(ds!Leftlogoheight.Value))
+                    im.Dispose()
                 End If
             Catch ex As Exception
 
@@ -644,6 +655,7 @@ Module Module1
                 If ds!rightLogoIsOn.Value = True Then
                     im = Bitmap.FromFile(ds!rightlogopath.Value)
                     e.Graphics.DrawImage(im, CSng(ds!rightlogoleft.Value), CSng(ds!rightlogotop.Value), CSng(ds!rightlogowidth.Value), CSng(ds!rightlogoheight.Value))
+                    im.Dispose()
                 End If
             Catch ex As Exception
             End Try
@@ -806,7 +818,11 @@ Module Module1
                         If ds!formattype.Value = 0 Then
                             e.Graphics.DrawString(ds!printtext.Value.ToString(), Font, color, secondColumnTargetBounds, sf)
                         Else
-                            e.Graphics.DrawString(FormatNumber(ds!printtext.Value, 2).ToString(), Font, color, secondColumnTargetBounds, sf)
+                            Try
+                                e.Graphics.DrawString(FormatNumber(ds!printtext.Value, 2).ToString(), Font, color, secondColumnTargetBounds, sf)
+                            Catch ex As Exception
+                                e.Graphics.DrawString(ds!printtext.Value.ToString(), Font, color, secondColumnTargetBounds, sf)
+                            End Try
                         End If
                     Else
                         If ds!formattype.Value = 0 Then
