@@ -91,6 +91,7 @@ Public Class OpenInvoiceInEditMode
         Dim rec As New Rectangle(e.Bounds.X, e.Bounds.Y + 2, e.Bounds.Width, e.Bounds.Height - 2)
         sf.Alignment = StringAlignment.Center
         If TabControl1.TabPages.Count = 0 Then
+            sf.Dispose()
             Me.Dispose()
             Exit Sub
         End If
@@ -98,6 +99,7 @@ Public Class OpenInvoiceInEditMode
         If TabControl1.SelectedIndex = e.Index Then
             br = New SolidBrush(Color.Green)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.White)
 
             g.DrawString(strTitle, TabControl1.Font, br, rec, sf)
@@ -107,10 +109,13 @@ Public Class OpenInvoiceInEditMode
         Else
             br = New SolidBrush(Color.Yellow)
             g.FillRectangle(br, e.Bounds)
+            br.Dispose()
             br = New SolidBrush(Color.Black)
 
             g.DrawString(strTitle, TabControl1.Font, br, rec, sf)
         End If
+        br.Dispose()
+        sf.Dispose()
     End Sub
 
     Private Sub UserButton1_Click(sender As System.Object, e As System.EventArgs) Handles BtnNewInvoice.Click
@@ -229,8 +234,8 @@ Public Class OpenInvoiceInEditMode
                 sf.FirstTimeLoad("Purchase", "Purchase Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Purchase Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                sf.FirstTimeLoad("Debit Note", "Credit Note Bill No" & CurBill.ToString, InvOpenedTransCode)
-                tp.Text = "Credit Note Bill No" & CurBill.ToString & Space(10)
+                sf.FirstTimeLoad("Debit Note", "DebitNote Bill No" & CurBill.ToString, InvOpenedTransCode)
+                tp.Text = "DebitNote Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.Sales Then
                 sf.FirstTimeLoad("Sales", "Sales Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Sales Bill No" & CurBill.ToString & Space(15)
@@ -253,8 +258,8 @@ Public Class OpenInvoiceInEditMode
                 sf.FirstTimeLoad("Purchase", "Purchase Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Purchase Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                sf.FirstTimeLoad("Debit Note", "Credit Note Bill No" & CurBill.ToString, InvOpenedTransCode)
-                tp.Text = "Credit Note Bill No" & CurBill.ToString & Space(10)
+                sf.FirstTimeLoad("Debit Note", "DebitNote Bill No" & CurBill.ToString, InvOpenedTransCode)
+                tp.Text = "DebitNote Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.Sales Then
                 sf.FirstTimeLoad("Sales", "Sales Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Sales Bill No" & CurBill.ToString & Space(15)
@@ -278,8 +283,8 @@ Public Class OpenInvoiceInEditMode
                 sf.FirstTimeLoad("Purchase", "Purchase Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Purchase Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                sf.FirstTimeLoad("Debit Note", "Credit Note Bill No" & CurBill.ToString, InvOpenedTransCode)
-                tp.Text = "Credit Note Bill No" & CurBill.ToString & Space(10)
+                sf.FirstTimeLoad("Debit Note", "DebitNote Bill No" & CurBill.ToString, InvOpenedTransCode)
+                tp.Text = "DebitNote Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.Sales Then
                 sf.FirstTimeLoad("Sales", "Sales Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Sales Bill No" & CurBill.ToString & Space(15)
@@ -302,8 +307,8 @@ Public Class OpenInvoiceInEditMode
                 sf.FirstTimeLoad("Purchase", "Purchase Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Purchase Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.PurchaseReturns Then
-                sf.FirstTimeLoad("Debit Note", "Credit Note Bill No" & CurBill.ToString, InvOpenedTransCode)
-                tp.Text = "Credit Note Bill No" & CurBill.ToString & Space(10)
+                sf.FirstTimeLoad("Debit Note", "DebitNote Bill No" & CurBill.ToString, InvOpenedTransCode)
+                tp.Text = "DebitNote Bill No" & CurBill.ToString & Space(10)
             ElseIf vhtype = VoucherType.Sales Then
                 sf.FirstTimeLoad("Sales", "Sales Bill No" & CurBill.ToString, InvOpenedTransCode)
                 tp.Text = "Sales Bill No" & CurBill.ToString & Space(15)
