@@ -16,9 +16,12 @@ Public Class PasswordRecover
         End If
         Dim RS As New ADODB.Recordset
         RS.Open("Select * from company ", Conn, 3, 3)
-        TxtPassQ.Text = RS.Fields("PasswordQ").Value.ToString
-        PA = RS.Fields("PasswordA").Value.ToString
-        RS.Close()
+        Try
+            TxtPassQ.Text = RS.Fields("PasswordQ").Value.ToString
+            PA = RS.Fields("PasswordA").Value.ToString
+        Finally
+            RS.Close()
+        End Try
         TxtPassA.Focus()
     End Sub
 End Class
