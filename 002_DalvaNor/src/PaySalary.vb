@@ -129,7 +129,7 @@ Public Class PaySalary
         ElseIf TxtPaymentType.Text.Length = 0 Then
             MsgBox("Please Select the Payment Type     ", MsgBoxStyle.Information)
             TxtPaymentType.Focus()
-        ElseIf CDbl(TxtSalary.Text) <= 0 Then
+        ElseIf Not IsNumeric(TxtSalary.Text) OrElse CDbl(TxtSalary.Text) <= 0 Then
             MsgBox("Please Enter The Salary Amount   ", MsgBoxStyle.Information)
             TxtSalary.Focus()
         Else
@@ -160,6 +160,11 @@ Public Class PaySalary
         Dim rs As New ADODB.Recordset
         If IsOpen Then
             IsOpen = False
+            ' The entry keeps the voucher number loaded with it from its ledger rows; an entry that
+            ' had none takes a fresh number when it is now posted as cash.
+            rs.Open("Select * from ledgerbook where transcode=" & TransCode, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+            If rs.RecordCount = 0 And TxtPaymentType.Text = "Pay By Cash" Then Txtinvoiceno.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.EmpSalaryVoucher)
+            rs.Close()
             ' Old ledger rows are removed first so re-posting does not double them. An entry
             ' switched from cash to advance ends with no ledger rows.
             rs.Open("Delete * from ledgerbook where transcode=" & TransCode, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -302,14 +307,15 @@ Public Class PaySalary
     Private Sub SalaryList_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles SalaryList.CellDoubleClick
         If SalaryList.SelectedRows.Count > 0 Then
             ' Read from the hidden Transcode column of the current row, not from the clicked cell.
-            TransCode = SalaryList.Item("ttranscode", SalaryList.CurrentRow.Index).Value
-            If TransCode = -1 Then
+            Dim NewCode As Single = SalaryList.Item("ttranscode", SalaryList.CurrentRow.Index).Value
+            If NewCode = -1 Then
                 MsgBox("This Entry is Not Editable. If you want to Edit this entry, Please goto Menu PayRoll-->Employeee ", MsgBoxStyle.Information)
                 Exit Sub
             End If
-            ' TransCode is already overwritten when the user answers No, but IsOpen stays False,
-            ' so the next save still adds a new entry.
+            ' TransCode changes only when the user answers Yes, so an entry already open for
+            ' editing stays the one that is saved.
             If MsgBox("Do You want to Modify the Selected Entry (Y/N) ?", MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
+                TransCode = NewCode
                 Dim rs As New ADODB.Recordset
                 rs.Open("Select * from Employeebook where transcode=" & TransCode, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
                 TxtDate.Value = CDate(rs.Fields("vhdate").Value)
@@ -341,6 +347,10 @@ Public Class PaySalary
     Private Sub SalaryList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles SalaryList.KeyDown
         ' Ctrl+D removes the entry from both tables by TransCode, then reloads the list.
         If (e.Control And e.KeyCode = Keys.D) Then
+            If SalaryList.Item("ttranscode", SalaryList.CurrentRow.Index).Value = -1 Then
+                MsgBox("This Entry is Not Editable. If you want to Edit this entry, Please goto Menu PayRoll-->Employeee ", MsgBoxStyle.Information)
+                Exit Sub
+            End If
             If MsgBox("Do you want to Delete the Selected Entry (Y/N) ?", MsgBoxStyle.Critical + MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
                 TransCode = SalaryList.Item("ttranscode", SalaryList.CurrentRow.Index).Value
                 Dim rs As New ADODB.Recordset
