@@ -14,6 +14,7 @@ Public Class PrintControl
     Dim Dbitemsname As String
     Dim dbname As String
     Dim PrtDoc As New PrintDocument
+    Dim JobStarting As Boolean = True
     Sub New(ByVal ptranscode As Single, ByVal pvhtype As Byte, ByVal SchemeName As String, ByVal pdbitemname As String, ByVal pdbname As String)
         Transcode = ptranscode
         ' pvhtype is stored as a VoucherType and used only to look up the scheme name when
@@ -45,6 +46,7 @@ Public Class PrintControl
         ' The scheme is looked up again from the voucher type at the start of each job. This
         ' replaces the scheme name given to the constructor.
         PrintingScheme = GetSchemeName(vhtype)
+        JobStarting = True
         Dim prtrs As Recordset = New Recordset
         prtrs.Open(ParamQuery("select * from printingsettings where schemename=?", PrintingScheme), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
         If prtrs.RecordCount > 0 Then
@@ -74,8 +76,9 @@ Public Class PrintControl
         Dim prints As Recordset = New Recordset
         Dim PrintText As String
         Dim tot As Double = 0
-        If blnadv = True Then
+        If blnadv = True OrElse JobStarting Then
             blnadv = False
+            JobStarting = False
             ' First call of a job: read the row height and rows per page, the first item row
             ' position, and the item rows themselves.
             prints.Open(ParamQuery("select * from PrintingSettings where schemename=?", PrintingScheme), , CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
@@ -93,13 +96,18 @@ Public Class PrintControl
             End If
             prints.Close()
             xstart = youtpos
+            If PrtDbf.State <> ObjectStateEnum.adStateClosed Then PrtDbf.Close()
             PrtDbf.Open("select * from  " & Dbitemsname & " where transcode=" & Transcode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-            PrtDbf.MoveFirst()
+            If Not PrtDbf.EOF Then PrtDbf.MoveFirst()
             ' Capping rows per page at the row count gives a single page for short vouchers.
             ' Example: 23 rows at 10 per page gives Ceiling(2.3) = 3 pages, while 4 rows at 10 per
             ' page gives 4 per page and 1 page.
-            If PrtDbf.RecordCount < NoofRecsPerPage Then NoofRecsPerPage = PrtDbf.RecordCount
-            TotalPages = Math.Ceiling(PrtDbf.RecordCount / NoofRecsPerPage)
+            If PrtDbf.RecordCount < NoofRecsPerPage Or NoofRecsPerPage < 1 Then NoofRecsPerPage = PrtDbf.RecordCount
+            If NoofRecsPerPage > 0 Then
+                TotalPages = Math.Ceiling(PrtDbf.RecordCount / NoofRecsPerPage)
+            Else
+                TotalPages = 1
+            End If
             PageNo = 1
         End If
         ' On every page but the last, only field labels above maxtop are used. Fields placed below
@@ -146,6 +154,7 @@ Public Class PrintControl
                 If prints.Fields("LeftLogoIsOn").Value = True Then
                     img = System.Drawing.Image.FromFile(prints.Fields("leftlogopath").Value)
                     e.Graphics.DrawImage(img, CSng(prints.Fields("Leftlogoleft").Value), CSng(prints.Fields("leftlogotop").Value), CSng(prints.Fields("Leftlogowidth").Value), CSng(prints.Fields("Leftlogoheight").Value))
+                    img.Dispose()
                 End If
             Catch rrr As Exception
             End Try
@@ -153,6 +162,7 @@ Public Class PrintControl
                 If prints.Fields("rightLogoIsOn").Value = True Then
                     img = System.Drawing.Image.FromFile(prints.Fields("rightlogopath").Value)
                     e.Graphics.DrawImage(img, CSng(prints.Fields("rightlogoleft").Value), CSng(prints.Fields("rightlogotop").Value), CSng(prints.Fields("rightlogowidth").Value), CSng(prints.Fields("rightlogoheight").Value))
+                    img.Dispose()
                 End If
             Catch rrr As Exception
             End Try
@@ -169,12 +179,11 @@ Public Class PrintControl
             For i = 0 To prints.RecordCount - 1
                 If prints.Fields("IsVisible").Value = True Then
                     myobj = New StringFormat
-                    myfont = New Font("arial", 10)
                     mycolor = New SolidBrush(Color.FromName(prints.Fields("fontcolor").Value.ToString))
                     FontSt = prints.Fields("fontstyle").Value
                     ' Font style codes: 1 bold, 2 italic, 3 underline, 4 bold italic, 5 bold
-                    ' underline, 6 italic underline, 7 all three, 8 regular. Any other value keeps
-                    ' the Arial 10 default set just above, ignoring Fontname and fontsize.
+                    ' underline, 6 italic underline, 7 all three, 8 regular. Any other value takes
+                    ' an Arial 10 default, ignoring Fontname and fontsize.
                     If FontSt = 1 Then
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Bold)
                     ElseIf FontSt = 2 Then
@@ -191,6 +200,8 @@ Public Class PrintControl
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
                     ElseIf FontSt = 8 Then
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Regular)
+                    Else
+                        myfont = New Font("arial", 10)
                     End If
                     ' Any align value other than Left or Right centres the text.
                     If prints.Fields("align").Value = "Left" Then
@@ -201,6 +212,9 @@ Public Class PrintControl
                         myobj.Alignment = StringAlignment.Center
                     End If
                     e.Graphics.DrawString(prints.Fields("labletext").Value.ToString, myfont, mycolor, prints.Fields("left").Value, prints.Fields("top").Value, myobj)
+                    myfont.Dispose()
+                    mycolor.Dispose()
+                    myobj.Dispose()
                 End If
                 prints.MoveNext()
             Next
@@ -213,7 +227,6 @@ Public Class PrintControl
             For i = 0 To prints.RecordCount - 1
                 If prints.Fields("IsVisible").Value = True Then
                     myobj = New StringFormat
-                    myfont = New Font("arial", 10)
                     mycolor = New SolidBrush(Color.FromName(prints.Fields("fontcolor").Value.ToString))
                     FontSt = prints.Fields("fontstyle").Value
                     If FontSt = 1 Then
@@ -232,6 +245,8 @@ Public Class PrintControl
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
                     ElseIf FontSt = 8 Then
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Regular)
+                    Else
+                        myfont = New Font("arial", 10)
                     End If
                     If prints.Fields("align").Value = "Left" Then
                         myobj.Alignment = StringAlignment.Near
@@ -241,6 +256,9 @@ Public Class PrintControl
                         myobj.Alignment = StringAlignment.Center
                     End If
                     e.Graphics.DrawString(prints.Fields("HeadText").Value.ToString, myfont, mycolor, prints.Fields("left").Value, prints.Fields("top").Value, myobj)
+                    myfont.Dispose()
+                    mycolor.Dispose()
+                    myobj.Dispose()
                 End If
                 prints.MoveNext()
             Next
@@ -273,6 +291,7 @@ Public Class PrintControl
                     Else
                         e.Graphics.DrawRectangle(mypen, CSng(prints.Fields("left").Value), CSng(prints.Fields("top").Value), CSng(prints.Fields("width").Value), CSng(prints.Fields("height").Value))
                     End If
+                    mypen.Dispose()
                 End If
                 prints.MoveNext()
             Next
@@ -290,7 +309,6 @@ Public Class PrintControl
             For i = 0 To prints.RecordCount - 1
                 If prints.Fields("IsVisible").Value = True Then
                     myobj = New StringFormat
-                    myfont = New Font("arial", 10)
                     pbrush = New SolidBrush(Color.FromName(prints.Fields("fontcolor").Value.ToString))
                     FontSt = prints.Fields("fontstyle").Value
                     If FontSt = 1 Then
@@ -309,6 +327,8 @@ Public Class PrintControl
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
                     ElseIf FontSt = 8 Then
                         myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Regular)
+                    Else
+                        myfont = New Font("arial", 10)
                     End If
                     If prints.Fields("align").Value = "Left" Then
                         myobj.Alignment = StringAlignment.Near
@@ -366,6 +386,9 @@ Public Class PrintControl
                         myobj.Alignment = StringAlignment.Center
                     End If
                     e.Graphics.DrawString(prints.Fields("labletext").Value.ToString, myfont, pbrush, prints.Fields("lleft").Value, prints.Fields("ltop").Value, myobj)
+                    myfont.Dispose()
+                    pbrush.Dispose()
+                    myobj.Dispose()
                 End If
                 prints.MoveNext()
             Next
@@ -382,7 +405,6 @@ Public Class PrintControl
             For i = 0 To prints.RecordCount - 1
                 If prints.Fields("IsVisible").Value = True Then
                     myobj = New StringFormat
-                    myfont = New Font("arial", 10)
                     pbrush = New SolidBrush(Color.FromName(prints.Fields("lfontcolor").Value.ToString))
                     FontSt = prints.Fields("lfontstyle").Value
                     If FontSt = 1 Then
@@ -401,6 +423,8 @@ Public Class PrintControl
                         myfont = New Font(prints.Fields("lFontname").Value.ToString, prints.Fields("lfontsize").Value, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
                     ElseIf FontSt = 8 Then
                         myfont = New Font(prints.Fields("lFontname").Value.ToString, prints.Fields("lfontsize").Value, FontStyle.Regular)
+                    Else
+                        myfont = New Font("arial", 10)
                     End If
                     If prints.Fields("lalign").Value = "Left" Then
                         myobj.Alignment = StringAlignment.Near
@@ -410,6 +434,9 @@ Public Class PrintControl
                         myobj.Alignment = StringAlignment.Center
                     End If
                     e.Graphics.DrawString(prints.Fields("labletext").Value.ToString, myfont, pbrush, prints.Fields("lleft").Value, prints.Fields("ltop").Value, myobj)
+                    myfont.Dispose()
+                    pbrush.Dispose()
+                    myobj.Dispose()
                 End If
                 prints.MoveNext()
             Next
@@ -433,7 +460,6 @@ Public Class PrintControl
                 For i = 0 To prints.RecordCount - 1
                     If prints.Fields("IsVisible").Value = True Then
                         myobj = New StringFormat
-                        myfont = New Font("arial", 10)
                         pbrush = New SolidBrush(Color.FromName(prints.Fields("fontcolor").Value.ToString))
                         FontSt = prints.Fields("fontstyle").Value
                         If FontSt = 1 Then
@@ -452,6 +478,8 @@ Public Class PrintControl
                             myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Bold Or FontStyle.Italic Or FontStyle.Underline)
                         ElseIf FontSt = 8 Then
                             myfont = New Font(prints.Fields("Fontname").Value.ToString, prints.Fields("fontsize").Value, FontStyle.Regular)
+                        Else
+                            myfont = New Font("arial", 10)
                         End If
                         If prints.Fields("align").Value = "Left" Then
                             myobj.Alignment = StringAlignment.Near
@@ -472,6 +500,9 @@ Public Class PrintControl
                         Else
                             e.Graphics.DrawString(SNO, myfont, pbrush, prints.Fields("left").Value, youtpos, myobj)
                         End If
+                        myfont.Dispose()
+                        pbrush.Dispose()
+                        myobj.Dispose()
                     End If
                     prints.MoveNext()
                 Next
