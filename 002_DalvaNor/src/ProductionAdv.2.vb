@@ -16,7 +16,7 @@ Partial Public Class ProductionAdv
 
         ' The text is converted to a number for this comparison, so the box must hold numeric
         ' text; zero or a negative value is refused.
-        If TxtSQty.Text <= 0 Then
+        If Not IsNumeric(TxtSQty.Text) OrElse CDbl(TxtSQty.Text) <= 0 Then
             MsgBox("Please Enter the Quantity   greater than zero ")
             TxtSQty.Focus()
             Exit Sub
@@ -106,6 +106,7 @@ Partial Public Class ProductionAdv
         TxtDate.Focus()
         ItemListD.Rows.Clear()
         ItemListS.Rows.Clear()
+        IsPModify = False : IsDmodify = False
         TxtSQty.Text = "0" : TxtDQty.Text = "0"
         TxtSRate.Text = "0.00" : TxtDRate.Text = "0.00"
         TxtSTotalQty.Text = "0" : TxtSTotalAmount.Text = "0.00"
@@ -214,7 +215,7 @@ Partial Public Class ProductionAdv
         End If
         ' The text is converted to a number for this comparison, so the box must hold numeric
         ' text.
-        If TxtDQty.Text <= 0 Then
+        If Not IsNumeric(TxtDQty.Text) OrElse CDbl(TxtDQty.Text) <= 0 Then
             MsgBox("Please Enter the Quantity   greater than zero ")
             TxtDQty.Focus()
             Exit Sub
