@@ -117,12 +117,13 @@ Public Class Register
         Next
 
 
-        ' Totals columns are matched right to right against MS. With 4 totals and 8 detail
-        ' columns, i = 1 sizes MsTotals(3) from MS(7), and i = 4 sizes MsTotals(0) from MS(4). The
-        ' grid width adds 3 pixels per column on top of the summed widths.
+        ' Totals columns are matched right to right against MS, skipping the hidden transcode
+        ' column. With 4 totals and 8 detail columns, i = 1 sizes MsTotals(3) from MS(6), and
+        ' i = 4 sizes MsTotals(0) from MS(3). The grid width adds 3 pixels per column on top of
+        ' the summed widths.
         Dim WdTotals As Integer = 0
         For i = 1 To MsTotals.ColumnCount
-            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MS.Columns(MS.ColumnCount - i).Width
+            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MS.Columns(MS.ColumnCount - 1 - i).Width
             WdTotals = WdTotals + MsTotals.Columns(MsTotals.ColumnCount - i).Width
         Next
         MsTotals.Width = WdTotals + (MsTotals.ColumnCount * 3)
@@ -257,11 +258,11 @@ Public Class Register
             vatTotalIndex = vatTotalIndex + 1
         Next
 
-        ' This uses the same right-to-right width matching as the simple register, this time
-        ' against MsVat.
+        ' This uses right-to-right width matching against MsVat; the four fixed totals skip the
+        ' hidden transcode column, which sits before the VAT pairs.
         Dim WdTotals As Integer = 0
         For i = 1 To MsVatTotals.ColumnCount
-            MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width = MsVat.Columns(MsVat.ColumnCount - i).Width
+            MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width = MsVat.Columns(MsVat.ColumnCount - i - If(MsVatTotals.ColumnCount - i < 4, 1, 0)).Width
             WdTotals = WdTotals + MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width
         Next
         MsVatTotals.Width = WdTotals + (MsVatTotals.ColumnCount * 3)
@@ -272,7 +273,7 @@ Public Class Register
         Dim i As Integer
         On Error Resume Next
         For i = 1 To MsTotals.ColumnCount
-            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MS.Columns(Me.MS.ColumnCount - i).Width
+            MsTotals.Columns(MsTotals.ColumnCount - i).Width = MS.Columns(Me.MS.ColumnCount - 1 - i).Width
             WdTotals = WdTotals + MsTotals.Columns(MsTotals.ColumnCount - i).Width
         Next
         MsTotals.Width = WdTotals + (MsTotals.ColumnCount)
@@ -283,7 +284,7 @@ Public Class Register
         Dim i As Integer
         On Error Resume Next
         For i = 1 To MsVatTotals.ColumnCount
-            MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width = MsVat.Columns(MsVat.ColumnCount - i).Width
+            MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width = MsVat.Columns(MsVat.ColumnCount - i - If(MsVatTotals.ColumnCount - i < 4, 1, 0)).Width
             WdTotals = WdTotals + MsVatTotals.Columns(MsVatTotals.ColumnCount - i).Width
         Next
         MsVatTotals.Width = WdTotals + (MsVatTotals.ColumnCount)
