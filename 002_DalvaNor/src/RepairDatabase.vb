@@ -55,6 +55,7 @@ Public Class RepairDatabase
             ' The old file becomes the numbered backup and the compacted copy is written back
             ' under the original path.
             My.Computer.FileSystem.RenameFile(APPDataBasePath, Str1)
+            Try
             j.CompactDatabase("Provider=microsoft.jet.oledb.4.0;data source=" + APPApplicationPath + "\" + Str1 + ";Jet OLEDB:Database Password=DB_PASSWORD", "Provider=microsoft.jet.oledb.4.0;data source=" + APPDataBasePath + "; jet OLEDB:Engine type=5")
             ProgressBar1.PerformStep()
 
@@ -66,6 +67,18 @@ Public Class RepairDatabase
             ' mode.
             db1.ConnectionString = ("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" + (APPDataBasePath) + ";Jet OLEDB:Database Password=DB_PASSWORD;mode=share deny read|share deny write")
             db1.Open()
+            Catch ex As Exception
+                Timer1.Enabled = False
+                ' Puts the original file back under the live path and reopens the application's connection.
+                If My.Computer.FileSystem.FileExists(APPDataBasePath) Then
+                    My.Computer.FileSystem.DeleteFile(APPDataBasePath)
+                End If
+                My.Computer.FileSystem.RenameFile(APPApplicationPath & "\" & Str1, System.IO.Path.GetFileName(APPDataBasePath))
+                MsgBox("Error is occure while repairing Database                       ", , )
+                Conn.ConnectionString = Str2
+                Conn.Open()
+                Exit Sub
+            End Try
             ProgressBar1.PerformStep()
             Try
                 ' Re-applies the same password; if that fails, the fallback treats the file as
