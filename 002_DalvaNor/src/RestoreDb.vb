@@ -56,12 +56,17 @@ Public Class RestoreDb
                 Conn.Close()
                 MntFiles = "DB" & Now.Date.Day & "-" & Now.Date.Month & "-" & Now.Date.Year & "-" & Now.TimeOfDay.Hours.ToString & "-" & Now.TimeOfDay.Minutes.ToString & "-" & Now.TimeOfDay.Seconds.ToString
                 Try
-                    ' If this safety copy fails, only a message is shown and the restore still
-                    ' goes ahead. Names are not zero-padded, so two restores in the same second
+                    ' If this safety copy fails, a message is shown and the restore is
+                    ' cancelled. Names are not zero-padded, so two restores in the same second
                     ' produce the same name and this copy fails.
                     My.Computer.FileSystem.CopyFile(APPDataBasePath, DefaultBackupPath + "\" + MntFiles + ".mdb")
                 Catch ex As Exception
                     MsgBox("!!!!Error......" + ex.Message)
+                    Try
+                        MainForm.OpenDatabaseMethod()
+                    Catch ex2 As Exception
+                    End Try
+                    Exit Sub
                 End Try
                 Try
                     ' Column 1 is the hidden full path. The row comes from CurrentRow, not
