@@ -175,8 +175,10 @@ Partial Public Class Softwaresettings
         ' Filter indexes start at 1, so the bitmap entry is preselected.
         MyDialog.FilterIndex = 1
         If MyDialog.ShowDialog = Windows.Forms.DialogResult.OK Then
+            Dim OldImage As Image = TxtledgerPhoto.Image
             TxtledgerPhoto.Image = Image.FromFile(MyDialog.FileName)
             TxtledgerPhoto.ImageLocation = MyDialog.FileName
+            If OldImage IsNot Nothing Then OldImage.Dispose()
         End If
     End Sub
 
@@ -185,7 +187,13 @@ Partial Public Class Softwaresettings
     ''' to the first company row.
     ''' </summary>
     Private Sub UserButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
+        If String.IsNullOrEmpty(TxtledgerPhoto.ImageLocation) Then
+            MsgBox("Please Select the Background Picture           ", MsgBoxStyle.Information)
+            Exit Sub
+        End If
+        Dim OldBackground As Image = MainForm.BackgroundImage
         MainForm.BackgroundImage = Image.FromFile(TxtledgerPhoto.ImageLocation)
+        If OldBackground IsNot Nothing Then OldBackground.Dispose()
         Dim MyRs As New Recordset
         MyRs.Open("Select * from company", Conn, adOpenDynamic, adLockOptimistic)
         MyRs.Fields("backgroundpath").Value = TxtledgerPhoto.ImageLocation
