@@ -57,18 +57,18 @@ Partial Public Class Softwaresettings
     Rs.Open("select * from Company", Conn, 3, 3)
     ' Only the first Company row is shown.
     If Rs.RecordCount > 0 Then
-      TxtCmpName.Text = Rs.Fields("cmpname").Value
-      TxtCmpTitle.Text = Rs.Fields("cmptitle").Value
-      TxtCmpStreet.Text = Rs.Fields("cmpaddress").Value
-      TxtCmpCity.Text = Rs.Fields("cmpcity").Value
-      TxtCmpState.Text = Rs.Fields("cmpstate").Value
-      TxtCmpZip.Text = Rs.Fields("cmpzipcode").Value
-      TxtCmpBphone.Text = Rs.Fields("CmpContact1").Value
-      TxtCmpMphone.Text = Rs.Fields("CmpContact2").Value
-      TxtCmpCountry.Text = Rs.Fields("CmpCountry").Value
-      TxtCmpEmail.Text = Rs.Fields("Cmpemail").Value
-      TxtCmpTinNo.Text = Rs.Fields("CmpTinNo").Value
-      TxtCmpSalesTaxNo.Text = Rs.Fields("CmpStNo").Value
+      TxtCmpName.Text = Convert.ToString(Rs.Fields("cmpname").Value)
+      TxtCmpTitle.Text = Convert.ToString(Rs.Fields("cmptitle").Value)
+      TxtCmpStreet.Text = Convert.ToString(Rs.Fields("cmpaddress").Value)
+      TxtCmpCity.Text = Convert.ToString(Rs.Fields("cmpcity").Value)
+      TxtCmpState.Text = Convert.ToString(Rs.Fields("cmpstate").Value)
+      TxtCmpZip.Text = Convert.ToString(Rs.Fields("cmpzipcode").Value)
+      TxtCmpBphone.Text = Convert.ToString(Rs.Fields("CmpContact1").Value)
+      TxtCmpMphone.Text = Convert.ToString(Rs.Fields("CmpContact2").Value)
+      TxtCmpCountry.Text = Convert.ToString(Rs.Fields("CmpCountry").Value)
+      TxtCmpEmail.Text = Convert.ToString(Rs.Fields("Cmpemail").Value)
+      TxtCmpTinNo.Text = Convert.ToString(Rs.Fields("CmpTinNo").Value)
+      TxtCmpSalesTaxNo.Text = Convert.ToString(Rs.Fields("CmpStNo").Value)
       ' The company type comes from CompanyDetails, not from this recordset. Its value must be a
       ' valid index into txtCompanyType.
       txtCompanyType.SelectedIndex = CompanyDetails.CompanyType
@@ -80,7 +80,9 @@ Partial Public Class Softwaresettings
       ' A blank path, a missing file or an unreadable image is swallowed by the empty Catch. The
       ' picture stays empty and the load goes on.
       TxtledgerPhoto.ImageLocation = Rs.Fields("backgroundpath").Value.ToString
-      TxtledgerPhoto.Image = Image.FromFile(TxtledgerPhoto.ImageLocation)
+      Using Img As Image = Image.FromFile(TxtledgerPhoto.ImageLocation)
+        TxtledgerPhoto.Image = New Bitmap(Img)
+      End Using
     Catch ex As Exception
     End Try
 
@@ -202,5 +204,9 @@ Partial Public Class Softwaresettings
     ' Disposing closes the form without saving anything.
     Dispose()
 
+  End Sub
+
+  Private Sub SettingsForm_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+    If TxtledgerPhoto.Image IsNot Nothing Then TxtledgerPhoto.Image.Dispose()
   End Sub
 End Class
