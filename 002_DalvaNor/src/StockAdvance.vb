@@ -50,6 +50,10 @@ Public Class StockAdvance
         Return Microsoft.VisualBasic.Strings.Replace(Convert.ToString(value), "'", "''")
     End Function
 
+    Private Function SqlNumber(ByVal value As String) As String
+        Return Convert.ToDecimal(value).ToString(System.Globalization.CultureInfo.InvariantCulture)
+    End Function
+
     Public Sub LoadStock()
         Dim mySql As String = ""
         Dim FilterStockQuery As String = ""
@@ -223,13 +227,14 @@ Public Class StockAdvance
         If MsgBox("Do You want to Modify The Selected Stock Item (Y/N) ?", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Dim R As New Recordset
             Dim MySql As String = ""
+            If StockList.CurrentRow Is Nothing Then Exit Sub
 
-            ' The row is matched on code, size, colour and the MRP still shown in the grid, so the
-            ' old MRP is part of the key; every row sharing these four values is updated. Group
-            ' and VAT are not part of the match. The four new numbers are inserted unquoted,
-            ' straight from the text boxes.
-            MySql = "update stockdbf set stockmrp=" & TxtMRP.Text & ", stockrate=" & TxtRate.Text & ", stockqty=" & TxtQty.Text & ",  stocksalesrate=" & TxtSalesRate.Text & " where stockcode='" & SqlQuote(StockList.Item(1, StockList.CurrentRow.Index).Value) & "' and stocksize='" & SqlQuote(StockList.Item(2, StockList.CurrentRow.Index).Value) & "' and stockcolor='" & SqlQuote(StockList.Item(3, StockList.CurrentRow.Index).Value) & "' and stockmrp=" & StockList.Item(4, StockList.CurrentRow.Index).Value
             Try
+                ' The row is matched on code, size, colour and the MRP still shown in the grid, so the
+                ' old MRP is part of the key; every row sharing these four values is updated. Group
+                ' and VAT are not part of the match. The four new numbers are parsed from the text
+                ' boxes and inserted as numbers.
+                MySql = "update stockdbf set stockmrp=" & SqlNumber(TxtMRP.Text) & ", stockrate=" & SqlNumber(TxtRate.Text) & ", stockqty=" & SqlNumber(TxtQty.Text) & ",  stocksalesrate=" & SqlNumber(TxtSalesRate.Text) & " where stockcode='" & SqlQuote(StockList.Item(1, StockList.CurrentRow.Index).Value) & "' and stocksize='" & SqlQuote(StockList.Item(2, StockList.CurrentRow.Index).Value) & "' and stockcolor='" & SqlQuote(StockList.Item(3, StockList.CurrentRow.Index).Value) & "' and stockmrp=" & StockList.Item(4, StockList.CurrentRow.Index).Value
 
                 ' CursorType 3 is adOpenStatic and LockType 3 is adLockOptimistic. The update
                 ' statement runs through Recordset.Open.
