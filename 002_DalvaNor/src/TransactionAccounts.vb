@@ -55,6 +55,7 @@ Public Class TransactionAccounts
                     .MoveNext()
                 Next i
             End If
+            .Close()
         End With
         ' This must run after the grid is filled, because the total is read back from the grid.
         LoadAmount()
