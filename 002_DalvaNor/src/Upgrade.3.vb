@@ -19,8 +19,8 @@ Partial Public Class Upgrade
         If MsgBox("Warning!!, It is only one time process, The Existing Company Automatically Deleted, Do You want to Upgrade now ? ", MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
             Dim sGroup As String
             Dim sLedgerCode As String
-            Dim rsOld As ADODB.Recordset
-            Dim rs As ADODB.Recordset
+            Dim rsOld As ADODB.Recordset = Nothing
+            Dim rs As ADODB.Recordset = Nothing
             Dim sStockGroup As String
             Dim AddStatus As Boolean
             TxtUpdateStatus.Text = "Please Wait....Customers  ledger is under processs..."
@@ -29,6 +29,7 @@ Partial Public Class Upgrade
             ' Uses the Jet 4.0 provider with the path typed into TxtPath. The old file is written
             ' to as well, since stock rows get their UIDstatus updated below.
             OldConn.ConnectionString = "Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & TxtPath.Text & ";Jet OLEDB:Database Password=<database-password>"
+            Try
             OldConn.Open()
 
             sLedgerCode = ""
@@ -425,38 +426,56 @@ Partial Public Class Upgrade
                         ' correctly in SQL on any locale. If several rows match, only the first is
                         ' saved and marked.
                         rsOld.Open("Select * from STOCKDBF where stockgroup='" & Replace(CStr(TxtStockListZero.Item(7, i).Value & ""), "'", "''") & "' and  stockcode='" & Replace(CStr(TxtStockListZero.Item(1, i).Value & ""), "'", "''") & "' and stocksize='" & Replace(CStr(TxtStockListZero.Item(2, i).Value & ""), "'", "''") & "' and stockcolor='" & Replace(CStr(TxtStockListZero.Item(6, i).Value & ""), "'", "''") & "' and stockmrp=" & Str(Val(TxtStockListZero.Item(3, i).Value)), OldConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-                        AddStatus = SaveStock(rsOld("stockcode").Value, rsOld("stocksize").Value, rsOld("stockcolor").Value, rsOld("stockmrp").Value, 0, rsOld("stockrate").Value, rsOld("stockgroup").Value, rsOld("stockvat").Value, rsOld("stockwrp").Value, rsOld("stockdrp").Value)
-                        If AddStatus = True Then
-                            rsOld.Fields("UIDstatus").Value = 1
-                        Else
-                            rsOld.Fields("UIDstatus").Value = 0
+                        If Not rsOld.EOF Then
+                            AddStatus = SaveStock(rsOld("stockcode").Value, rsOld("stocksize").Value, rsOld("stockcolor").Value, rsOld("stockmrp").Value, 0, rsOld("stockrate").Value, rsOld("stockgroup").Value, rsOld("stockvat").Value, rsOld("stockwrp").Value, rsOld("stockdrp").Value)
+                            If AddStatus = True Then
+                                rsOld.Fields("UIDstatus").Value = 1
+                            Else
+                                rsOld.Fields("UIDstatus").Value = 0
+                            End If
+                            rsOld.Update()
                         End If
-                        rsOld.Update()
                         rsOld.Close()
                     Else
                         ' Without a colour column the row is matched by group, code, size and MRP
                         ' only.
                         rsOld.Open("Select * from STOCKDBF where stockgroup='" & Replace(CStr(TxtStockListZero.Item(7, i).Value & ""), "'", "''") & "' and  stockcode='" & Replace(CStr(TxtStockListZero.Item(1, i).Value & ""), "'", "''") & "' and stocksize='" & Replace(CStr(TxtStockListZero.Item(2, i).Value & ""), "'", "''") & "' and stockmrp=" & Str(Val(TxtStockListZero.Item(3, i).Value)), OldConn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
-                        AddStatus = SaveStock(rsOld("stockcode").Value, rsOld("stocksize").Value, "", rsOld("stockmrp").Value, 0, rsOld("stockrate").Value, rsOld("stockgroup").Value, rsOld("stockvat").Value, rsOld("stockwrp").Value, rsOld("stockdrp").Value)
-                        If AddStatus = True Then
-                            rsOld.Fields("UIDstatus").Value = 1
-                        Else
-                            rsOld.Fields("UIDstatus").Value = 0
+                        If Not rsOld.EOF Then
+                            AddStatus = SaveStock(rsOld("stockcode").Value, rsOld("stocksize").Value, "", rsOld("stockmrp").Value, 0, rsOld("stockrate").Value, rsOld("stockgroup").Value, rsOld("stockvat").Value, rsOld("stockwrp").Value, rsOld("stockdrp").Value)
+                            If AddStatus = True Then
+                                rsOld.Fields("UIDstatus").Value = 1
+                            Else
+                                rsOld.Fields("UIDstatus").Value = 0
+                            End If
+                            rsOld.Update()
                         End If
-                        rsOld.Update()
                         rsOld.Close()
                     End If
                 End If
             Next
+            ' Reached only when every step has completed.
+            TxtUpdateStatus.Text = "Update Process is Completed......"
+            Catch ex As Exception
+                MsgBox(ex.Message)
+            Finally
+                CloseRecordset(rsOld)
+                CloseRecordset(rs)
+                If OldConn.State <> ObjectStateEnum.adStateClosed Then OldConn.Close()
+            End Try
         End If
 
-        ' Also reached when the upgrade is declined, so the status text and the Close call run on
-        ' that path too.
-        TxtUpdateStatus.Text = "Update Process is Completed......"
-        OldConn.Close()
         Timer1.Stop()
         Timer1.Enabled = False
 
+    End Sub
+
+    Private Sub CloseRecordset(ByVal r As ADODB.Recordset)
+        ' Close raises an error on a recordset that is already closed; nothing is left to do then.
+        If r Is Nothing Then Exit Sub
+        Try
+            r.Close()
+        Catch ex As Exception
+        End Try
     End Sub
 
 
