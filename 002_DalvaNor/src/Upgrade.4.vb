@@ -82,13 +82,15 @@ Partial Public Class Upgrade
         ' Static keeps the flag between ticks. Each tick swaps the label between 16pt red and 12pt
         ' green, and the first tick shows red.
         Static bCount As Boolean = True
+        Static fontLarge As Font = New Font(TxtUpdateStatus.Font.Name, 16, FontStyle.Bold)
+        Static fontSmall As Font = New Font(TxtUpdateStatus.Font.Name, 12, FontStyle.Bold)
         If bCount Then
             bCount = False
-            TxtUpdateStatus.Font = New Font(TxtUpdateStatus.Font.Name, 16, FontStyle.Bold)
+            TxtUpdateStatus.Font = fontLarge
             TxtUpdateStatus.ForeColor = Color.Red
         Else
             bCount = True
-            TxtUpdateStatus.Font = New Font(TxtUpdateStatus.Font.Name, 12, FontStyle.Bold)
+            TxtUpdateStatus.Font = fontSmall
             TxtUpdateStatus.ForeColor = Color.Green
         End If
     End Sub
