@@ -215,9 +215,11 @@ Public Class VATAdvanced
                 rsTmp.Open("delete * from vatdbf where id=" & DataGridView1.Item(2, da).Value, Conn, _
                 ADODB.CursorTypeEnum.adOpenStatic, _
                 ADODB.LockTypeEnum.adLockOptimistic)
-                rsTmp.Open("delete * from vatdbf where id=" & DataGridView1.Item(2, da).Value, Conn, _
-                ADODB.CursorTypeEnum.adOpenStatic, _
-                ADODB.LockTypeEnum.adLockOptimistic)
+                Dim VatCmd As New ADODB.Command
+                VatCmd.ActiveConnection = Conn
+                VatCmd.CommandText = "delete from VatLedgers where vatper=?"
+                VatCmd.Parameters.Append(VatCmd.CreateParameter("vatper", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , DataGridView1.Item(1, da).Value))
+                VatCmd.Execute()
                 LoadValues()
                 LoadValues()
             End If
@@ -226,12 +228,18 @@ Public Class VATAdvanced
 
     Private Sub TxtInputVat_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtOutputVat.KeyDown, TxtInputVat.KeyDown, TxtSalesVat.KeyDown, TxtPurchaseVat.KeyDown, TxtDebitNote.KeyDown, TxtCreditNote.KeyDown
         ' Alt+C opens ledger creation and then reloads the lists so a new ledger can be chosen.
-        ' This also clears the current selections.
+        ' This also resets the current selections.
         If e.Alt And e.KeyCode = Keys.C Then
             Dim FrmLdg As New LedgerCreate("")
             FrmLdg.ShowDialog()
             FrmLdg = Nothing
-            LoadVatLedgers()
+            If isModifyStatus Then
+                Dim t1 As String = TextBox1.Text, t2 As String = TextBox2.Text
+                OpenByID(VatIDModify)
+                TextBox1.Text = t1 : TextBox2.Text = t2
+            Else
+                LoadVatLedgers()
+            End If
         End If
     End Sub
     Sub OpenByID(ByVal vatid As Integer)
@@ -274,7 +282,7 @@ Public Class VATAdvanced
     Private Sub TextBox2_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TextBox2.LostFocus
         ' A zero rate lets the input and output combos accept free text or blank, matching the
         ' validation that waives those two ledgers at 0%.
-        If CDbl(TextBox2.Text) = 0 Then
+        If IsNumeric(TextBox2.Text) AndAlso CDbl(TextBox2.Text) = 0 Then
             TxtInputVat.AllowOnlyListValues = False
             TxtOutputVat.AllowOnlyListValues = False
         Else
