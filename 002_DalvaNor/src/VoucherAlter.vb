@@ -353,6 +353,7 @@ Public Class VoucherAlter
             TxtCreditTotal.Text = FormatNumber(PayList.GetCreditTotal, , , , )
             txtDebitTotal.Text = FormatNumber(PayList.GetDebitTotal, , , , )
         End If
+        rs.Close()
         IsOpenMode = False
     End Sub
 
