@@ -54,6 +54,7 @@ Public Class WrpDRpRates
     Private Sub StockList_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles StockList.CellValidating
         ' Columns 6 and 7 (WRP, DRP) are the only editable columns.
         If e.ColumnIndex = 6 Or e.ColumnIndex = 7 Then
+            StockList.Rows(e.RowIndex).ErrorText = ""
             ' IsNumeric is checked first so CDbl below never sees non-numeric text. Cancelling
             ' keeps the user in the cell until the value passes.
             If Not IsNumeric(e.FormattedValue.ToString) Then
@@ -86,9 +87,14 @@ Public Class WrpDRpRates
             For I = 0 To StockList.RowCount - 1
                 ' Each row is matched on code, size, colour and MRP together. Only the rows now
                 ' shown are written, so rows hidden by the filter keep their stored rates. The
-                ' rates go into the SQL unquoted and rely on the validating handler to keep them
-                ' numeric.
-                RS.Open("update stockdbf set stockwrp=" & StockList(6, I).Value & ", stockdrp=" & StockList(7, I).Value & " where stockcode='" & Replace(StockList(1, I).Value, "'", "''") & "' and stocksize='" & Replace(StockList(2, I).Value, "'", "''") & "' and stockcolor='" & Replace(StockList(3, I).Value, "'", "''") & "' and Stockmrp=" & StockList(4, I).Value, Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
+                ' rates go in as numeric parameters, and rely on the validating handler to keep
+                ' them numeric.
+                Dim RateCmd As New ADODB.Command
+                RateCmd.ActiveConnection = Conn
+                RateCmd.CommandText = "update stockdbf set stockwrp=?, stockdrp=? where stockcode='" & Replace(StockList(1, I).Value, "'", "''") & "' and stocksize='" & Replace(StockList(2, I).Value, "'", "''") & "' and stockcolor='" & Replace(StockList(3, I).Value, "'", "''") & "' and Stockmrp=" & StockList(4, I).Value
+                RateCmd.Parameters.Append(RateCmd.CreateParameter("stockwrp", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , StockList(6, I).Value))
+                RateCmd.Parameters.Append(RateCmd.CreateParameter("stockdrp", ADODB.DataTypeEnum.adDouble, ADODB.ParameterDirectionEnum.adParamInput, , StockList(7, I).Value))
+                RS.Open(RateCmd, , ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
             Next I
         End If
     End Sub
