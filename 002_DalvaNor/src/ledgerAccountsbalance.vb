@@ -152,10 +152,13 @@ Public Class ledgerAccountsbalance
         Else
             tsql = "select * from ledgerbook where ledgername in (select distinct sname from ledgerdbf where ledgertype=?) "
         End If
+        If IsDateWiseOn.Checked = True Then
+            tsql = tsql & If(groupname = " Show All", " where", " and") & " (vhdatevalue between ? and ?)"
+        End If
         CrepGbal.PrintOptions.PaperSize = PaperSize.PaperLetter
         DirectCast(CrepGbal.Section1.ReportObjects("cmpname"), TextObject).Text = CompanyDetails.Name
         DirectCast(CrepGbal.Section1.ReportObjects("cmptitle"), TextObject).Text = CompanyDetails.Address & ", " & CompanyDetails.City
-        DirectCast(CrepGbal.Section1.ReportObjects("cmpledger"), TextObject).Text = TxtLedgerName.Text.ToString
+        DirectCast(CrepGbal.Section1.ReportObjects("cmpledger"), TextObject).Text = groupname
         If IsDateWiseOn.Checked = True Then
             DirectCast(CrepGbal.Section1.ReportObjects("cmpperiod"), TextObject).Text = "Period :" & TxtStartDate.Value.Date & " To " & TxtEndDate.Value.Date
         Else
@@ -168,6 +171,10 @@ Public Class ledgerAccountsbalance
         Dim ctadap As New OleDbDataAdapter(tsql, ccon)
         If UCase(groupname) <> UCase("Cash Accounts") And groupname <> " Show All" Then
             ctadap.SelectCommand.Parameters.AddWithValue("ledgertype", groupname)
+        End If
+        If IsDateWiseOn.Checked = True Then
+            ctadap.SelectCommand.Parameters.AddWithValue("startdate", TxtStartDate.Value.Date.ToOADate)
+            ctadap.SelectCommand.Parameters.AddWithValue("enddate", TxtEndDate.Value.Date.ToOADate)
         End If
         ctadap.Fill(dset, "LEDGERBOOK")
 
