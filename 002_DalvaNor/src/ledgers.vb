@@ -33,6 +33,7 @@ Public Class ledgers
         End If
 
         rstLedgers.Open(sSql, Conn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
+        Try
         If rstLedgers.RecordCount > 0 Then
             ' The grid is sized from the record count before any cell is filled, so the loop must
             ' write exactly that many rows.
@@ -63,7 +64,9 @@ Public Class ledgers
         Else
             LedgerList.RowCount = 0
         End If
-        rstLedgers.Close()
+        Finally
+            rstLedgers.Close()
+        End Try
     End Sub
 
     Private Sub BtnNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnNew.Click
