@@ -146,7 +146,7 @@ Public Class production
         If RSMRP.RecordCount > 0 Then
             RSMRP.MoveFirst()
             For I As Integer = 0 To RSMRP.RecordCount - 1
-                TxtMRP.Items.Add(FormatNumber(RSMRP!stockmrp.Value, 2))
+                TxtMRP.Items.Add(FormatNumber(RSMRP!stockmrp.Value, 2, , , TriState.False))
                 RSMRP.MoveNext()
             Next
         End If
@@ -504,7 +504,6 @@ Public Class production
             AdoRs.Close()
             AdoRs.Open("Select * from " & ProductionDestinationDbf & " where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             If AdoRs.RecordCount > 0 Then
-                ItemListD.RowCount = AdoRs.RecordCount
                 AdoRs.MoveFirst()
                 For I As Integer = 0 To AdoRs.RecordCount - 1
                     Qry = "update stockdbf set stockqty=stockqty-" & AdoRs!itemqty.Value & " where stockcode='" & Replace(AdoRs!itemName.Value & "", "'", "''") & "' and stockmrp=" & AdoRs!itemMrp.Value
