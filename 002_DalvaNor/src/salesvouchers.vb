@@ -102,7 +102,9 @@ Public Class salesvouchers
         Try
             ' The preview control is the panel's only child; the Try covers the case where it has
             ' already been removed.
+            Dim OldPreview As Control = PrintGroup.Controls(0)
             PrintGroup.Controls.RemoveAt(0)
+            OldPreview.Dispose()
         Catch ex As Exception
 
         End Try
@@ -148,7 +150,7 @@ Public Class salesvouchers
 
     Private Sub Proc_BeginPrint(ByVal sender As Object, ByVal e As PrintEventArgs) Handles PrtDoc.BeginPrint
         Dim rs As ADODB.Recordset
-        PrintingScheme = GetSchemeName(VoucherType.Sales)
+        PrintingScheme = GetSchemeName(Vhtype)
 
         rs = New ADODB.Recordset
         rs.Open("select * from printingsettings where schemename='" & Replace(PrintingScheme, "'", "''") & "'", Conn, ADODB.CursorTypeEnum.adOpenStatic, ADODB.LockTypeEnum.adLockOptimistic)
@@ -222,7 +224,7 @@ Public Class salesvouchers
     End Sub
 
     Private Sub UserButton8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton8.Click
-        Dim MyPrintPreviewDialog As New PrintPreviewDialog
+        Using MyPrintPreviewDialog As New PrintPreviewDialog
         MyPrintPreviewDialog.Document = PrtDoc
         ' Copies is only overridden when a positive count is set.
         If PrintCopies > 0 Then PrtDoc.DefaultPageSettings.PrinterSettings.Copies = PrintCopies
@@ -235,6 +237,7 @@ Public Class salesvouchers
         ElseIf PrintOption = 0 Then
             MyPrintPreviewDialog.ShowDialog()
         End If
+        End Using
     End Sub
 
 
@@ -254,6 +257,9 @@ Public Class salesvouchers
 
     Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton1.Click
         ' The typed page is one-based, so "1" gives StartPage 0.
-        PrintPreviewControl1.StartPage = CLng(TxtGotoPage.Text) - 1
+        Dim PageNo As Integer
+        If Integer.TryParse(TxtGotoPage.Text, PageNo) AndAlso PageNo > 0 Then
+            PrintPreviewControl1.StartPage = PageNo - 1
+        End If
     End Sub
 End Class
