@@ -97,6 +97,11 @@ Public Class stockshow0
 
     Private Sub UserButton1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton1.Click
 
+        If Not IsNumeric(TxtFilterQty1.Text) OrElse (TxtCondition.SelectedIndex = 0 AndAlso Not IsNumeric(TxtFilterQty2.Text)) Then
+            MsgBox("Please enter a valid quantity.")
+            Exit Sub
+        End If
+
         ' These indices follow the sorted order of the condition list, where index 0 is "Between".
         Select Case TxtCondition.SelectedIndex
             Case 0
