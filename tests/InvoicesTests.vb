@@ -164,6 +164,26 @@ Public Class InvoicesTests
         Assert.Equal(0, host.TabControl1.SelectedIndex)
         host.Dispose()
     End Sub
+    ''' <summary>
+    ''' Closing the main window with an entry window open asks whether to exit without saving: No keeps
+    ''' both windows open, Yes closes and disposes both.
+    ''' </summary>
+    <Fact>
+    Public Sub ExitWithoutSaveAnsweredNoKeepsTheWindowsOpen()
+        TestDb.FreshCompany(0)
+        Dim main As New MainForm
+        main.Show()
+        main.SalesEntryToolStripMenuItem.PerformClick()
+        Dim host As InventoryEntryForm = MainForm.SalesInventoryVoucher
+        TestDb.Answers.Enqueue("No")
+        main.Close()
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Do you want to Exit without Save"))
+        Assert.False(main.IsDisposed)
+        Assert.True(host.Visible)
+        main.Close()
+        Assert.True(main.IsDisposed)
+        Assert.True(host.IsDisposed)
+    End Sub
     <Fact>
     Public Sub SavedInvoicePreviewsThroughThePrintScheme()
         Start(0)

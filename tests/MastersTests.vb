@@ -137,6 +137,26 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub GroupAlterRenameKeepsItsSubGroupsUnderIt()
+        TestDb.FreshCompany(0)
+        Dim g As New groups
+        g.Show()
+        For Each pair As String() In {New String() {"Local Buyers", "Customers Accounts"}, New String() {"Retail Buyers", "Local Buyers"}}
+            g.TxtSubGroup.Text = pair(0)
+            g.TxtUnderGroup.Text = pair(1)
+            g.BtnCreate.PerformClick()
+        Next
+        g.Dispose()
+        Dim f As New GroupAlter("Local Buyers")
+        f.Show()
+        f.TxtSubGroup.Text = "Town Buyers"
+        f.UserButton1.PerformClick()
+        f.Dispose()
+        Assert.Equal("Town Buyers", TestDb.Scalar("select root from groups where groupname='Retail Buyers'"))
+        Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from grouplist where [group]='Customers Accounts' and subgroup='Retail Buyers'")))
+    End Sub
+
+    <Fact>
     Public Sub OpeningStockAddsRefusesADuplicateAndAltersTheOpeningQuantity()
         TestDb.FreshCompany(3)
         Dim f As New OpeningStock
@@ -283,6 +303,21 @@ Public Class MastersTests
         f.Txtmargin.Text = "15"
         f.BtnApply.PerformClick()
         Assert.Equal(15.0, CDbl(TestDb.Scalar("select marign from customerpricelist where ledgername='Ravi Traders' and stockgroup='Soaps'")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub CustomerPriceListAsksForAMarginWhenTheBoxIsEmpty()
+        TestDb.FreshCompany(3)
+        AddRow("ledgerdbf", "sname", "Ravi Traders", "ledgertype", "Customers Accounts")
+        Dim f As New CustomerPriceList
+        f.Show()
+        f.TxtLedgerList.Text = "Ravi Traders"
+        f.TxtGroupList.Text = "*All"
+        f.Txtmargin.Text = ""
+        f.BtnApply.PerformClick()
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Please Enter the Non-nagetive Number"))
+        Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from customerpricelist")))
         f.Dispose()
     End Sub
 

@@ -65,6 +65,29 @@ Public Class ReportTests
         f.Dispose()
     End Sub
 
+    ''' <summary>
+    ''' In the group statement a ledger with no entries in the period brings its balance forward on
+    ''' the start day, even after a ledger whose brought-forward row takes the date of its first entry.
+    ''' </summary>
+    <Fact>
+    Public Sub GroupStatementBringsForwardOnTheStartDayALedgerWithoutEntries()
+        TestDb.FreshCompany(0)
+        Journal("CD Dr", "Cash", 50, Today.AddDays(-40))
+        Journal("CD Dr", "Cash", 70, Today.AddDays(-3))
+        Journal("Salary A/C", "Cash", 500, Today.AddDays(-40))
+        Dim f As New AllLedgerReportForm
+        f.Show()
+        f.IsDateWiseOn.Checked = True
+        f.TxtStartDate.Value = Today.AddDays(-10)
+        f.TxtEndDate.Value = Today
+        f.txtGroupName.Text = "Indirect Expenses"
+        f.UserButton2.PerformClick()
+        Dim g = Grids(f.ledgerwiseviewer).Single()
+        Dim names = Column(g, "LedgerName"), acledgers = Column(g, "AcLedger")
+        Assert.Equal("BF " & Today.AddDays(-10).ToString, acledgers(names.IndexOf("Salary A/C")))
+        f.Dispose()
+    End Sub
+
     <Fact>
     Public Sub LedgerAccountAndGroupBalance()
         ThreeExpenses()

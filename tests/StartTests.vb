@@ -90,6 +90,23 @@ Public Class StartTests
         Assert.Null(TestDb.Scalar("select cmpname from company"))
     End Sub
 
+    <Fact>
+    Public Sub CompanyNameOfSpacesIsRefused()
+        TestDb.Fresh()
+        Dim f As New Company
+        f.Show()
+        f.TxtCmpName.Text = "     "
+        f.TxtCmpStreet.Text = "Main Road"
+        f.TxtCmpCity.Text = "Kochi"
+        f.txtCompanyType.SelectedIndex = 0
+        f.TxtKey.Text = "no-key"
+        f.TxtProdID.Text = "no-id"
+        f.btnSave.PerformClick()
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Please Enter The Company Name"))
+        Assert.Null(TestDb.Scalar("select cmpname from company"))
+        f.Dispose()
+    End Sub
+
     ''' <summary>
     ''' Forgot Password at the login: the right answer opens UserSettings, which saves a new password
     ''' and disposes itself. PasswordRecover then takes clicks again and can be closed, the Login
