@@ -180,6 +180,7 @@ Partial Public Class InventoryFormAdvSimple
                             rsitems.MoveNext()
                         Next
                     End If
+                    rsitems.Close()
                     ' The item rows are deleted only after the loop, because it reads their
                     ' quantities.
                     rs.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
