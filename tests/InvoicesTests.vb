@@ -289,4 +289,75 @@ Public Class InvoicesTests
             Assert.InRange(p.Y, 700, 842)
         Next
     End Sub
+
+    <Theory>
+    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    Public Sub LineTaxIsTheTaxShareOfTheDiscountedLine(companyType As Integer)
+        Start(companyType)
+        mainModule.Conn.Execute("update stockdbf set stockvat=5")
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Ctl(c, "TxtDisc1").Text = "10"
+        Ctl(c, "TxtDisc2").Text = "5"
+        Ctl(c, "TxtRebat").Text = "0.5"
+        AddLine(c, "Oil", 2, 100)
+        host.Dispose()
+        Dim amount = CDbl(TestDb.Scalar("select amount from salestemp"))
+        Dim tax = CDbl(TestDb.Scalar("select vatamount from salestemp"))
+        Assert.NotEqual(0.0, tax)
+        Assert.Equal(amount * 5 / 105, tax, 2)
+    End Sub
+
+    <Theory>
+    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    Public Sub EmptyFooterBoxesCountAsNothing(companyType As Integer)
+        Start(companyType)
+        mainModule.Conn.Execute("update stockdbf set stockvat=5")
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        AddLine(c, "Oil", 2, 100)
+        Ctl(c, "TxtLessAdd").Text = "50"
+        Assert.Equal(160.0, CDbl(Ctl(c, "TxtNetTotal").Text))
+        Ctl(c, "TxtLessAdd").Text = ""
+        Ctl(c, "TxtCashPer").Text = ""
+        TestDb.CallPrivate(c, "TxtCashPer_LostFocus")
+        Dim discount = CDbl(Ctl(c, "TxtCashDiscount").Text)
+        Ctl(c, "TxtCashDiscount").Text = ""
+        Dim net = CDbl(Ctl(c, "TxtNetTotal").Text), balance = CDbl(Ctl(c, "TxtPaidBalance").Text)
+        host.Dispose()
+        Assert.Equal(210.0, net)
+        Assert.Equal(0.0, discount)
+        Assert.Equal(210.0, balance)
+    End Sub
+
+    <Theory>
+    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    Public Sub DeleteKeyOnAnEmptyItemGridDoesNothing(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Try
+            TestDb.CallPrivate(c, "StockList_KeyDown", Ctl(c, "StockList"), New KeyEventArgs(Keys.Delete))
+            Assert.Equal(0, Ctl(c, "StockList").RowCount)
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
+
+    <Theory>
+    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    Public Sub ClearingTheNetRateBoxKeepsTheRate(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Try
+            Ctl(c, "TxtRate").Text = "100"
+            TestDb.CallPrivate(c, "TxtNetRate_GotFocus")
+            Ctl(c, "TxtNetRate").Text = ""
+            TestDb.CallPrivate(c, "TxtNetRate_LostFocus")
+            Assert.Equal(100.0, CDbl(Ctl(c, "TxtRate").Text))
+        Finally
+            host.Dispose()
+        End Try
+    End Sub
 End Class
