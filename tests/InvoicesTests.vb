@@ -360,4 +360,22 @@ Public Class InvoicesTests
             host.Dispose()
         End Try
     End Sub
+
+    <Theory>
+    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    Public Sub DeletingALineOfASavedInvoiceAsksToSaveOnClose(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = Enter("Purchase", 4, 20, 2, 90, host)
+        Dim list = Ctl(c, "StockList")
+        list.CurrentCell = list.Item("tamount", 1)
+        TestDb.Messages.Clear()
+        TestDb.Answers.Enqueue("Yes")
+        TestDb.Answers.Enqueue("No")
+        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
+        Assert.Equal(1, list.RowCount)
+        Ctl(c, "BtnClose").PerformClick()
+        host.Dispose()
+        Assert.Contains("The Current Invoice is Not Save, Do You want to save ", TestDb.Messages)
+    End Sub
 End Class
