@@ -191,6 +191,7 @@ Partial Public Class InventoryFormSV
                             RsDbitems.MoveNext()
                         Next
                     End If
+                    RsDbitems.Close()
                     ' Stock is restored before the item rows are deleted, because the quantities
                     ' are read from those rows.
                     Rs.Open("delete * from " & dbname & " Where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
