@@ -378,4 +378,120 @@ Public Class InvoicesTests
         host.Dispose()
         Assert.Contains("The Current Invoice is Not Save, Do You want to save ", TestDb.Messages)
     End Sub
+
+    ''' <summary>
+    ''' The entry controls of the two Simple company types (0 InventoryFormS, 1 InventoryFormSV):
+    ''' Delete on an empty grid, and a line deleted from a saved invoice leaves it unsaved.
+    ''' </summary>
+    <Theory>
+    <InlineData(0)> <InlineData(1)>
+    Public Sub SimpleEntryDeletedLineLeavesTheInvoiceUnsaved(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Purchase", host)
+        Dim list = Ctl(c, "StockList")
+        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
+        Ctl(c, "TxtLedgerName").Text = "Ravi Traders"
+        Ctl(c, "TxtPayMethod").Text = "Credit"
+        AddLine(c, "Soap", 4, 20)
+        AddLine(c, "Oil", 2, 90)
+        Ctl(c, "BtnSave").PerformClick()
+        list.CurrentCell = list.Item("tamount", 1)
+        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
+        Assert.Equal(1, list.RowCount)
+        TestDb.Messages.Clear()
+        TestDb.Answers.Enqueue("No")
+        Ctl(c, "BtnClose").PerformClick()
+        host.Dispose()
+        Assert.Contains("The Current Invoice is Not Save, Do You want to save ", TestDb.Messages)
+    End Sub
+
+    ''' <summary>Empty cash discount, cash percentage, less/add and paid boxes count as zero in the totals.</summary>
+    <Theory>
+    <InlineData(0)> <InlineData(1)>
+    Public Sub SimpleEntryEmptyFooterBoxesCountAsZero(companyType As Integer)
+        Start(companyType)
+        mainModule.Conn.Execute("update stockdbf set stockvat=5")
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        AddLine(c, "Soap", 2, 100)
+        Assert.Equal("10.00", Ctl(c, "TxtTaxTotal").Text)
+        Ctl(c, "TxtCashDiscount").Text = ""
+        Assert.Equal("210.00", Ctl(c, "txtCashDiscbalance").Text)
+        Ctl(c, "TxtCashDiscount").Text = "0"
+        Ctl(c, "TxtCashPer").Text = ""
+        TestDb.CallPrivate(c, "TxtCashPer_LostFocus")
+        Assert.Equal("0", Ctl(c, "TxtCashDiscount").Text)
+        Assert.Equal("210.00", Ctl(c, "txtCashDiscbalance").Text)
+        Ctl(c, "TxtCashPer").Text = "0"
+        Ctl(c, "TxtLessAdd").Text = ""
+        AddLine(c, "Oil", 1, 40)
+        Assert.Equal("252.00", Ctl(c, "TxtNetTotal").Text)
+        Ctl(c, "TxtLessAdd").Text = "0"
+        Ctl(c, "TxtPaidAmount").Text = "100"
+        Assert.Equal("152.00", Ctl(c, "TxtPaidBalance").Text)
+        Ctl(c, "TxtPaidAmount").Text = ""
+        Assert.Equal("252.00", Ctl(c, "TxtPaidBalance").Text)
+        host.Dispose()
+    End Sub
+
+    ''' <summary>An invoice saved while the cash discount box is empty is saved whole, with a balanced ledger.</summary>
+    <Theory>
+    <InlineData(0)> <InlineData(1)>
+    Public Sub SimpleEntryEmptyCashDiscountStillSavesTheInvoice(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Ctl(c, "TxtLedgerName").Text = "Ravi Traders"
+        Ctl(c, "TxtPayMethod").Text = "Credit"
+        AddLine(c, "Soap", 2, 30)
+        Ctl(c, "TxtCashDiscount").Text = ""
+        Ctl(c, "BtnSave").PerformClick()
+        host.Dispose()
+        Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from salesregister")))
+        Assert.Equal(8.0, Qty("Soap"))
+        Assert.Equal("60|60", "" & TestDb.Scalar("select sum(dr) || '|' || sum(cr) from ledgerbook"))
+    End Sub
+
+    ''' <summary>A typed net rate or amount gives the rate also while the discount or quantity box is empty.</summary>
+    <Theory>
+    <InlineData(0)> <InlineData(1)>
+    Public Sub SimpleEntryTypedNetRateOrAmountWithAnEmptyBoxGivesTheRate(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Ctl(c, "TxtStockCode").SelectedIndex = Ctl(c, "TxtStockCode").FindStringExact("Soap")
+        TestDb.CallPrivate(c, "TxtStockCode_LostFocus")
+        Ctl(c, "TxtQty").Text = "2"
+        Ctl(c, "TxtRate").Text = "100"
+        TestDb.CallPrivate(c, "TxtQty_LostFocus")
+        Ctl(c, "TxtDisc").Text = ""
+        TestDb.CallPrivate(c, "TxtNetRate_GotFocus")
+        Ctl(c, "TxtNetRate").Text = "50"
+        TestDb.CallPrivate(c, "TxtNetRate_LostFocus")
+        Assert.Equal("50.00", Ctl(c, "TxtRate").Text)
+        Ctl(c, "TxtDisc").Text = "0"
+        Ctl(c, "TxtQty").Text = ""
+        TestDb.CallPrivate(c, "TxtAmount_GotFocus")
+        Ctl(c, "TxtAmount").Text = "80"
+        TestDb.CallPrivate(c, "TxtAmount_LostFocus")
+        Assert.Equal("80.00", Ctl(c, "TxtRate").Text)
+        host.Dispose()
+    End Sub
+
+    ''' <summary>Alt+C on the party opens the ledger dialog; closing it without a new ledger keeps the party.</summary>
+    <Theory>
+    <InlineData(0)> <InlineData(1)>
+    Public Sub SimpleEntryClosedLedgerDialogKeepsTheParty(companyType As Integer)
+        Start(companyType)
+        mainModule.CreateLedgerName = ""
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Sales", host)
+        Ctl(c, "TxtLedgerName").Text = "Ravi Traders"
+        Using New OnModal(Of LedgerCreate)(Sub(f) f.Close())
+            TestDb.CallPrivate(c, "TxtLedgerName_KeyDown", Ctl(c, "TxtLedgerName"), New KeyEventArgs(Keys.Alt Or Keys.C))
+        End Using
+        Assert.Equal("Ravi Traders", Ctl(c, "TxtLedgerName").Text)
+        host.Dispose()
+    End Sub
 End Class
