@@ -494,4 +494,89 @@ Public Class InvoicesTests
         Assert.Equal("Ravi Traders", Ctl(c, "TxtLedgerName").Text)
         host.Dispose()
     End Sub
+
+    ''' <summary>
+    ''' The entry controls of company types 4 (InventoryFromAdvSimpleWithoutColor) and 5
+    ''' (InventoryFromAdvWithoutColor): a line's tax is taken on the rate after both discounts and
+    ''' the rebate per unit, the same rate the line amount is taxed on.
+    ''' </summary>
+    <Theory>
+    <InlineData(4)> <InlineData(5)>
+    Public Sub LineTaxFollowsBothDiscountsAndTheRebatePerUnit(companyType As Integer)
+        Start(companyType)
+        Dim v As New VatFrm
+        v.Show()
+        v.TextBox1.Text = "VAT @ 5%"
+        v.TextBox2.Text = "5"
+        v.UserButton2.PerformClick()
+        v.Dispose()
+        Dim s As New OpeningStock
+        s.Show()
+        Ctl(s, "TxtGroup").Text = "*Primary"
+        Ctl(s, "TxtStockCode").Text = "Tea"
+        Ctl(s, "TxtQty").Text = "10"
+        Ctl(s, "TxtRate").Text = "100"
+        Ctl(s, "TxtMRP").Text = "200"
+        Ctl(s, "TxtTax").SelectedIndex = Ctl(s, "TxtTax").FindStringExact("5")
+        Ctl(s, "UserButton1").PerformClick()
+        s.Dispose()
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Purchase", host)
+        Ctl(c, "TxtDisc1").Text = "10"
+        Ctl(c, "TxtDisc2").Text = "5"
+        Ctl(c, "TxtRebat").Text = "0.5"
+        ' 100 less 10% is 90, less 5% is 85.5, less 0.5 is 85 a unit; tax 5% of 2 x 85 is 8.50.
+        AddLine(c, "Tea", 2, 100)
+        Dim list = Ctl(c, "StockList")
+        Assert.Equal(1, list.RowCount)
+        Assert.Equal(178.5, CDbl(list.Item("tamount", 0).Value))
+        Assert.Equal(8.5, Math.Round(CDbl(list.Item("ttaxamt", 0).Value), 2))
+        Assert.Equal("8.50", Ctl(c, "TxtTaxTotal").Text)
+        Assert.Equal("170.00", Ctl(c, "TxtSubtotal").Text)
+        host.Dispose()
+    End Sub
+    ''' <summary>
+    ''' Types 4 and 5: an item kept in the item list with no stock rows (Oil after the opening stock's
+    ''' alter renamed its row to Rice) is the first one a new bill shows; its fallback tax 0 is
+    ''' selected, so the line is added.
+    ''' </summary>
+    <Theory>
+    <InlineData(4)> <InlineData(5)>
+    Public Sub ItemWithoutStockRowsGetsTaxZeroSelected(companyType As Integer)
+        Start(companyType)
+        Dim s As New OpeningStock
+        s.Show()
+        Dim grid = Ctl(s, "StockList")
+        Dim r = 0
+        While grid.Item("titemcode", r).Value <> "Oil"
+            r += 1
+        End While
+        grid.CurrentCell = grid.Item("titemcode", r)
+        TestDb.CallPrivate(s, "StockList_CellDoubleClick", grid, New DataGridViewCellEventArgs(0, r))
+        Ctl(s, "TxtStockCode").Text = "Rice"
+        Ctl(s, "UserButton1").PerformClick()
+        s.Dispose()
+        Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from stockdbf where stockcode='Oil'")))
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Purchase", host)
+        Assert.Equal("Oil", Ctl(c, "TxtStockCode").Text)
+        Assert.Equal("0", Ctl(c, "TxtTax").Text)
+        AddLine(c, "Oil", 2, 50)
+        Assert.Equal(1, Ctl(c, "StockList").RowCount)
+        Assert.Equal(100.0, CDbl(Ctl(c, "StockList").Item("tamount", 0).Value))
+        host.Dispose()
+    End Sub
+    ''' <summary>Types 4 and 5: Delete pressed and confirmed on a bill with no lines does nothing.</summary>
+    <Theory>
+    <InlineData(4)> <InlineData(5)>
+    Public Sub DeleteKeyOnAnEmptyGridDoesNothing(companyType As Integer)
+        Start(companyType)
+        Dim host As InventoryEntryForm = Nothing
+        Dim c = OpenEntry("Purchase", host)
+        Dim list = Ctl(c, "StockList")
+        Assert.Null(list.CurrentRow)
+        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
+        Assert.Equal(0, list.RowCount)
+        host.Dispose()
+    End Sub
 End Class
