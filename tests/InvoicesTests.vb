@@ -242,6 +242,27 @@ Public Class InvoicesTests
         host.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SalesRegisterPrintsAnInvoiceWithoutItemRowsAndPrintsAgain()
+        Start(0)
+        Dim host As InventoryEntryForm = Nothing
+        Enter("Sales", 3, 30, 1, 120, host)
+        host.Dispose()
+        ' A second sales bill that has no item rows.
+        mainModule.Conn.Execute("insert into salesregister (transcode, StockInvoiceno, DateValue, ledgername, netinvoiceamount) values (99, '2', " & CLng(Today.ToOADate) & ", 'Ravi Traders', 50)")
+        Dim v As New salesvouchers("Sales")
+        v.Show()
+        v.TxtBLedgerName.Text = "*All"
+        v.UserButton5.PerformClick()
+        For run As Integer = 1 To 2
+            Dim pc As New Printing.PreviewPrintController
+            v.PrtDoc.PrintController = pc
+            v.PrtDoc.Print()
+            Assert.Equal(2, pc.GetPreviewPageInfo().Length)
+        Next
+        v.Dispose()
+    End Sub
+
     ''' <summary>
     ''' A printer whose page is a 72-dpi bitmap, so one unit of its graphics is a point, as Mono's
     ''' printer places text; the sheet is larger than A4 (595 x 842 points), so what falls off the
