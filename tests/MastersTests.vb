@@ -99,6 +99,28 @@ Public Class MastersTests
     End Sub
 
     <Fact>
+    Public Sub EditedLedgerKeepsItsOpeningEntryWhenTheBalanceBoxIsEmptied()
+        TestDb.FreshCompany(0)
+        Dim f As New LedgerCreate("")
+        f.Show()
+        f.TxtLedgerName.Text = "Ravi Traders"
+        f.TxtLedgerType.Text = "Customers Accounts"
+        f.TxtDrCr.Text = "Dr"
+        f.txtbalance.Text = "500"
+        f.BtnSave.PerformClick()
+        f.Dispose()
+        Dim opening As String = "select count(*) from ledgerbook where ledgername='Ravi Traders' and transcode=0 and dr=500"
+        Assert.Equal(1L, CLng(TestDb.Scalar(opening)))
+        Dim g As New LedgerCreate("Ravi Traders")
+        g.Show()
+        g.txtbalance.Text = ""
+        ' The save stops on the empty balance box.
+        Record.Exception(Sub() g.BtnSave.PerformClick())
+        g.Dispose()
+        Assert.Equal(1L, CLng(TestDb.Scalar(opening)))
+    End Sub
+
+    <Fact>
     Public Sub ClosingTheLedgerDialogLeavesTheOwnerEnabled()
         TestDb.FreshCompany(0)
         Dim owner As New Form
