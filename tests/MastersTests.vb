@@ -309,6 +309,7 @@ Public Class MastersTests
         f.DataGridView1.CurrentCell = f.DataGridView1.Rows(1).Cells(0)
         TestDb.CallPrivate(f, "UserButton3_Click")
         Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from vatdbf where id=" & id)))
+        Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from vatledgers where vatper=5.5")))
         f.Dispose()
     End Sub
 
@@ -354,6 +355,9 @@ Public Class MastersTests
         f.StockList(7, 0).Value = 24
         f.UserButton1.PerformClick()
         Assert.Equal(24.0, CDbl(TestDb.Scalar("select stockdrp from stockdbf where stockcode='Lux' and stockwrp=25")))
+        f.StockList(6, 0).Value = "1,250"
+        f.UserButton1.PerformClick()
+        Assert.Equal(1250.0, CDbl(TestDb.Scalar("select stockwrp from stockdbf where stockcode='Lux'")))
         f.TabControl1.SelectedTab = f.TabPage2
         f.LedgerList(0, 0).Value = True
         f.TxtPriceName.SelectedItem = "WRP"
