@@ -215,6 +215,26 @@ Public Class OperationsTests
     End Sub
 
     <Fact>
+    Public Sub ProductionOfAnItemPricedFromAThousandUpMovesItsStock()
+        TestDb.FreshCompany(0)
+        mainModule.Conn.Execute("insert into stockdbf (stockcode, stockgroup, stockmrp, stockqty, stockrate) values ('Cotton', '*Primary', 0, 50, 40), ('Shirt', '*Primary', 1250, 0, 900)")
+        mainModule.Conn.Execute("insert into stockitems (stockname, stockgroup) values ('Cotton', '*Primary'), ('Shirt', '*Primary')")
+        Dim p As New production
+        p.Show()
+        p.TxtSITemName.Text = "Cotton"
+        p.TxtSQty.Text = "10"
+        p.TxtSRate.Text = "40"
+        p.BtnSAdd.PerformClick()
+        p.TxtDItemName.Text = "Shirt"
+        p.TxtDQty.Text = "2"
+        p.TxtDRate.Text = "900"
+        p.BtnDAdd.PerformClick()
+        p.BtnSave.PerformClick()
+        Assert.Equal("40|2", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
+        p.Dispose()
+    End Sub
+
+    <Fact>
     Public Sub ProductionAdvResavedWithANewLineSavesEveryLineAndOpenSearchesByName()
         TestDb.FreshCompany(2)
         Employees("Anil Kumar", "Ravi Das")
