@@ -103,8 +103,14 @@ Public Class ReportTests
         f.txtGroupName.Text = "Indirect Expenses"
         f.UserButton2.PerformClick()
         g = Grids(f.GrpRepView).Single()
-        Assert.Equal({"500.00", "300.00", "50.00", "850.00"}, Column(g, "Dr"))
+        Assert.Equal({"300.00", "50.00", "350.00"}, Column(g, "Dr"))
         f.Dispose()
+
+        Dim b As New ledgerAccountsbalance(" Show All")
+        b.Show()
+        g = Grids(b.GrpRepView).Single()
+        Assert.Equal({"300.00", "0.00", "50.00", "0.00", "350.00"}, Column(g, "Dr"))
+        b.Dispose()
     End Sub
 
     <Fact>
