@@ -174,9 +174,9 @@ Public Class DesignerTests
         f.Show()
         f.UserButton1.PerformClick()
         f.MS.Columns(6).Width = 211
-        Assert.Equal(211, f.MsTotals.Columns(2).Width)
+        Assert.Equal(211, f.MsTotals.Columns(3).Width)
         f.MsVat.Columns(6).Width = 187
-        Assert.Equal(187, f.MsVatTotals.Columns(2).Width)
+        Assert.Equal(187, f.MsVatTotals.Columns(3).Width)
         f.Dispose()
     End Sub
 
