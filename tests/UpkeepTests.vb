@@ -66,6 +66,35 @@ Public Class UpkeepTests
     End Sub
 
     ''' <summary>
+    ''' A repair that cannot compact the file (here a damaged one) leaves it under the live name,
+    ''' with the program's connection open on it again.
+    ''' </summary>
+    <Fact>
+    Public Sub RepairThatFailsPutsTheDatabaseBackUnderItsName()
+        Dim Folder As String = TestDb.FreshCompany()
+        Dim Live As String = Path.Combine(Folder, "Company.mdb")
+        ' The ledger table's first page is overwritten; the company row still reads.
+        Dim PageSize As Integer = CInt(TestDb.Scalar("select page_size from pragma_page_size()"))
+        Dim Page As Integer = CInt(TestDb.Scalar("select rootpage from sqlite_master where lower(name)='ledgerdbf'"))
+        mainModule.Conn.Close()
+        Using Db As New FileStream(Live, FileMode.Open)
+            Db.Position = CLng(Page - 1) * PageSize
+            Db.Write(Enumerable.Repeat(CByte(255), PageSize).ToArray(), 0, PageSize)
+        End Using
+        Dim Damaged As Byte() = File.ReadAllBytes(Live)
+        mainModule.Conn.Open()
+        Dim f As New RepairDatabase
+        f.Show()
+        f.OK_Button.PerformClick()
+        Assert.False(f.Timer1.Enabled)
+        f.Dispose()
+        Assert.Contains(TestDb.Messages, Function(m) m.StartsWith("Error is occure while repairing"))
+        Assert.Equal(Damaged, File.ReadAllBytes(Live))
+        Assert.Empty(Directory.GetFiles(Folder, "temp*.mdb"))
+        Assert.Equal(ADODB.ObjectStateEnum.adStateOpen, mainModule.Conn.State)
+    End Sub
+
+    ''' <summary>
     ''' Upgrade From Older, Check: the old income ledger's 200 Cr counts as income 200, so the net
     ''' profit is gross 600 + income 200 - expenses 300.
     ''' </summary>
