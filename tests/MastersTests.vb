@@ -279,6 +279,27 @@ Public Class MastersTests
         Assert.Equal("Herbal Soaps", TestDb.Scalar("select stockgroup from stockdbf where stockcode='Neem'"))
     End Sub
 
+    ''' <summary>
+    ''' A renamed stock group keeps its sub groups under it, and it cannot be put under one of them.
+    ''' </summary>
+    <Fact>
+    Public Sub StockGroupRenameKeepsItsSubGroupsAndCannotGoUnderThem()
+        TestDb.FreshCompany(3)
+        AddRow("stockgroups", "groupname", "Soaps", "root", "*Primary", "level", 1)
+        AddRow("stockgroups", "groupname", "Herbal", "root", "Soaps", "level", 2)
+        Dim a As New StockGroupAlter("Soaps")
+        a.Show()
+        a.TxtSubGroup.Text = "Bath Soaps"
+        a.UserButton1.PerformClick()
+        Assert.Equal("Bath Soaps", TestDb.Scalar("select root from stockgroups where groupname='Herbal'"))
+        a.TxtSelGroup.Text = "Bath Soaps"
+        a.TxtUnderGroup.Text = "Herbal"
+        a.UserButton1.PerformClick()
+        a.Dispose()
+        Assert.Contains(TestDb.Messages, Function(m) m.Contains("cannot be placed under itself"))
+        Assert.Equal("*Primary", TestDb.Scalar("select root from stockgroups where groupname='Bath Soaps'"))
+    End Sub
+
     <Fact>
     Public Sub VatClassIsCreatedAlteredAndDeleted()
         TestDb.FreshCompany(3)
