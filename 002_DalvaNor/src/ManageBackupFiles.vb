@@ -99,6 +99,11 @@ Public Class ManageBackupFiles
                         My.Computer.FileSystem.CopyFile(APPDataBasePath, DefaultBackupPath + "\" + newFname + ".mdb")
                     Catch ex As Exception
                         MsgBox("!!!!Error......" & ex.Message)
+                        Try
+                            Call OpenDatabaseOnDemand()
+                        Catch ex2 As Exception
+                        End Try
+                        Exit Sub
                     End Try
 
                     Try
