@@ -101,6 +101,60 @@ Public Class OperationsTests
         f.Dispose()
     End Sub
 
+    <Fact>
+    Public Sub SalaryFromAdvanceModifiedToCashTakesItsOwnVoucherNumber()
+        TestDb.FreshCompany(0)
+        Employees("Anil Kumar", "Ravi Das")
+        Dim f As New PaySalary
+        f.Show()
+        Pay(f, "Ravi Das", "Cutting From Adavance", "5000")
+        f.SalaryList.CurrentCell = f.SalaryList.Item(1, 0)
+        TestDb.CallPrivate(f, "SalaryList_CellDoubleClick", f.SalaryList, New DataGridViewCellEventArgs(1, 0))
+        Pay(f, "Ravi Das", "Pay By Cash", "5000")
+        Pay(f, "Anil Kumar", "Pay By Cash", "9000")
+        Assert.Equal(2L, CLng(TestDb.Scalar("select count(distinct vhno) from ledgerbook where vhname='Salary'")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SalaryOpenForModifyStaysTheSavedEntryWhenAnotherRowIsDeclined()
+        TestDb.FreshCompany(0)
+        Employees("Anil Kumar", "Ravi Das")
+        Dim f As New PaySalary
+        f.Show()
+        Pay(f, "Anil Kumar", "Cutting From Adavance", "9000")
+        Pay(f, "Ravi Das", "Cutting From Adavance", "5000")
+        f.SalaryList.CurrentCell = f.SalaryList.Item(1, 0)
+        TestDb.CallPrivate(f, "SalaryList_CellDoubleClick", f.SalaryList, New DataGridViewCellEventArgs(1, 0))
+        TestDb.Answers.Enqueue("No")
+        f.SalaryList.CurrentCell = f.SalaryList.Item(1, 1)
+        TestDb.CallPrivate(f, "SalaryList_CellDoubleClick", f.SalaryList, New DataGridViewCellEventArgs(1, 1))
+        Pay(f, "Anil Kumar", "Cutting From Adavance", "9500")
+        Assert.Equal(9500.0, CDbl(TestDb.Scalar("select dr from employeebook where ledgername='Anil Kumar'")))
+        Assert.Equal(5000.0, CDbl(TestDb.Scalar("select dr from employeebook where ledgername='Ravi Das'")))
+        f.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub SalaryCtrlDOnAnAdvanceRowKeepsEveryEmployeesAdvance()
+        TestDb.FreshCompany(0)
+        Dim emp As New Employeee
+        emp.Show()
+        For Each n As String In {"Anil Kumar", "Ravi Das"}
+            emp.TxtEmpName.Text = n
+            emp.TxtSalary.Text = "9000"
+            emp.TxtAdvance.Text = "2000"
+            emp.BtnSave.PerformClick()
+        Next
+        emp.Dispose()
+        Dim f As New PaySalary
+        f.Show()
+        f.SalaryList.CurrentCell = f.SalaryList.Item(1, 0)
+        TestDb.CallPrivate(f, "SalaryList_KeyDown", f.SalaryList, New KeyEventArgs(Keys.Control Or Keys.D))
+        Assert.Equal(2L, CLng(TestDb.Scalar("select count(*) from employeebook where transcode=-1")))
+        f.Dispose()
+    End Sub
+
     Private Shared Sub Trip(t As NewTrasaction, lorry As String, tons As String, expense As String)
         t.TxtLorryNo.Text = lorry
         t.TxtDriverName.Text = "Anil Kumar"
