@@ -173,7 +173,13 @@ Public Class MastersTests
         f.Show()
         f.TxtSubGroup.Text = "Town Buyers"
         f.UserButton1.PerformClick()
+        ' Nor can a group go under its own sub group.
+        f.TxtSelGroup.Text = "Town Buyers"
+        f.TxtUnderGroup.Text = "Retail Buyers"
+        f.UserButton1.PerformClick()
         f.Dispose()
+        Assert.Contains(TestDb.Messages, Function(m) m.Contains("cannot be placed under itself"))
+        Assert.Equal("Customers Accounts", TestDb.Scalar("select root from groups where groupname='Town Buyers'"))
         Assert.Equal("Town Buyers", TestDb.Scalar("select root from groups where groupname='Retail Buyers'"))
         Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from grouplist where [group]='Customers Accounts' and subgroup='Retail Buyers'")))
     End Sub
