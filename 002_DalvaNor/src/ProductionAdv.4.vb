@@ -66,7 +66,7 @@ Partial Public Class ProductionAdv
                 .MoveFirst()
                 For Cntr As Integer = 0 To .RecordCount - 1
                     ' Prices are shown with two decimals, so a stored 499 appears as "499.00".
-                    TxtSMRP.Items.Add(FormatNumber(.Fields("stockmrp").Value, 2))
+                    TxtSMRP.Items.Add(FormatNumber(.Fields("stockmrp").Value, 2, , , TriState.False))
                     .MoveNext()
                 Next
             End If
@@ -94,7 +94,7 @@ Partial Public Class ProductionAdv
             If .RecordCount > 0 Then
                 .MoveFirst()
                 For Cntr As Integer = 0 To .RecordCount - 1
-                    TxtDMRP.Items.Add(FormatNumber(.Fields("stockmrp").Value, 2))
+                    TxtDMRP.Items.Add(FormatNumber(.Fields("stockmrp").Value, 2, , , TriState.False))
                     .MoveNext()
                 Next
             End If
