@@ -182,11 +182,11 @@ Partial Public Class InventoryFormS
             ' takes Sno and advances it. CurrentListPos is zero-based so the grid can scroll to
             ' the row.
             If IsItemModify = True Then
-                MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' and id=" & CurrentModRow, Conn, 3, 3)
+                MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' and id=" & CurrentModRow, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 MyRecordset.Fields("sno").Value = CurrentSno
                 CurrentListPos = CurrentSno - 1
             Else
-                MyRecordset.Open("Select * from " & dbnametemp, Conn, 3, 3)
+                MyRecordset.Open("Select * from " & dbnametemp, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 MyRecordset.AddNew()
                 MyRecordset.Fields("sno").Value = Sno
                 CurrentListPos = Sno - 1
@@ -227,7 +227,7 @@ Partial Public Class InventoryFormS
         ' raised while the header fields fill do not recalculate.
         IsInstartupPosition = True
         Dim MyRecordset As New ADODB.Recordset
-        MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' order by sno", Conn, 3, 3)
+        MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' order by sno", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
         MyRecordset.Requery()
         ' Every line row carries the header fields, so the header is read from the first line by
         ' sno.
@@ -250,7 +250,7 @@ Partial Public Class InventoryFormS
         Dim MyRecordset As New ADODB.Recordset
         Dim i As Integer
         StockList.Rows.Clear()
-        MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' order by sno", Conn, 3, 3)
+        MyRecordset.Open("Select * from " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "' order by sno", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
         MyRecordset.Requery()
         If MyRecordset.RecordCount > 0 Then
             MyRecordset.MoveFirst()
@@ -303,7 +303,7 @@ Partial Public Class InventoryFormS
         Dim totamount As Double = 0.0
         Dim MyFootTotals As New ADODB.Recordset
         ' With no lines, SUM returns null, so the totals stay at zero.
-        MyFootTotals.Open("select sum(vatamount) as vatamt, sum(amount) as amt, sum(qty) as totqty from  " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "'", Conn, 3, 3)
+        MyFootTotals.Open("select sum(vatamount) as vatamt, sum(amount) as amt, sum(qty) as totqty from  " & dbnametemp & " where billname='" & Replace(TabPageName, "'", "''") & "'", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
         If MyFootTotals.RecordCount > 0 Then
             If Not IsDBNull(MyFootTotals.Fields("vatamt").Value) Then
                 tottax = MyFootTotals.Fields("vatamt").Value
@@ -351,7 +351,7 @@ Partial Public Class InventoryFormS
                 Dim mrds As New ADODB.Recordset
                 ' The row is deleted by the id held in the hidden tid column, not by its serial.
                 ' Sno is not moved back.
-                mrds.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, 3, 3)
+                mrds.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 IsSaved = False
                 Call LoadStockList()
             End If
