@@ -94,7 +94,7 @@ Partial Public Class InventoryFromAdvWithoutColor
     End Sub
 
     Private Sub TxtLedgerName_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles TxtLedgerName.KeyDown
-        If e.Alt = True And e.KeyCode = 67 Then
+        If e.Alt = True And e.KeyCode = Keys.C Then
             Dim fm As New LedgerCreate("")
             fm.ShowDialog()
             fm = Nothing
