@@ -68,11 +68,11 @@ Namespace Global.UserTextBox
         ' ChangCaseValues: 0 as typed, 1 first letter of the text upper, 3 first letter of each word upper, 4 all upper.
         Friend Function CaseChar(ByVal c As Char, ByVal before As String, ByVal mode As Integer) As Char
             Select Case mode
-                Case 4
+                Case UserTextBox.ChangCaseValues.UpperCase
                     Return Char.ToUpper(c)
-                Case 3
+                Case UserTextBox.ChangCaseValues.ProperCase
                     If before = "" OrElse Char.IsWhiteSpace(before(before.Length - 1)) Then Return Char.ToUpper(c)
-                Case 1
+                Case UserTextBox.ChangCaseValues.SentenceCase
                     If before.Trim = "" Then Return Char.ToUpper(c)
             End Select
             Return c
