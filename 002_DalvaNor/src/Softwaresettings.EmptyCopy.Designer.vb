@@ -1,4 +1,0 @@
-Partial Class Softwaresettings
-    Inherits System.Windows.Forms.Form
-
-End Class
