@@ -12,6 +12,9 @@ Public Class DesignerTests
         Private ReadOnly Answers As New Queue(Of String)
 
         Public Sub New(ParamArray texts() As String)
+            ' Mono's file dialog opens in the desktop folder and, where that folder is missing,
+            ' stops on a message box that nothing here answers.
+            Directory.CreateDirectory(Environment.GetFolderPath(Environment.SpecialFolder.Desktop))
             For Each t As String In texts
                 Answers.Enqueue(t)
             Next
