@@ -31,7 +31,7 @@ Public Class GroupAlter
             MsgBox("Given group is Already exists....,Please Try with different Name...")
             Exit Sub
         End If
-        If IsUnderGroup(TxtUnderGroup.Text, TxtSelGroup.Text) Then
+        If IsUnderGroup("groups", TxtUnderGroup.Text, TxtSelGroup.Text) Then
             MsgBox("A group cannot be placed under itself or one of its own sub groups.....", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
@@ -69,18 +69,6 @@ Public Class GroupAlter
             Call LoadGroups(Me.TxtSelGroup, "select * from groups where level<>0")
         End If
     End Sub
-    Private Function IsUnderGroup(ByVal gname As String, ByVal ancestor As String) As Boolean
-        Dim rs As ADODB.Recordset
-        Dim seen As New List(Of String)
-        Do While gname.Length > 0 And Not seen.Contains(gname)
-            If String.Equals(gname, ancestor, StringComparison.OrdinalIgnoreCase) Then Return True
-            seen.Add(gname)
-            rs = Query("Select root from groups where groupname=?", gname)
-            gname = If(rs.RecordCount > 0, "" & rs("root").Value, "")
-            rs.Close()
-        Loop
-        Return False
-    End Function
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
         Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono
     End Sub

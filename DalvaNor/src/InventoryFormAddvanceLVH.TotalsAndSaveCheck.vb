@@ -100,8 +100,8 @@ Partial Public Class InventoryFormAddvanceLVH
 
         TxtSubtotal.Text = FormatNumber(amt - vatamt, 2)
         TxtTaxTotal.Text = FormatNumber(vatamt, 2)
-        TxtNetTotal.Text = FormatNumber(amt - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0), 2)
-        amt = amt - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)
+        TxtNetTotal.Text = FormatNumber(amt - NumOrZero(TxtLessAdd.Text), 2)
+        amt = amt - NumOrZero(TxtLessAdd.Text)
         ' Round-off is the gap to the nearest whole amount: 1234.56 gives 1235 and -0.44.
         ' Math.Round rounds halves to even, so 1234.50 becomes 1234.
         TxtRoundOff.Text = FormatNumber(amt - Math.Round(amt), 2)
@@ -111,15 +111,14 @@ Partial Public Class InventoryFormAddvanceLVH
         ' A percentage is turned into an amount once and then reset to 0. Later passes keep the
         ' stored amount instead of recomputing it. For example, 2% of 1000 stores 20 and leaves a
         ' balance of 980.
-        If IsNumeric(TxtCashPer.Text) AndAlso TxtCashPer.Text > 0 Then
+        If NumOrZero(TxtCashPer.Text) > 0 Then
             vatamt = amt * TxtCashPer.Text / 100
             ' Setting this text raises TxtCashDiscount.TextChanged, which calls this method again
             ' while TxtCashPer still holds the percentage.
             TxtCashDiscount.Text = FormatNumber(vatamt, 2)
             TxtCashPer.Text = "0"
         Else
-            vatamt = 0
-            vatamt = TxtCashDiscount.Text
+            vatamt = NumOrZero(TxtCashDiscount.Text)
         End If
 
         txtCashDiscbalance.Text = FormatNumber(amt - vatamt, 2)

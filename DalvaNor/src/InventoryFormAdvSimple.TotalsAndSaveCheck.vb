@@ -82,20 +82,20 @@ Partial Public Class InventoryFormAdvSimple
         ' Math.Round uses banker's rounding, so a .5 goes to the even whole number: 1180.5 gives
         ' 1180 and 1181.5 gives 1182. Setting TxtNetTotal.Text re-enters this method through
         ' TxtPaidAmount_TextChanged.
-        TxtNetTotal.Text = FormatNumber(Math.Round(subtot - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)), 2)
-        subtot -= If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)
+        TxtNetTotal.Text = FormatNumber(Math.Round(subtot - NumOrZero(TxtLessAdd.Text)), 2)
+        subtot -= NumOrZero(TxtLessAdd.Text)
         ' Round-off is the rounded total minus the exact one. For example, 1180.40 gives -0.40.
         TxtRoundOff.Text = FormatNumber(Math.Round(subtot) - subtot, 2)
         subtot = Math.Round(subtot)
         ' A percentage is turned into a fixed amount once, then cleared, so later passes use
         ' TxtCashDiscount as it stands. For example, 2% of 1180 gives 23.60, leaving 1156.40.
         ' Setting TxtCashDiscount.Text also re-enters this method.
-        If IsNumeric(TxtCashPer.Text) AndAlso TxtCashPer.Text > 0 Then
+        If NumOrZero(TxtCashPer.Text) > 0 Then
             taxtot = subtot * TxtCashPer.Text / 100
             TxtCashDiscount.Text = FormatNumber(taxtot, 2)
             TxtCashPer.Text = "0"
         Else
-            taxtot = If(TxtCashDiscount.Text.Length > 0, CDbl(TxtCashDiscount.Text), 0)
+            taxtot = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(subtot - taxtot, 2)
         TxtPaidBalance.Text = FormatNumber(subtot - taxtot - TxtPaidAmount.Text, 2)

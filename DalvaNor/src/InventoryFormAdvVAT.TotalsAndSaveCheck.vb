@@ -70,15 +70,15 @@ Partial Public Class InventoryFormAdvVAT
         TxtSubtotal.Text = FormatNumber(tamount - amt, 2)
         TxtTaxTotal.Text = FormatNumber(amt, 2)
 
-        TxtNetTotal.Text = FormatNumber(tamount - If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0), 2)
-        tamount -= If(TxtLessAdd.Text.Length > 0, CDbl(TxtLessAdd.Text), 0)
+        TxtNetTotal.Text = FormatNumber(tamount - NumOrZero(TxtLessAdd.Text), 2)
+        tamount -= NumOrZero(TxtLessAdd.Text)
         TxtRoundOff.Text = FormatNumber(Math.Round(tamount) - tamount, 2)
         tamount = Math.Round(tamount)
-        If IsNumeric(TxtCashPer.Text) AndAlso CDbl(TxtCashPer.Text) > 0 Then
+        If NumOrZero(TxtCashPer.Text) > 0 Then
             amt = tamount * CDbl(TxtCashPer.Text) / 100
             TxtCashDiscount.Text = FormatNumber(amt, 2)
             TxtCashPer.Text = "0"
-        Else : amt = If(TxtCashDiscount.Text.Length > 0, CDbl(TxtCashDiscount.Text), 0)
+        Else : amt = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(tamount - amt, 2)
         TxtPaidBalance.Text = FormatNumber(tamount - amt - CDbl(TxtPaidAmount.Text), 2)

@@ -149,11 +149,6 @@ Partial Public Class InventoryFormS
         TxtRate.Text = FormatNumber(rate, 2)
     End Sub
 
-    Private Function NumOrZero(ByVal Value As String) As Double
-        If Value.Trim.Length = 0 Then Return 0
-        Return CDbl(Value)
-    End Function
-
     Public Sub GetAmountChangedValues()
         Dim rate, netrate, amount As Double
         ' A quantity of zero treats the amount as the price of one unit. For example, an amount of
@@ -337,8 +332,7 @@ Partial Public Class InventoryFormS
             TxtCashDiscount.Text = FormatNumber(tottax, 2)
             TxtCashPer.Text = "0"
         Else
-            tottax = 0
-            tottax = TxtCashDiscount.Text
+            tottax = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(totamount - tottax, 2)
         TxtPaidBalance.Text = FormatNumber(totamount - tottax - NumOrZero(TxtPaidAmount.Text), 2)

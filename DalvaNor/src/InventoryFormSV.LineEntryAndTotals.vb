@@ -126,11 +126,6 @@ Partial Public Class InventoryFormSV
         TxtRate.Text = FormatNumber(FinalRate, 2)
     End Sub
 
-    Private Function NumOrZero(ByVal Value As String) As Double
-        If Value.Trim.Length = 0 Then Return 0
-        Return CDbl(Value)
-    End Function
-
     Public Sub GetAmountChangedValues()
         Dim Rate As Double
         Dim FinalRate As Double
@@ -312,8 +307,7 @@ Partial Public Class InventoryFormSV
             TxtCashDiscount.Text = FormatNumber(TFooterCGST, 2)
             TxtCashPer.Text = "0"
         Else
-            TFooterCGST = 0
-            TFooterCGST = TxtCashDiscount.Text
+            TFooterCGST = NumOrZero(TxtCashDiscount.Text)
         End If
 
         txtCashDiscbalance.Text = FormatNumber(FooterTotal - TFooterCGST, 2)

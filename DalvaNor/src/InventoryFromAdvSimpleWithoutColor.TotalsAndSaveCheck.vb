@@ -36,9 +36,9 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         TxtTaxTotal.Text = FormatNumber(dblLessTax, 2)
         ' The net total is rounded to whole units after the less/add is taken off. Math.Round
         ' rounds a .5 to the even number, so 1000.5 becomes 1000.
-        TxtNetTotal.Text = FormatNumber(Math.Round(dblSubtotal - AmountOf(TxtLessAdd.Text)), 2)
+        TxtNetTotal.Text = FormatNumber(Math.Round(dblSubtotal - NumOrZero(TxtLessAdd.Text)), 2)
 
-        dblSubtotal = dblSubtotal - AmountOf(TxtLessAdd.Text)
+        dblSubtotal = dblSubtotal - NumOrZero(TxtLessAdd.Text)
 
         ' Round-off is the rounded value minus the unrounded one. Example: 1180.40 gives -0.40,
         ' and 1180.60 gives 0.40.
@@ -48,25 +48,19 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
         ' A percentage turns into a fixed discount on the rounded net total, for example 2% of
         ' 1180 is 23.60. The percentage is then reset so that later runs keep the stored discount
         ' amount and do not apply the percentage again.
-        If AmountOf(TxtCashPer.Text) > 0 Then
-            dblLessTax = dblSubtotal * AmountOf(TxtCashPer.Text) / 100
+        If NumOrZero(TxtCashPer.Text) > 0 Then
+            dblLessTax = dblSubtotal * NumOrZero(TxtCashPer.Text) / 100
             TxtCashDiscount.Text = FormatNumber(dblLessTax, 2)
             TxtCashPer.Text = "0"
         Else
-            dblLessTax = AmountOf(TxtCashDiscount.Text)
+            dblLessTax = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(dblSubtotal - dblLessTax, 2)
-        TxtPaidBalance.Text = FormatNumber(dblSubtotal - dblLessTax - AmountOf(TxtPaidAmount.Text), 2)
+        TxtPaidBalance.Text = FormatNumber(dblSubtotal - dblLessTax - NumOrZero(TxtPaidAmount.Text), 2)
         ' CLng rounds the balance to a whole number before it is put into words.
-        TxtInwords.Text = "In Words : " & GetInWords(CLng(dblSubtotal - dblLessTax - AmountOf(TxtPaidAmount.Text)))
+        TxtInwords.Text = "In Words : " & GetInWords(CLng(dblSubtotal - dblLessTax - NumOrZero(TxtPaidAmount.Text)))
 
     End Sub
-
-    Private Function AmountOf(ByVal text As String) As Double
-        Dim value As Double
-        If Double.TryParse(text, value) Then Return value
-        Return 0
-    End Function
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
         If e.KeyCode = Keys.Delete Then

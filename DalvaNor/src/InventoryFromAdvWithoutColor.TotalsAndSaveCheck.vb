@@ -28,29 +28,24 @@ Partial Public Class InventoryFromAdvWithoutColor
         rs.Close()
         TxtSubtotal.Text = FormatNumber(TxtTotalNetAmt - TxtTotalVatAmt, 2)
         TxtTaxTotal.Text = FormatNumber(TxtTotalVatAmt, 2)
-        TxtNetTotal.Text = FormatNumber(Math.Round(TxtTotalNetAmt - AmountOf(TxtLessAdd.Text)), 2)
-        TxtTotalNetAmt = TxtTotalNetAmt - AmountOf(TxtLessAdd.Text)
+        TxtNetTotal.Text = FormatNumber(Math.Round(TxtTotalNetAmt - NumOrZero(TxtLessAdd.Text)), 2)
+        TxtTotalNetAmt = TxtTotalNetAmt - NumOrZero(TxtLessAdd.Text)
         TxtRoundOff.Text = FormatNumber(Math.Round(TxtTotalNetAmt) - TxtTotalNetAmt, 2)
         '-------Caculate Cash Discount---Amount---------------
         TxtTotalNetAmt = Math.Round(TxtTotalNetAmt)
-        If AmountOf(TxtCashPer.Text) > 0 Then
-            TxtTotalVatAmt = (TxtTotalNetAmt * AmountOf(TxtCashPer.Text)) / 100
+        If NumOrZero(TxtCashPer.Text) > 0 Then
+            TxtTotalVatAmt = (TxtTotalNetAmt * NumOrZero(TxtCashPer.Text)) / 100
             TxtCashDiscount.Text = FormatNumber(TxtTotalVatAmt, 2)
             TxtCashPer.Text = "0"
         Else
-            TxtTotalVatAmt = AmountOf(TxtCashDiscount.Text)
+            TxtTotalVatAmt = NumOrZero(TxtCashDiscount.Text)
         End If
 
         txtCashDiscbalance.Text = FormatNumber(TxtTotalNetAmt - TxtTotalVatAmt, 2)
-        TxtPaidBalance.Text = FormatNumber((TxtTotalNetAmt - TxtTotalVatAmt) - AmountOf(TxtPaidAmount.Text), 2)
-        TxtInwords.Text = "In Words : " & GetInWords(CLng((TxtTotalNetAmt - TxtTotalVatAmt) - AmountOf(TxtPaidAmount.Text)))
+        TxtPaidBalance.Text = FormatNumber((TxtTotalNetAmt - TxtTotalVatAmt) - NumOrZero(TxtPaidAmount.Text), 2)
+        TxtInwords.Text = "In Words : " & GetInWords(CLng((TxtTotalNetAmt - TxtTotalVatAmt) - NumOrZero(TxtPaidAmount.Text)))
     End Sub
 
-    Private Function AmountOf(ByVal text As String) As Double
-        Dim value As Double
-        If Double.TryParse(text, value) Then Return value
-        Return 0
-    End Function
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
         If e.KeyCode = Keys.Delete Then

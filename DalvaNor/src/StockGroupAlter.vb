@@ -37,7 +37,7 @@ Public Class StockGroupAlter
             MsgBox("Given group is Already exists....,Please Try with different Name...", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
-        If IsUnderGroup(TxtUnderGroup.Text, TxtSelGroup.Text) Then
+        If IsUnderGroup("stockgroups", TxtUnderGroup.Text, TxtSelGroup.Text) Then
             MsgBox("A group cannot be placed under itself or one of its own sub groups.....", MsgBoxStyle.OkOnly)
             Exit Sub
         End If
@@ -72,23 +72,6 @@ Public Class StockGroupAlter
         End If
     End Sub
 
-    Private Function IsUnderGroup(ByVal gname As String, ByVal ancestor As String) As Boolean
-        Dim rs As Recordset
-        Dim seen As New System.Collections.Generic.List(Of String)
-        Do While gname.Length > 0 And Not seen.Contains(gname)
-            If String.Equals(gname, ancestor, StringComparison.OrdinalIgnoreCase) Then Return True
-            seen.Add(gname)
-            rs = Query("Select root from stockgroups where groupname=?", gname)
-            If rs.RecordCount > 0 Then
-                rs.MoveFirst()
-                gname = "" & rs.Fields("root").Value
-            Else
-                gname = ""
-            End If
-            rs.Close()
-        Loop
-        Return False
-    End Function
 
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UserButton2.Click
         Me.Close() ' a disposed modal dialog leaves the other forms disabled on Mono

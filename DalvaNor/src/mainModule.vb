@@ -255,6 +255,13 @@ Module mainModule
         Return v IsNot Nothing AndAlso Not IsDBNull(v) AndAlso CBool(v)
     End Function
 
+    ''' <summary>The number a box holds, or 0 when it is empty or holds no number.</summary>
+    Friend Function NumOrZero(ByVal Value As String) As Double
+        Dim Number As Double
+        If Double.TryParse(Value, Number) Then Return Number
+        Return 0
+    End Function
+
     Private Function Nz(ByVal v As Object) As Double
         If v Is Nothing OrElse IsDBNull(v) Then Return 0
         Return CDbl(v)
@@ -619,6 +626,19 @@ Module mainModule
     Public Sub ReArrangeStockGroup()
         RebuildGroupList("stockgroups", "stockgrouplist")
     End Sub
+
+    ''' <summary>Whether the group is the ancestor itself or lies under it, following the roots up.</summary>
+    Friend Function IsUnderGroup(ByVal groups As String, ByVal group As String, ByVal ancestor As String) As Boolean
+        Dim Seen As New List(Of String)
+        Do While group.Length > 0 And Not Seen.Contains(group)
+            If String.Equals(group, ancestor, StringComparison.OrdinalIgnoreCase) Then Return True
+            Seen.Add(group)
+            Dim Rs As Recordset = Query("select root from " & groups & " where groupname=?", group)
+            group = If(Rs.RecordCount > 0, Rs.Fields("root").Value & "", "")
+            Rs.Close()
+        Loop
+        Return False
+    End Function
 
     Private Sub RebuildGroupList(ByVal groups As String, ByVal list As String)
         Dim Parent As New Dictionary(Of String, String)(StringComparer.OrdinalIgnoreCase)
