@@ -70,6 +70,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                 ' grid and the totals are then reloaded from the table.
                 If StockList.CurrentRow Is Nothing Then Exit Sub
                 OldRecordSet.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+                IsSaved = False
                 LoadStockList()
             End If
         End If

@@ -53,6 +53,7 @@ Partial Public Class InventoryFromAdvWithoutColor
             If MsgBox(" Do you want to Delete the Seletecd Row Items(Y/N) ? ", MsgBoxStyle.YesNo + MsgBoxStyle.Information) = MsgBoxResult.Yes Then
                 Dim rs As New Recordset
                 rs.Open("delete * from " & dbnametemp & " where id=" & StockList.Item("tid", StockList.CurrentRow.Index).Value, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
+                IsSaved = False
                 LoadStockList()
             End If
         End If
