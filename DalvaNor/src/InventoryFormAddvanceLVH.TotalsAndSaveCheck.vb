@@ -122,9 +122,9 @@ Partial Public Class InventoryFormAddvanceLVH
         End If
 
         txtCashDiscbalance.Text = FormatNumber(amt - vatamt, 2)
-        TxtPaidBalance.Text = FormatNumber(amt - vatamt - TxtPaidAmount.Text, 2)
+        TxtPaidBalance.Text = FormatNumber(amt - vatamt - NumOrZero(TxtPaidAmount.Text), 2)
 
-        TxtInwords.Text = "In Words : " & GetInWords(amt - vatamt - TxtPaidAmount.Text)
+        TxtInwords.Text = "In Words : " & GetInWords(amt - vatamt - NumOrZero(TxtPaidAmount.Text))
 
 
     End Sub

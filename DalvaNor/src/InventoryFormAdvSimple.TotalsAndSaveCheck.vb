@@ -98,9 +98,9 @@ Partial Public Class InventoryFormAdvSimple
             taxtot = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(subtot - taxtot, 2)
-        TxtPaidBalance.Text = FormatNumber(subtot - taxtot - TxtPaidAmount.Text, 2)
+        TxtPaidBalance.Text = FormatNumber(subtot - taxtot - NumOrZero(TxtPaidAmount.Text), 2)
         ' Words follow the balance after both the cash discount and the paid amount.
-        TxtInwords.Text = "In Words : " & GetInWords(subtot - taxtot - TxtPaidAmount.Text)
+        TxtInwords.Text = "In Words : " & GetInWords(subtot - taxtot - NumOrZero(TxtPaidAmount.Text))
 
 
     End Sub

@@ -81,8 +81,8 @@ Partial Public Class InventoryFormAdvVAT
         Else : amt = NumOrZero(TxtCashDiscount.Text)
         End If
         txtCashDiscbalance.Text = FormatNumber(tamount - amt, 2)
-        TxtPaidBalance.Text = FormatNumber(tamount - amt - CDbl(TxtPaidAmount.Text), 2)
-        TxtInwords.Text = "In Words : " & GetInWords(CLng(tamount - amt - CDbl(TxtPaidAmount.Text)))
+        TxtPaidBalance.Text = FormatNumber(tamount - amt - NumOrZero(TxtPaidAmount.Text), 2)
+        TxtInwords.Text = "In Words : " & GetInWords(CLng(tamount - amt - NumOrZero(TxtPaidAmount.Text)))
     End Sub
 
     Private Sub StockList_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles StockList.KeyDown
