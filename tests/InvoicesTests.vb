@@ -312,7 +312,7 @@ Public Class InvoicesTests
     End Sub
 
     <Theory>
-    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
     Public Sub LineTaxIsTheTaxShareOfTheDiscountedLine(companyType As Integer)
         Start(companyType)
         mainModule.Conn.Execute("update stockdbf set stockvat=5")
@@ -330,7 +330,7 @@ Public Class InvoicesTests
     End Sub
 
     <Theory>
-    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
     Public Sub EmptyFooterBoxesCountAsNothing(companyType As Integer)
         Start(companyType)
         mainModule.Conn.Execute("update stockdbf set stockvat=5")
@@ -344,6 +344,8 @@ Public Class InvoicesTests
         TestDb.CallPrivate(c, "TxtCashPer_LostFocus")
         Dim discount = CDbl(Ctl(c, "TxtCashDiscount").Text)
         Ctl(c, "TxtCashDiscount").Text = ""
+        Ctl(c, "TxtPaidAmount").Text = "100"
+        Ctl(c, "TxtPaidAmount").Text = ""
         Dim net = CDbl(Ctl(c, "TxtNetTotal").Text), balance = CDbl(Ctl(c, "TxtPaidBalance").Text)
         host.Dispose()
         Assert.Equal(210.0, net)
@@ -352,7 +354,7 @@ Public Class InvoicesTests
     End Sub
 
     <Theory>
-    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
     Public Sub DeleteKeyOnAnEmptyItemGridDoesNothing(companyType As Integer)
         Start(companyType)
         Dim host As InventoryEntryForm = Nothing
@@ -383,7 +385,7 @@ Public Class InvoicesTests
     End Sub
 
     <Theory>
-    <InlineData(2)> <InlineData(3)> <InlineData(6)>
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
     Public Sub DeletingALineOfASavedInvoiceAsksToSaveOnClose(companyType As Integer)
         Start(companyType)
         Dim host As InventoryEntryForm = Nothing
@@ -398,62 +400,6 @@ Public Class InvoicesTests
         Ctl(c, "BtnClose").PerformClick()
         host.Dispose()
         Assert.Contains("The Current Invoice is Not Save, Do You want to save ", TestDb.Messages)
-    End Sub
-
-    ''' <summary>
-    ''' The entry controls of the two Simple company types (0 InventoryFormS, 1 InventoryFormSV):
-    ''' Delete on an empty grid, and a line deleted from a saved invoice leaves it unsaved.
-    ''' </summary>
-    <Theory>
-    <InlineData(0)> <InlineData(1)>
-    Public Sub SimpleEntryDeletedLineLeavesTheInvoiceUnsaved(companyType As Integer)
-        Start(companyType)
-        Dim host As InventoryEntryForm = Nothing
-        Dim c = OpenEntry("Purchase", host)
-        Dim list = Ctl(c, "StockList")
-        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
-        Ctl(c, "TxtLedgerName").Text = "Ravi Traders"
-        Ctl(c, "TxtPayMethod").Text = "Credit"
-        AddLine(c, "Soap", 4, 20)
-        AddLine(c, "Oil", 2, 90)
-        Ctl(c, "BtnSave").PerformClick()
-        list.CurrentCell = list.Item("tamount", 1)
-        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
-        Assert.Equal(1, list.RowCount)
-        TestDb.Messages.Clear()
-        TestDb.Answers.Enqueue("No")
-        Ctl(c, "BtnClose").PerformClick()
-        host.Dispose()
-        Assert.Contains("The Current Invoice is Not Save, Do You want to save ", TestDb.Messages)
-    End Sub
-
-    ''' <summary>Empty cash discount, cash percentage, less/add and paid boxes count as zero in the totals.</summary>
-    <Theory>
-    <InlineData(0)> <InlineData(1)>
-    Public Sub SimpleEntryEmptyFooterBoxesCountAsZero(companyType As Integer)
-        Start(companyType)
-        mainModule.Conn.Execute("update stockdbf set stockvat=5")
-        Dim host As InventoryEntryForm = Nothing
-        Dim c = OpenEntry("Sales", host)
-        AddLine(c, "Soap", 2, 100)
-        Assert.Equal("10.00", Ctl(c, "TxtTaxTotal").Text)
-        Ctl(c, "TxtCashDiscount").Text = ""
-        Assert.Equal("210.00", Ctl(c, "txtCashDiscbalance").Text)
-        Ctl(c, "TxtCashDiscount").Text = "0"
-        Ctl(c, "TxtCashPer").Text = ""
-        TestDb.CallPrivate(c, "TxtCashPer_LostFocus")
-        Assert.Equal("0", Ctl(c, "TxtCashDiscount").Text)
-        Assert.Equal("210.00", Ctl(c, "txtCashDiscbalance").Text)
-        Ctl(c, "TxtCashPer").Text = "0"
-        Ctl(c, "TxtLessAdd").Text = ""
-        AddLine(c, "Oil", 1, 40)
-        Assert.Equal("252.00", Ctl(c, "TxtNetTotal").Text)
-        Ctl(c, "TxtLessAdd").Text = "0"
-        Ctl(c, "TxtPaidAmount").Text = "100"
-        Assert.Equal("152.00", Ctl(c, "TxtPaidBalance").Text)
-        Ctl(c, "TxtPaidAmount").Text = ""
-        Assert.Equal("252.00", Ctl(c, "TxtPaidBalance").Text)
-        host.Dispose()
     End Sub
 
     ''' <summary>An invoice saved while the cash discount box is empty is saved whole, with a balanced ledger.</summary>
@@ -517,46 +463,6 @@ Public Class InvoicesTests
     End Sub
 
     ''' <summary>
-    ''' The entry controls of company types 4 (InventoryFromAdvSimpleWithoutColor) and 5
-    ''' (InventoryFromAdvWithoutColor): a line's tax is taken on the rate after both discounts and
-    ''' the rebate per unit, the same rate the line amount is taxed on.
-    ''' </summary>
-    <Theory>
-    <InlineData(4)> <InlineData(5)>
-    Public Sub LineTaxFollowsBothDiscountsAndTheRebatePerUnit(companyType As Integer)
-        Start(companyType)
-        Dim v As New VatFrm
-        v.Show()
-        v.TextBox1.Text = "VAT @ 5%"
-        v.TextBox2.Text = "5"
-        v.UserButton2.PerformClick()
-        v.Dispose()
-        Dim s As New OpeningStock
-        s.Show()
-        Ctl(s, "TxtGroup").Text = "*Primary"
-        Ctl(s, "TxtStockCode").Text = "Tea"
-        Ctl(s, "TxtQty").Text = "10"
-        Ctl(s, "TxtRate").Text = "100"
-        Ctl(s, "TxtMRP").Text = "200"
-        Ctl(s, "TxtTax").SelectedIndex = Ctl(s, "TxtTax").FindStringExact("5")
-        Ctl(s, "UserButton1").PerformClick()
-        s.Dispose()
-        Dim host As InventoryEntryForm = Nothing
-        Dim c = OpenEntry("Purchase", host)
-        Ctl(c, "TxtDisc1").Text = "10"
-        Ctl(c, "TxtDisc2").Text = "5"
-        Ctl(c, "TxtRebat").Text = "0.5"
-        ' 100 less 10% is 90, less 5% is 85.5, less 0.5 is 85 a unit; tax 5% of 2 x 85 is 8.50.
-        AddLine(c, "Tea", 2, 100)
-        Dim list = Ctl(c, "StockList")
-        Assert.Equal(1, list.RowCount)
-        Assert.Equal(178.5, CDbl(list.Item("tamount", 0).Value))
-        Assert.Equal(8.5, Math.Round(CDbl(list.Item("ttaxamt", 0).Value), 2))
-        Assert.Equal("8.50", Ctl(c, "TxtTaxTotal").Text)
-        Assert.Equal("170.00", Ctl(c, "TxtSubtotal").Text)
-        host.Dispose()
-    End Sub
-    ''' <summary>
     ''' Types 4 and 5: an item kept in the item list with no stock rows (Oil after the opening stock's
     ''' alter renamed its row to Rice) is the first one a new bill shows; its fallback tax 0 is
     ''' selected, so the line is added.
@@ -585,19 +491,6 @@ Public Class InvoicesTests
         AddLine(c, "Oil", 2, 50)
         Assert.Equal(1, Ctl(c, "StockList").RowCount)
         Assert.Equal(100.0, CDbl(Ctl(c, "StockList").Item("tamount", 0).Value))
-        host.Dispose()
-    End Sub
-    ''' <summary>Types 4 and 5: Delete pressed and confirmed on a bill with no lines does nothing.</summary>
-    <Theory>
-    <InlineData(4)> <InlineData(5)>
-    Public Sub DeleteKeyOnAnEmptyGridDoesNothing(companyType As Integer)
-        Start(companyType)
-        Dim host As InventoryEntryForm = Nothing
-        Dim c = OpenEntry("Purchase", host)
-        Dim list = Ctl(c, "StockList")
-        Assert.Null(list.CurrentRow)
-        TestDb.CallPrivate(c, "StockList_KeyDown", list, New KeyEventArgs(Keys.Delete))
-        Assert.Equal(0, list.RowCount)
         host.Dispose()
     End Sub
 End Class
