@@ -448,8 +448,8 @@ Public Class InvoicesTests
 
     ''' <summary>Alt+C on the party opens the ledger dialog; closing it without a new ledger keeps the party.</summary>
     <Theory>
-    <InlineData(0)> <InlineData(1)>
-    Public Sub SimpleEntryClosedLedgerDialogKeepsTheParty(companyType As Integer)
+    <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>
+    Public Sub ClosedLedgerDialogKeepsTheParty(companyType As Integer)
         Start(companyType)
         mainModule.CreateLedgerName = ""
         Dim host As InventoryEntryForm = Nothing

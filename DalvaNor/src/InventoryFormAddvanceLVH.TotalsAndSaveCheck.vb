@@ -200,7 +200,7 @@ Partial Public Class InventoryFormAddvanceLVH
             ' The list is reloaded so the new ledger appears. It is limited to cash, bank,
             ' supplier and customer ledgers.
             LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             ' The name is cleared after it is used, so it is not picked up by a later reload.
             CreateLedgerName = ""
         End If

@@ -169,7 +169,7 @@ Partial Public Class InventoryFormAdvSimple
             ' The list is reloaded before selecting, so a ledger created in the dialog can be
             ' picked. CreateLedgerName is cleared so a later Alt+C starts empty.
             LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub

@@ -135,7 +135,7 @@ Partial Public Class InventoryFormAdvVAT
                 .Dispose()
             End With
             LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub

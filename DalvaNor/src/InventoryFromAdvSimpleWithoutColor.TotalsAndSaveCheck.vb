@@ -137,7 +137,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             LoadVouchersLedgers(TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
             ' Select the ledger just created, then clear the shared name so a later reload does
             ' not pick it again.
-            TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub

@@ -95,7 +95,7 @@ Partial Public Class InventoryFromAdvWithoutColor
             fm.ShowDialog()
             fm = Nothing
             LoadVouchersLedgers(Me.TxtLedgerName, "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts' or [group]='Suppliers Accounts' or [group]='Customers Accounts')")
-            Me.TxtLedgerName.Text = CreateLedgerName
+            If CreateLedgerName <> "" Then Me.TxtLedgerName.Text = CreateLedgerName
             CreateLedgerName = ""
         End If
     End Sub
