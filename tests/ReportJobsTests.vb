@@ -216,10 +216,13 @@ Public Class ReportJobsTests
         Assert.Equal({"Sales", "Sales", "Credit Note", "Debit Note"}, t.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("vhname"))))
         Assert.Equal(399.0, t.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("dr"))))
         Assert.Equal(105.0, t.Rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("cr"))))
-        Dim pc As New Printing.PreviewPrintController
-        f.PrintDocument1.PrintController = pc
-        f.PrintDocument1.Print()
-        Assert.Single(pc.GetPreviewPageInfo())
+        ' Printed twice: the second print opens the rows again.
+        For i As Integer = 1 To 2
+            Dim pc As New Printing.PreviewPrintController
+            f.PrintDocument1.PrintController = pc
+            f.PrintDocument1.Print()
+            Assert.Single(pc.GetPreviewPageInfo())
+        Next
         f.Dispose()
     End Sub
 
