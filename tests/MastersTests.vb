@@ -189,10 +189,10 @@ Public Class MastersTests
         TestDb.FreshCompany(3)
         Dim f As New OpeningStock
         f.Show()
-        For i As Integer = 1 To 2
+        For i As Integer = 1 To 3
             f.TxtGroup.Text = "*Primary"
             f.TxtStockCode.Text = "Lux 100g"
-            f.TxtSize.Text = "M"
+            f.TxtSize.Text = If(i = 3, "L", "M")
             f.TxtColor.Text = "Red"
             f.TxtMRP.Text = "30"
             f.TxtQty.Text = "50"
@@ -201,15 +201,21 @@ Public Class MastersTests
             f.UserButton1.PerformClick()
         Next
         Assert.Contains(TestDb.Messages, Function(m) m.Contains("already Exists"))
-        Assert.Equal(1, f.StockList.RowCount)
+        Assert.Equal(2, f.StockList.RowCount)
         f.StockList.CurrentCell = f.StockList.Rows(0).Cells("titemcode")
         TestDb.CallPrivate(f, "StockList_CellDoubleClick", f.StockList, New DataGridViewCellEventArgs(1, 0))
         Assert.Equal("Alter", f.UserButton1.Text)
         f.TxtQty.Text = "60"
         f.UserButton1.PerformClick()
         Assert.Equal("Add", f.UserButton1.Text)
-        Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockqty from stockdbf where stockcode='Lux 100g'")))
-        Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockopqty from stockdbf where stockcode='Lux 100g'")))
+        Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockqty from stockdbf where stocksize='M'")))
+        Assert.Equal(60.0, CDbl(TestDb.Scalar("select stockopqty from stockdbf where stocksize='M'")))
+        ' Altering the L entry into the M entry's key is refused: both keep their quantities.
+        f.StockList.CurrentCell = f.StockList.Rows(0).Cells("titemcode")
+        TestDb.CallPrivate(f, "StockList_CellDoubleClick", f.StockList, New DataGridViewCellEventArgs(1, 0))
+        f.TxtSize.Text = "M"
+        f.UserButton1.PerformClick()
+        Assert.Equal(220.0, CDbl(TestDb.Scalar("select sum(stockqty + stockopqty) from stockdbf")))
         f.Dispose()
     End Sub
 

@@ -343,9 +343,9 @@ Public Class OpeningStock
             TxtStockCode.Focus()
             Exit Sub
         End If
-        ' In alter mode the duplicate check is skipped, because the entry being altered would
-        ' match itself.
-        If IsModifingStock = False Then
+        ' In alter mode the duplicate check runs only when the key was changed, because the entry
+        ' being altered would match itself. Text compares without regard to case, as in the table.
+        If IsModifingStock = False OrElse LCase(TxtStockCode.Text) <> LCase(Me.OpStockName) OrElse LCase(TxtSize.Text) <> LCase(Me.OpStockSize) OrElse LCase(TxtColor.Text) <> LCase(Me.OpStockColor) OrElse Val(TxtMRP.Text) <> Me.OpStockMRp Then
             Dim RS As New Recordset
             RS.Open("Select * from stockdbf  where stockcode='" & SqlText(TxtStockCode.Text) & "' and stocksize='" & SqlText(TxtSize.Text) & "' and stockcolor='" & SqlText(TxtColor.Text) & "' and stockmrp=" & SqlNumber(TxtMRP.Text), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             If RS.RecordCount > 0 Then
@@ -384,7 +384,7 @@ Public Class OpeningStock
         If IsModifingStock = True Then
             ' The old key in the Op fields was captured on double-click. That row is deleted
             ' first, so the next lookup only finds a row for the new key that already exists for
-            ' another entry.
+            ' another entry, which UserButton1_Click refuses before calling here.
             RS.Open("delete * from stockdbf  where stockcode='" & SqlText(Me.OpStockName) & "' and stocksize='" & SqlText(Me.OpStockSize) & "' and stockcolor='" & SqlText(Me.OpStockColor) & "' and stockmrp=" & Me.OpStockMRp, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             RS.Open("Select * from stockdbf  where stockcode='" & SqlText(TxtStockCode.Text) & "' and stocksize='" & SqlText(TxtSize.Text) & "' and stockcolor='" & SqlText(TxtColor.Text) & "' and stockmrp=" & SqlNumber(TxtMRP.Text), Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
             If RS.RecordCount > 0 Then
