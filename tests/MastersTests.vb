@@ -216,6 +216,12 @@ Public Class MastersTests
         f.TxtSize.Text = "M"
         f.UserButton1.PerformClick()
         Assert.Equal(220.0, CDbl(TestDb.Scalar("select sum(stockqty + stockopqty) from stockdbf")))
+        ' An amount typed while the quantity box is empty becomes the net rate.
+        f.TxtQty.Text = ""
+        TestDb.CallPrivate(f, "TxtAmount_GotFocus")
+        f.TxtAmount.Text = "500"
+        TestDb.CallPrivate(f, "TxtAmount_LostFocus")
+        Assert.Equal("500.00", f.TxtRate.Text)
         f.Dispose()
     End Sub
 

@@ -240,26 +240,26 @@ Public Class OpeningStock
     ''' </summary>
     Public Sub GetNetRateChangedValues()
         Dim tmpRate As Double
-        tmpRate = (TxtNetRate.Text * 100) / (100 + TxtTax.Text)
+        tmpRate = (NumOrZero(TxtNetRate.Text) * 100) / (100 + NumOrZero(TxtTax.Text))
         Me.TxtRate.Text = FormatNumber(tmpRate, 2)
 
     End Sub
     Public Sub GetAmountChangedValues()
         Dim NetRate As Double
-        ' A quantity of 0 is treated as 1, so the amount becomes the net rate and no division by
-        ' zero occurs.
-        If TxtQty.Text = 0 Then
-            NetRate = TxtAmount.Text / 1
+        ' A quantity of 0 (or an empty box) is treated as 1, so the amount becomes the net rate and
+        ' no division by zero occurs.
+        If NumOrZero(TxtQty.Text) = 0 Then
+            NetRate = NumOrZero(TxtAmount.Text) / 1
             Me.TxtNetRate.Text = FormatNumber(NetRate, 2)
         Else
             ' For example, amount 225 and quantity 2 give net 112.50, which at tax 12.5 gives rate
             ' 100.00.
-            NetRate = TxtAmount.Text / TxtQty.Text
+            NetRate = NumOrZero(TxtAmount.Text) / TxtQty.Text
             Me.TxtNetRate.Text = FormatNumber(NetRate, 2)
         End If
 
         Dim tmpRate As Double
-        tmpRate = (NetRate * 100) / (100 + Me.TxtTax.Text)
+        tmpRate = (NetRate * 100) / (100 + NumOrZero(Me.TxtTax.Text))
 
         Me.TxtRate.Text = FormatNumber(tmpRate, 2)
     End Sub
