@@ -87,13 +87,27 @@ Public Class VouchersTests
     <Fact>
     Public Sub ContraVoucherIsEnteredFromTheAccountsMenuAndListed()
         TestDb.FreshCompany(0)
+        Dim g As New groups
+        g.Show()
+        g.TxtSubGroup.Text = "Town Banks"
+        g.TxtUnderGroup.Text = "Bank Accounts"
+        g.BtnCreate.PerformClick()
+        g.Dispose()
         For Each bank In {"SBI Bank", "Canara Bank"}
             Dim l As New LedgerCreate
             l.Show()
             l.TxtLedgerName.Text = bank
-            l.TxtLedgerType.Text = "Bank Accounts"
+            l.TxtLedgerType.Text = If(bank = "SBI Bank", "Bank Accounts", "Town Banks")
             l.BtnSave.PerformClick()
             l.Dispose()
+        Next
+        ' The party line of a receipt or payment lists no cash or bank ledger, even under a sub-group.
+        For Each kind In {"Receipt", "Payment"}
+            Dim v As New VoucherAlter(kind, 0)
+            v.Show()
+            Dim party = DirectCast(v.PayList.Tb.Controls(0), VoucherRow).TxtLedgerName.Items.Cast(Of Object).Select(Function(o) CStr(o)).ToList()
+            Assert.Equal({False, False, False, True}, {"Cash", "SBI Bank", "Canara Bank", "Salary A/C"}.Select(Function(n) party.Contains(n)))
+            v.Dispose()
         Next
         Dim main = DalvaNor.My.MyProject.Forms.MainForm
         main.Show()

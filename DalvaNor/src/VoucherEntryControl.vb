@@ -110,7 +110,7 @@ Public Class VoucherEntryControl
             'Receipt Voucher
 
             Dim tmpcontrol As New VoucherRow(vhtype, 0)
-            tmpcontrol.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')")
+            tmpcontrol.LoadLedgersList("ledgertype not in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')")
             tmpcontrol.TxtDrCr.Text = "Cr"
             tmpcontrol.TxtDrCr.Enabled = False
             Tb.Controls.Add(tmpcontrol)
@@ -122,7 +122,7 @@ Public Class VoucherEntryControl
             mainGrp.TxtDrCr.Enabled = True
             Tb.Controls.Add(mainGrp)
 
-            tmpcontrol.LedgerSQLStr = "ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')"
+            tmpcontrol.LedgerSQLStr = "ledgertype not in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')"
             mainGrp.LedgerSQLStr = "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')"
 
             AddHandler tmpcontrol.AmountLostFocus, AddressOf AmountLostFocus_k
@@ -136,7 +136,7 @@ Public Class VoucherEntryControl
             'Payment Voucher
 
             Dim tmpcontrol As New VoucherRow(vhtype, 0)
-            tmpcontrol.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')")
+            tmpcontrol.LoadLedgersList("ledgertype not in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')")
             tmpcontrol.TxtDrCr.Text = "Dr"
             tmpcontrol.TxtDrCr.Enabled = False
             Tb.Controls.Add(tmpcontrol)
@@ -148,7 +148,7 @@ Public Class VoucherEntryControl
             mainGrp.TxtDrCr.Enabled = True
             Tb.Controls.Add(mainGrp)
 
-            tmpcontrol.LedgerSQLStr = "ledgertype in (select subgroup from grouplist where [group]<>'Cash Accounts' or [group]<>'Bank Accounts')"
+            tmpcontrol.LedgerSQLStr = "ledgertype not in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')"
             mainGrp.LedgerSQLStr = "ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')"
             AddHandler tmpcontrol.AmountLostFocus, AddressOf AmountLostFocus_k
             AddHandler mainGrp.AmountLostFocus, AddressOf AmountLostFocus_k
