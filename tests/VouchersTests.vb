@@ -119,6 +119,7 @@ Public Class VouchersTests
         r(0).TxtAmount.Text = "2000"
         TestDb.CallPrivate(r(0), "TxtAmount_LostFocus")
         r(1).TxtLedgerName.Text = "SBI Bank"
+        Assert.Equal("Dr", r(1).TxtDrCr.Text)
         r(1).TxtDrCr.Text = "Dr"
         r(1).TxtAmount.Text = "1200"
         TestDb.CallPrivate(r(1), "TxtAmount_LostFocus")

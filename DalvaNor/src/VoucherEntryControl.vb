@@ -167,7 +167,7 @@ Public Class VoucherEntryControl
 
             Dim mainGrp As New VoucherRow(vhtype, 0)
             mainGrp.LoadLedgersList("ledgertype in (select subgroup from grouplist where [group]='Cash Accounts' or [group]='Bank Accounts')")
-            mainGrp.TxtDrCr.Text = "Cr"
+            mainGrp.TxtDrCr.Text = "Dr"
             mainGrp.TxtDrCr.Enabled = True
             Tb.Controls.Add(mainGrp)
 
