@@ -50,14 +50,14 @@ Public Class DesignerTests
     End Class
 
     ''' <summary>An older-version database with the tables the upgrade screen reads.</summary>
-    Private Shared Sub MakeOldDatabase(folder As String)
+    Private Shared Sub MakeOldDatabase(folder As String, Optional vat As String = "vat")
         Dim p As String = folder & "\old.mdb"
         Dim c As New ADODB.Connection
         c.Open("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & p)
         c.Execute("create table ledgerdbf (lcode varchar(20), lname varchar(50), lgroup varchar(50), lstreet varchar(50), lcity varchar(50), lstate varchar(50), lpincode varchar(10), lphoneno1 varchar(20), lphoneno2 varchar(20), lemailid varchar(50), ltinno varchar(20), lsalestaxno varchar(20), lnotes varchar(50), ldebit double default 0, lcredit double default 0);" &
                   "create table ledgerbook (lname varchar(50), lgroup varchar(50), ldebit double default 0, lcredit double default 0);" &
                   "create table stockdbf (stockcode varchar(50), stocksize varchar(30), stockcolor varchar(30), stockmrp double, stockqty double, stockrate double, stockgroup varchar(50), stockvat double, stockwrp double, stockdrp double, UIDstatus integer default 0);" &
-                  "create table purchaseRegister (stockamount double); create table PurchaseReturnRegister (stockamount double); create table SalesRegister (stockamount double); create table vatdbf (vat double);" &
+                  "create table purchaseRegister (stockamount double); create table PurchaseReturnRegister (stockamount double); create table SalesRegister (stockamount double); create table vatdbf (" & vat & " double);" &
                   "insert into ledgerdbf (lcode, lname, lgroup, ldebit, lcredit) values ('L1', 'Purchase A/c', 'Purchase Account', 0, 0), ('L2', 'Sales Local', 'Sales Accounts', 0, 2500), ('L3', 'Rent', 'Expenses', 300, 0), ('L4', 'Commission', 'Incomes', 0, 200), ('L5', 'Raju Traders', 'Sundry Debtors', 750, 0), ('L6', 'Old Friend', 'Sundry Creditors', 0, 0);" &
                   "insert into ledgerbook values ('Raju Traders', 'Sundry Debtors', 50, 0);" &
                   "insert into stockdbf values ('Shirt', 'M', 'Red', 499, 10, 300, 'Garments', 5, 0, 0, 0), ('Pant', 'L', 'Blue', 799, 0, 500, 'Garments', 5, 0, 0, 0);" &
@@ -70,8 +70,8 @@ Public Class DesignerTests
     End Function
 
     ''' <summary>Opens the upgrade screen, picks the old database through "Select Older Database" and checks it.</summary>
-    Friend Shared Function CheckOldDatabase(folder As String) As Upgrade
-        MakeOldDatabase(folder)
+    Friend Shared Function CheckOldDatabase(folder As String, Optional vat As String = "vat") As Upgrade
+        MakeOldDatabase(folder, vat)
         Dim f As New Upgrade
         f.Show()
         Dim answer As New DialogAnswerer(Path.Combine(folder, "old.mdb"))
@@ -106,6 +106,11 @@ Public Class DesignerTests
         Assert.Equal("0", "" & f.ledgerzerolists(0, 0).Value)
         f.UserButton5.PerformClick()
         Assert.Equal("1", "" & f.ledgerzerolists(0, 0).Value)
+        f.Dispose()
+        ' An old VAT table without the vat column lists no rates, and the ledgers still follow.
+        f = CheckOldDatabase(TestDb.Fresh(), "rate")
+        Assert.Empty(f.TxtVats.Items)
+        Assert.Equal({"Sales Local"}, Column(f.ledgerlists, 0))
         f.Dispose()
     End Sub
 

@@ -119,8 +119,8 @@ Partial Public Class Upgrade
         TxtNetProfit.Text = CDbl(TxtProfit.Text) + CDbl(TxtIncomeAmount.Text) - CDbl(TxtExpenseAmount.Text)
 
         TxtVats.Items.Clear()
-        ' Any error while reading vatdbf is swallowed, so the VAT list may be empty or partial and
-        ' processing carries on.
+        ' Any error while reading vatdbf is swallowed and the recordset closed, so the VAT list may
+        ' be empty or partial and processing carries on.
         Try
             oldrs.Open("select * from vatdbf ", OldConn, ADODB.CursorTypeEnum.adOpenDynamic, ADODB.LockTypeEnum.adLockOptimistic)
             If oldrs.RecordCount > 0 Then
@@ -134,7 +134,7 @@ Partial Public Class Upgrade
             End If
             oldrs.Close()
         Catch ex As Exception
-
+            If oldrs.State = ADODB.ObjectStateEnum.adStateOpen Then oldrs.Close()
         End Try
 
         ledgerlists.Rows.Clear()
