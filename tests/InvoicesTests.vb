@@ -88,6 +88,12 @@ Public Class InvoicesTests
         Assert.Equal("50.00 Cr", mainModule.GetCurrentBalance("Ravi Traders"))
         Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchregister"))
         Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from salesregister"))
+        ' A less/add of 9.60 takes 150 down to 140.40, rounded off to 140: the voucher still balances.
+        Dim c = Enter("Sales", 1, 30, 1, 120, host)
+        Ctl(c, "TxtLessAdd").Text = "9.60"
+        Ctl(c, "BtnSave").PerformClick()
+        host.Dispose()
+        Assert.Equal("140|140", "" & TestDb.Scalar("select sum(dr) || '|' || sum(cr) from ledgerbook where invoiceno='2'"))
     End Sub
     <Theory>
     <InlineData(0)> <InlineData(1)> <InlineData(2)> <InlineData(3)> <InlineData(4)> <InlineData(5)> <InlineData(6)>

@@ -341,6 +341,10 @@ Partial Public Class InventoryFormAddvanceLVH
 
                 RSVat.Open("select * from vatregister where transcode=" & TransCode, Conn, adOpenStatic, adLockOptimistic)
                 If RSVat.RecordCount > 0 Then RSVat.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                ' This form's round-off box holds the total less its rounded value, hence the minus.
+                Dim Adjust As Double = -NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 ' Each VAT rate produces a line for the taxable amount. A nonzero rate adds a
                 ' second line for the tax.
                 For ii = 1 To RSVat.RecordCount
@@ -373,19 +377,20 @@ Partial Public Class InventoryFormAddvanceLVH
 
                     If vhtype = VoucherType.Sales Then
 
-                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     End If
                     RS.Update()
+                    Adjust = 0
 
                     ' A zero rate has no tax to post, so only the taxable line is written.
                     If RSVat.Fields("vatrate").Value <> 0 Then
@@ -659,6 +664,8 @@ Partial Public Class InventoryFormAddvanceLVH
 
                 RSVat.Open("select * from vatregister where transcode=" & TransCode, Conn, adOpenStatic, adLockOptimistic)
                 If RSVat.RecordCount > 0 Then RSVat.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = -NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For ii = 1 To RSVat.RecordCount
 
                     RS.AddNew()
@@ -687,19 +694,20 @@ Partial Public Class InventoryFormAddvanceLVH
 
                     If vhtype = VoucherType.Sales Then
 
-                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = RSVat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = RSVat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     End If
                     RS.Update()
+                    Adjust = 0
 
                     If RSVat.Fields("vatrate").Value <> 0 Then
                         RS.AddNew()

@@ -286,6 +286,9 @@ Partial Public Class InventoryFormAdvSimple
                 Rs1 = New ADODB.Recordset
                 Rs1.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 If Rs1.RecordCount > 0 Then Rs1.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For X = 1 To Rs1.RecordCount
                     Rs.AddNew()
                     Rs("username").Value = CurrentUserName
@@ -316,19 +319,20 @@ Partial Public Class InventoryFormAdvSimple
                     Rs("IsAdvance").Value = 0
                     Rs("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        Rs("cr").Value = Rs1("vatamount").Value
+                        Rs("cr").Value = Rs1("vatamount").Value + Adjust
                         Rs("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         Rs("cr").Value = 0
-                        Rs("dr").Value = Rs1("vatamount").Value
+                        Rs("dr").Value = Rs1("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         Rs("cr").Value = 0
-                        Rs("dr").Value = Rs1("vatamount").Value
+                        Rs("dr").Value = Rs1("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        Rs("cr").Value = Rs1("vatamount").Value
+                        Rs("cr").Value = Rs1("vatamount").Value + Adjust
                         Rs("dr").Value = 0
                     End If
                     Rs.Update()
+                    Adjust = 0
                     ' A zero rate gets only the taxable-value line; no tax line is written for it.
                     If Rs1("vatrate").Value <> 0 Then
                         Rs.AddNew()
@@ -569,6 +573,8 @@ Partial Public Class InventoryFormAdvSimple
                 rsCol = New ADODB.Recordset
                 rsCol.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 If rsCol.RecordCount > 0 Then rsCol.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For X = 1 To rsCol.RecordCount
                     Rs.AddNew()
                     Rs("username").Value = CurrentUserName
@@ -594,19 +600,20 @@ Partial Public Class InventoryFormAdvSimple
                     Rs("IsAdvance").Value = 0
                     Rs("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        Rs("cr").Value = rsCol("vatamount").Value
+                        Rs("cr").Value = rsCol("vatamount").Value + Adjust
                         Rs("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         Rs("cr").Value = 0
-                        Rs("dr").Value = rsCol("vatamount").Value
+                        Rs("dr").Value = rsCol("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         Rs("cr").Value = 0
-                        Rs("dr").Value = rsCol("vatamount").Value
+                        Rs("dr").Value = rsCol("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        Rs("cr").Value = rsCol("vatamount").Value
+                        Rs("cr").Value = rsCol("vatamount").Value + Adjust
                         Rs("dr").Value = 0
                     End If
                     Rs.Update()
+                    Adjust = 0
                     If rsCol("vatrate").Value <> 0 Then
 
                         Rs.AddNew()

@@ -309,6 +309,9 @@ Partial Public Class InventoryFormAdvVAT
                 ' The grouping step writes one register row for each distinct rate, so an invoice
                 ' without item lines has none.
                 If rsvat.RecordCount > 0 Then rsvat.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For i As Integer = 1 To rsvat.RecordCount
                     'doing vat entries for ledgerbooks
 
@@ -339,19 +342,20 @@ Partial Public Class InventoryFormAdvVAT
                         ' This line posts the value before tax (the register's vatamount), not the
                         ' tax, to the ledger returned with flag 1. The tax itself goes in the
                         ' second line below.
-                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     End If
                     RS.Update()
+                    Adjust = 0
 
                     ' A zero rate gets only the value line. No tax line is written, because its
                     ' tax total would be zero.
@@ -608,6 +612,8 @@ Partial Public Class InventoryFormAdvVAT
                 Dim rsvat As New Recordset
                 rsvat.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenDynamic, LockTypeEnum.adLockOptimistic)
                 If rsvat.RecordCount > 0 Then rsvat.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For i As Integer = 1 To rsvat.RecordCount
                     'doing vat entries for ledgerbooks
 
@@ -635,19 +641,20 @@ Partial Public Class InventoryFormAdvVAT
                     RS.Fields("IsAdvance").Value = 0
                     RS.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         RS.Fields("cr").Value = 0
-                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("dr").Value = rsvat.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value
+                        RS.Fields("cr").Value = rsvat.Fields("vatamount").Value + Adjust
                         RS.Fields("dr").Value = 0
                     End If
                     RS.Update()
+                    Adjust = 0
 
                     If rsvat.Fields("vatrate").Value <> 0 Then
                         RS.AddNew()

@@ -341,6 +341,9 @@ Partial Public Class InventoryFormS
                 Dim rsvatregister As New ADODB.Recordset
                 rsvatregister.Open("select * from vatregister where transcode=" & TransCode, Conn, 3, 3)
                 If rsvatregister.RecordCount > 0 Then rsvatregister.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 Dim K As Integer
                 ' Per rate, the first row (last argument 1) posts the taxable amount and the
                 ' second (argument 0) posts the tax. Both go on the same side as the sales or
@@ -373,19 +376,20 @@ Partial Public Class InventoryFormS
                     rsEntry.Fields("IsAdvance").Value = 0
                     rsEntry.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                         rsEntry.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         rsEntry.Fields("cr").Value = 0
-                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         rsEntry.Fields("cr").Value = 0
-                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                         rsEntry.Fields("dr").Value = 0
                     End If
                     rsEntry.Update()
+                    Adjust = 0
 
                     ' A zero rate gets only the taxable row, with no tax row.
                     If rsvatregister.Fields("vatrate").Value <> 0 Then
@@ -640,6 +644,8 @@ Partial Public Class InventoryFormS
                 Dim rsvatregister As New ADODB.Recordset
                 rsvatregister.Open("select * from vatregister where transcode=" & TransCode, Conn, 3, 3)
                 If rsvatregister.RecordCount > 0 Then rsvatregister.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 Dim K As Integer
                 For K = 1 To rsvatregister.RecordCount
                     rsEntry.AddNew()
@@ -667,20 +673,21 @@ Partial Public Class InventoryFormS
                     rsEntry.Fields("narration").Value = TxtNarration.Text
 
                     If vhtype = VoucherType.Sales Then
-                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                         rsEntry.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         rsEntry.Fields("cr").Value = 0
-                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         rsEntry.Fields("cr").Value = 0
-                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("dr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value
+                        rsEntry.Fields("cr").Value = rsvatregister.Fields("vatamount").Value + Adjust
                         rsEntry.Fields("dr").Value = 0
                     End If
 
                     rsEntry.Update()
+                    Adjust = 0
 
                     If rsvatregister.Fields("vatrate").Value <> 0 Then
 

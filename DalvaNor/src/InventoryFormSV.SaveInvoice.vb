@@ -273,6 +273,9 @@ Partial Public Class InventoryFormSV
                 ' When the grid had no rows there is no VAT register row for this transcode, and
                 ' MoveFirst, which raises an error on an empty recordset, is skipped.
                 If rs2.RecordCount > 0 Then rs2.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For i As Integer = 1 To rs2.RecordCount
                     'vat and value
                     rs.AddNew()
@@ -301,19 +304,20 @@ Partial Public Class InventoryFormSV
                     rs.Fields("IsAdvance").Value = 0
                     rs.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value + Adjust
                         rs.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         rs.Fields("cr").Value = 0
-                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         rs.Fields("cr").Value = 0
-                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value + Adjust
                         rs.Fields("dr").Value = 0
                     End If
                     rs.Update()
+                    Adjust = 0
                     'vat and vat value
 
                     If rs2.Fields("vatrate").Value <> 0 Then
@@ -551,6 +555,8 @@ Partial Public Class InventoryFormSV
                 ' As in the cash path, MoveFirst is skipped when no VAT register row exists for
                 ' this transcode.
                 If rs2.RecordCount > 0 Then rs2.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For i As Integer = 1 To rs2.RecordCount
                     'vat and value
                     rs.AddNew()
@@ -577,19 +583,20 @@ Partial Public Class InventoryFormSV
                     rs.Fields("IsAdvance").Value = 0
                     rs.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value + Adjust
                         rs.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         rs.Fields("cr").Value = 0
-                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         rs.Fields("cr").Value = 0
-                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("dr").Value = rs2.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value
+                        rs.Fields("cr").Value = rs2.Fields("vatamount").Value + Adjust
                         rs.Fields("dr").Value = 0
                     End If
                     rs.Update()
+                    Adjust = 0
                     If rs2.Fields("vatrate").Value <> 0 Then
                         'vat and vat value
                         rs.AddNew()

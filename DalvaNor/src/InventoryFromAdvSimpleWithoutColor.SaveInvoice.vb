@@ -335,6 +335,9 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                 Dim VatLedRec As New ADODB.Recordset
                 VatLedRec.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 If VatLedRec.RecordCount > 0 Then VatLedRec.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For j = 1 To VatLedRec.RecordCount
                     'TOTAL Vat.
                     Rec.AddNew()
@@ -365,19 +368,20 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                     Rec.Fields("IsAdvance").Value = 0
                     Rec.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                         Rec.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         Rec.Fields("cr").Value = 0
-                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         Rec.Fields("cr").Value = 0
-                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                         Rec.Fields("dr").Value = 0
                     End If
                     Rec.Update()
+                    Adjust = 0
 
 
                     ' A zero rate has no tax, so only the pre-tax row is posted for it.
@@ -642,6 +646,8 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                 Dim VatLedRec As New ADODB.Recordset
                 VatLedRec.Open("select * from vatregister where transcode=" & TransCode, Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 If VatLedRec.RecordCount > 0 Then VatLedRec.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
                 For j = 1 To VatLedRec.RecordCount
                     'TOTAL Vat.
                     Rec.AddNew()
@@ -670,19 +676,20 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
                     Rec.Fields("IsAdvance").Value = 0
                     Rec.Fields("narration").Value = TxtNarration.Text
                     If vhtype = VoucherType.Sales Then
-                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                         Rec.Fields("dr").Value = 0
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         Rec.Fields("cr").Value = 0
-                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.Purchase Then
                         Rec.Fields("cr").Value = 0
-                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("dr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value
+                        Rec.Fields("cr").Value = VatLedRec.Fields("vatamount").Value + Adjust
                         Rec.Fields("dr").Value = 0
                     End If
                     Rec.Update()
+                    Adjust = 0
 
 
                     If VatLedRec.Fields("vatrate").Value <> 0 Then

@@ -396,6 +396,9 @@ Partial Public Class InventoryFromAdvWithoutColor
                 ' Register rows for this transcode exist only when the grid had lines. With none,
                 ' no per-rate entries are posted.
                 If rstVatReg.RecordCount > 0 Then rstVatReg.MoveFirst()
+                ' The first rate's sales or purchase line also takes the round-off and less/add,
+                ' which the party's balance holds and the items do not, so the voucher balances.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
 
                 For k = 1 To rstVatReg.RecordCount
 
@@ -439,24 +442,25 @@ Partial Public Class InventoryFromAdvWithoutColor
                     If vhtype = VoucherType.Sales Then
 
                         ' vatamount holds this rate's value before tax (see the register insert).
-                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value + Adjust
                         RecRow.Fields("dr").Value = 0
 
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RecRow.Fields("cr").Value = 0
-                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value + Adjust
 
                     ElseIf vhtype = VoucherType.Purchase Then
                         RecRow.Fields("cr").Value = 0
-                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value + Adjust
 
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value + Adjust
                         RecRow.Fields("dr").Value = 0
 
                     End If
 
                     RecRow.Update()
+                    Adjust = 0
 
                     ' A zero rate carries no tax, so only the taxable-value entry is posted for
                     ' it.
@@ -821,6 +825,8 @@ Partial Public Class InventoryFromAdvWithoutColor
                 rstVatReg = New ADODB.Recordset
                 rstVatReg.Open("select * from vatregister where transcode=" & TransCode & "", Conn, CursorTypeEnum.adOpenStatic, LockTypeEnum.adLockOptimistic)
                 If rstVatReg.RecordCount > 0 Then rstVatReg.MoveFirst()
+                ' As in the cash branch, the first rate's line takes the round-off and less/add.
+                Dim Adjust As Double = NumOrZero(TxtRoundOff.Text) - NumOrZero(TxtLessAdd.Text)
 
                 For k = 1 To rstVatReg.RecordCount
 
@@ -862,24 +868,25 @@ Partial Public Class InventoryFromAdvWithoutColor
 
                     If vhtype = VoucherType.Sales Then
 
-                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value + Adjust
                         RecRow.Fields("dr").Value = 0
 
                     ElseIf vhtype = VoucherType.SalesReturns Then
                         RecRow.Fields("cr").Value = 0
-                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value + Adjust
 
                     ElseIf vhtype = VoucherType.Purchase Then
                         RecRow.Fields("cr").Value = 0
-                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("dr").Value = rstVatReg.Fields("vatamount").Value + Adjust
 
                     ElseIf vhtype = VoucherType.PurchaseReturns Then
-                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value
+                        RecRow.Fields("cr").Value = rstVatReg.Fields("vatamount").Value + Adjust
                         RecRow.Fields("dr").Value = 0
 
                     End If
 
                     RecRow.Update()
+                    Adjust = 0
 
                     If rstVatReg.Fields("vatrate").Value <> 0 Then
                         RecRow.AddNew()
