@@ -262,6 +262,10 @@ Public Class OperationsTests
         Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from production")))
         Assert.Equal("40|175|5", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
         p.OpenByID(CSng(TestDb.Scalar("select transcode from production")))
+        ' A re-save that fails part way (an emptied salary box) leaves the stored entry and stock whole.
+        p.TxtSalary.Text = ""
+        Record.Exception(Sub() p.BtnSave.PerformClick())
+        Assert.Equal("1|40|175|5", TestDb.Scalar("select count(*) from production") & "|" & TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
         p.BtnDelete.PerformClick()
         Assert.Equal(0L, CLng(TestDb.Scalar("select count(*) from production")) + CLng(TestDb.Scalar("select count(*) from productions")))
         Assert.Equal("50|200|0", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
@@ -320,10 +324,13 @@ Public Class OperationsTests
             p.BtnOpen.PerformClick()
         End Using
         Assert.Equal({0, 1}, listed)
+        p.TxtSalary.Text = ""
+        Record.Exception(Sub() p.BtnSave.PerformClick())
+        p.TxtSalary.Text = "0"
         made("L", "2")
         p.BtnSave.PerformClick()
         Assert.Equal(1L, CLng(TestDb.Scalar("select count(*) from production")))
-        Assert.Equal(5.0, CDbl(TestDb.Scalar("select totadqty from production")))
+        Assert.Equal("1|5", TestDb.Scalar("select invoiceno || '|' || cast(totadqty as int) from production"))
         Assert.Equal("90|180|3|2", TestDb.Scalar("select group_concat(cast(stockqty as int), '|') from (select stockqty from stockdbf order by rowid)"))
         p.Dispose()
     End Sub

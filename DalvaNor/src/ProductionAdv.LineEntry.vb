@@ -264,7 +264,9 @@ Partial Public Class ProductionAdv
             ' Saving happens only after confirmation. LoadDefaults then clears both grids and
             ' fetches the next invoice number.
             If MsgBox("Do You want to save ?           ", MsgBoxStyle.Information Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                SaveData()
+                ' A save that fails is undone whole, and a reopened entry stays opened.
+                Dim WasOpened As Boolean = IsOpened
+                SaveWhole(AddressOf SaveData, Sub() IsOpened = WasOpened)
                 MsgBox("Saved Success             ", MsgBoxStyle.Information)
                 LoadDefaults()
             End If

@@ -242,6 +242,23 @@ Module mainModule
         Return Rs
     End Function
 
+    ''' <summary>
+    ''' Runs a save in one transaction on Conn, so a save that fails part way (after a reopened
+    ''' entry's stock is reversed and its rows deleted) leaves the file as it was; Undo puts back
+    ''' what the save changed on the form, and the error still surfaces.
+    ''' </summary>
+    Friend Sub SaveWhole(ByVal Save As Action, Optional ByVal Undo As Action = Nothing)
+        Conn.BeginTrans()
+        Try
+            Save()
+            Conn.CommitTrans()
+        Catch
+            Conn.RollbackTrans()
+            If Undo IsNot Nothing Then Undo()
+            Throw
+        End Try
+    End Sub
+
     ''' <summary>The first column of the first row, or Nothing when there is no row.</summary>
     Private Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
         Dim Rs As Recordset = Query(sql, values)

@@ -272,8 +272,10 @@ Public Class production
         End If
         If MsgBox("Do You want to save ?           ", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
             ' LoadDefaults runs only after a save that goes through. If the save is declined,
-            ' IsSaved stays False, and the Open, New and Close handlers rely on that.
-            SaveData()
+            ' IsSaved stays False, and the Open, New and Close handlers rely on that. A save that
+            ' fails is undone whole, and a reopened entry stays opened (SaveData clears the flag).
+            Dim WasOpened As Boolean = IsOpened
+            SaveWhole(AddressOf SaveData, Sub() IsOpened = WasOpened)
             LoadDefaults()
         End If
     End Sub

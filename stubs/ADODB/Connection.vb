@@ -36,6 +36,20 @@ Namespace ADODB
             Return rs
         End Function
 
+        ''' <summary>Starts a transaction on the file (SQLite BEGIN, not nested) and returns its level, as ADO does.</summary>
+        Public Function BeginTrans() As Integer
+            Jet.Run(Db, "BEGIN", Nothing)
+            Return 1
+        End Function
+
+        Public Sub CommitTrans()
+            Jet.Run(Db, "COMMIT", Nothing)
+        End Sub
+
+        Public Sub RollbackTrans()
+            Jet.Run(Db, "ROLLBACK", Nothing)
+        End Sub
+
         Friend ReadOnly Property Db As SqliteConnection
             Get
                 If _db Is Nothing Then Throw New InvalidOperationException("Operation is not allowed when the object is closed.")
