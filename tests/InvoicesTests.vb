@@ -118,6 +118,10 @@ Public Class InvoicesTests
         Assert.Equal("1", "" & TestDb.Scalar("select StockInvoiceno from purchregister where transcode=" & code))
         Assert.Equal("3", mainModule.GetInvoiceNo(mainModule.InvoiceTypeEnm.PurchaseInvoice))
         Assert.Equal(16.0, Qty("Soap"))
+        ' A re-save that fails part way (an emptied less/add box) leaves the stored invoice and stock whole.
+        Ctl(c, "TxtLessAdd").Text = ""
+        Record.Exception(Sub() Ctl(c, "BtnSave").PerformClick())
+        Assert.Equal("1|3|16", TestDb.Scalar("select count(*) from purchregister where transcode=" & code) & "|" & TestDb.Scalar("select count(*) from purchdbf where transcode=" & code) & "|" & Qty("Soap"))
 
         Ctl(c, "BtnDelete").PerformClick()
         edit.Dispose()

@@ -320,7 +320,7 @@ Partial Public Class InventoryFormAddvanceLVH
 
         If (IsTrailPeriod(TxtInvoiceNo.Text)) Then
 
-            SaveInvoice()
+            SaveWhole(AddressOf SaveInvoice)
         Else
             MsgBox("The Demo Period allows only 10 Invoice......")
         End If

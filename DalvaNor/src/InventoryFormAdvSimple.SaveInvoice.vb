@@ -263,7 +263,7 @@ Partial Public Class InventoryFormAdvSimple
             If vhtype = VoucherType.Sales Then
                 ' CDbl raises an exception for an empty or non-numeric box. By then the items,
                 ' header, VAT register and stock quantities are already written, and so are the
-                ' earlier ledger lines.
+                ' earlier ledger lines; CheckBoforeSave then rolls them all back.
                 Rs("Dr").Value = CDbl(txtCashDiscbalance.Text)
                 Rs("cr").Value = 0
             ElseIf vhtype = VoucherType.SalesReturns Then

@@ -273,7 +273,7 @@ Partial Public Class InventoryFormAdvSimple
                 TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
             If IsTrailPeriod(TxtInvoiceNo.Text) = True Then
-                SaveInvoice()
+                SaveWhole(AddressOf SaveInvoice)
             Else
                 MsgBox("The Demo Period allows only 10 Invoice......", MsgBoxStyle.OkOnly)
             End If

@@ -215,7 +215,7 @@ Partial Public Class InventoryFormAdvVAT
             TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
         End If
         If IsTrailPeriod(CLng(TxtInvoiceNo.Text)) Then
-            SaveInvoice()
+            SaveWhole(AddressOf SaveInvoice)
         Else
             MsgBox("The Demo Period allows only 10 Invoice......")
         End If

@@ -86,7 +86,7 @@ Partial Public Class InventoryFormS
 
             ' CLng requires a numeric invoice number here and throws otherwise.
             If IsTrailPeriod(CLng(TxtInvoiceNo.Text)) = True Then
-                SaveInvoice()
+                SaveWhole(AddressOf SaveInvoice)
             Else
                 MsgBox("The Demo Period allows only 10 Invoice......")
             End If

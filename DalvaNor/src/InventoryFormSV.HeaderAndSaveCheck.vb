@@ -80,7 +80,7 @@ Partial Public Class InventoryFormSV
             '*********Code to check ,for Demo Copy only 10 records allowed(Can be altered for no. of records)
             If IsTrailPeriod(CLng(TxtInvoiceNo.Text)) = True Then
                 'Code to seve the invoice
-                SaveInvoice()
+                SaveWhole(AddressOf SaveInvoice)
                 'Code to seve the invoice
             Else
                 MsgBox("The Demo Period allows only 10 Invoice......")

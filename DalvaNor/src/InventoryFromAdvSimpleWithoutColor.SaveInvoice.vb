@@ -314,7 +314,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
             ' it. Every row below mirrors its sides the same way.
             If vhtype = VoucherType.Sales Then
                 ' These text boxes must hold numbers. CDbl on empty or non-numeric text throws and
-                ' stops the save with the earlier rows already written.
+                ' stops the save; CheckBoforeSave then rolls back the rows already written.
                 Rec.Fields("Dr").Value = CDbl(txtCashDiscbalance.Text)
                 Rec.Fields("cr").Value = 0
             ElseIf vhtype = VoucherType.SalesReturns Then

@@ -223,7 +223,7 @@ Partial Public Class InventoryFromAdvSimpleWithoutColor
 
             ' CLng needs the invoice number to be numeric.
             If IsTrailPeriod(CLng(TxtInvoiceNo.Text)) Then
-                SaveInvoice()
+                SaveWhole(AddressOf SaveInvoice)
             Else
                 MsgBox("The Demo Period allows only 10 Invoice......", MsgBoxStyle.OkOnly)
             End If

@@ -103,8 +103,8 @@ Partial Public Class InventoryFromAdvWithoutColor
                 TxtInvoiceNo.Text = GetAndSetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
         End If
-        ' This is set before any rows are written, so the form keeps this transcode even if a
-        ' later step fails.
+        ' This is set before any rows are written. If a later step fails, CheckBoforeSave rolls
+        ' the whole save back, and IsOpened, set only at the end, keeps its old value.
         InvOpenedTransCode = TransCode
         ' This runs after a reopened invoice's old ledger rows are deleted and before the new ones
         ' are posted.

@@ -169,7 +169,7 @@ Partial Public Class InventoryFromAdvWithoutColor
                 Me.TxtInvoiceNo.Text = GetInvoiceNo(InvoiceTypeEnm.purchaseReturn)
             End If
             If Module1.IsTrailPeriod(CLng(Me.TxtInvoiceNo.Text)) Then
-                SaveInvoice()
+                SaveWhole(AddressOf SaveInvoice)
             Else
                 MsgBox("The Demo Period allows only 10 Invoice......")
             End If
