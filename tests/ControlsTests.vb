@@ -31,6 +31,13 @@ Public Class ControlsTests
         box.Text = "5-10"
         Raise(box, "OnValidating", New System.ComponentModel.CancelEventArgs)
         Assert.Equal("0", box.Text)
+        ' A box emptied with the Delete key holds 0 once left, as after Backspace.
+        box.Text = "12"
+        Raise(box, "OnEnter", EventArgs.Empty)
+        Raise(box, "OnKeyDown", New KeyEventArgs(Keys.Delete))
+        box.Text = ""
+        Raise(box, "OnLostFocus", EventArgs.Empty)
+        Assert.Equal("0", box.Text)
     End Sub
 
     <Fact>

@@ -69,6 +69,8 @@ Public Class UserNumericTextBox
             form.SelectNextControl(Me, e.KeyCode = Keys.Down, True, True, True)
             e.Handled = True
         End If
+        ' Delete changes the text with no key press, so leaving then makes the rest a number too.
+        If e.KeyCode = Keys.Delete AndAlso Not Me.ReadOnly Then Typed = True
         MyBase.OnKeyDown(e)
     End Sub
 
